@@ -1,0 +1,110 @@
+Imports System.Security.Cryptography
+Imports System.Text
+
+Public Class frm_pw
+
+    Private Sub frm_pw_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        Me.CenterToScreen()
+
+    End Sub
+
+    Private Sub txt_pw_TextChanged(sender As Object, e As EventArgs) Handles txt_pw.TextChanged
+
+        If txt_pw.TextLength = 10 Then
+            txt_original.Text = frm_pw.SimpleEncrypt(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\Setup\Sys_Status\Config", "Islocked", Nothing))
+
+            If Trim(txt_original.Text) = Trim(txt_pw.Text) Then
+
+                MainForm.Show()
+                MainForm.ShowInTaskbar = True
+                Me.txt_validate.Text = "ok"
+                txt_pw.Text = ""
+                Me.Hide()
+
+            Else
+                MsgBox("Wrong password!", MsgBoxStyle.Information, Me.Text)
+                Me.Hide()
+                End
+
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub txt_pw_KeyDown(sender As Object, e As KeyEventArgs) Handles txt_pw.KeyDown
+
+        If e.KeyCode = Keys.Enter Then
+
+            txt_original.Text = frm_pw.SimpleEncrypt(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SYSTEM\Setup\Sys_Status\Config", "Islocked", Nothing))
+
+            If Trim(txt_original.Text) = Trim(txt_pw.Text) Then
+
+                MainForm.Show()
+                MainForm.ShowInTaskbar = True
+                Me.txt_validate.Text = "ok"
+                txt_pw.Text = ""
+                Me.Hide()
+
+            Else
+                MsgBox("Wrong password!", MsgBoxStyle.Information, Me.Text)
+                Me.Hide()
+                End
+            End If
+
+        End If
+
+    End Sub
+
+    Public Shared Function MD5Encrypt(decrypted As String) As String
+
+        Dim pass As Byte() = System.Text.Encoding.UTF8.GetBytes(decrypted)
+        Dim hashtool As MD5CryptoServiceProvider = New MD5CryptoServiceProvider()
+        Dim cryptography As Byte() = hashtool.ComputeHash(pass)
+        Dim result As String
+        result = System.Text.Encoding.UTF8.GetString(cryptography)
+
+        Return result
+    End Function
+
+    Public Shared Function BlowFish(decrypted As String) As String
+        Dim _1 As Byte() = System.Text.Encoding.UTF8.GetBytes(decrypted)
+        Dim _2 As MD5CryptoServiceProvider = New MD5CryptoServiceProvider()
+        Dim _3 As Byte() = _2.ComputeHash(_1)
+        Dim _4 As TripleDESCryptoServiceProvider = New TripleDESCryptoServiceProvider()
+        _4.Key = _3
+        _4.Mode = CipherMode.ECB
+        Dim _5 As ICryptoTransform = _4.CreateEncryptor()
+        Dim _6 As Byte() = System.Text.Encoding.UTF8.GetBytes(decrypted)
+        _1 = _5.TransformFinalBlock(_6, 0, _6.Length)
+        Return Convert.ToBase64String(_1, 0, _1.Length)
+    End Function
+
+    Public Shared Function EnCrypt(decrypted As String) As String
+        Dim i = 0
+        Dim result As String = ""
+        Dim ommit As String = "jujutsu"
+
+        While i < decrypted.Length
+            result += BlowFish(decrypted.Chars(i))
+            i = i + 1
+        End While
+
+        Return result
+    End Function
+
+    Public Shared Function SimpleEncrypt(decrypted1 As String) As String
+        Dim _1 As Byte() = System.Text.Encoding.UTF8.GetBytes(decrypted1)
+        Dim _2 As MD5CryptoServiceProvider = New MD5CryptoServiceProvider()
+        Dim _3 As Byte() = _2.ComputeHash(_1)
+        Dim _4 As TripleDESCryptoServiceProvider = New TripleDESCryptoServiceProvider()
+        _4.Key = _3
+        _4.Mode = CipherMode.ECB
+        Dim _5 As ICryptoTransform = _4.CreateEncryptor()
+        Dim _6 As Byte() = System.Text.Encoding.UTF8.GetBytes(decrypted1)
+        _1 = _5.TransformFinalBlock(_6, 0, _6.Length)
+        Return Convert.ToBase64String(_1, 0, _1.Length)
+    End Function
+
+End Class
