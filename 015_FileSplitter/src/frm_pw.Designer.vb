@@ -64,7 +64,7 @@ Partial Class frm_pw
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
-        Me.BackgroundImage = Global.FileSplitter.My.Resources.Resources.loginshadow8
+        Me.BackgroundImage = My.Resources.Resources.loginshadow8
         Me.ClientSize = New System.Drawing.Size(675, 497)
         Me.Controls.Add(Me.txt_validate)
         Me.Controls.Add(Me.txt_original)

@@ -16,8 +16,8 @@ Public Class frm_pw
 
             If Trim(txt_original.Text) = Trim(txt_pw.Text) Then
 
-                MainForm.Show()
-                MainForm.ShowInTaskbar = True
+                My.Application.MainForm.Show()
+                My.Application.MainForm.ShowInTaskbar = True
                 Me.txt_validate.Text = "ok"
                 txt_pw.Text = ""
                 Me.Hide()
@@ -41,8 +41,8 @@ Public Class frm_pw
 
             If Trim(txt_original.Text) = Trim(txt_pw.Text) Then
 
-                MainForm.Show()
-                MainForm.ShowInTaskbar = True
+                My.Application.MainForm.Show()
+                My.Application.MainForm.ShowInTaskbar = True
                 Me.txt_validate.Text = "ok"
                 txt_pw.Text = ""
                 Me.Hide()
@@ -94,17 +94,25 @@ Public Class frm_pw
         Return result
     End Function
 
-    Public Shared Function SimpleEncrypt(decrypted1 As String) As String
-        Dim _1 As Byte() = System.Text.Encoding.UTF8.GetBytes(decrypted1)
-        Dim _2 As MD5CryptoServiceProvider = New MD5CryptoServiceProvider()
-        Dim _3 As Byte() = _2.ComputeHash(_1)
-        Dim _4 As TripleDESCryptoServiceProvider = New TripleDESCryptoServiceProvider()
-        _4.Key = _3
-        _4.Mode = CipherMode.ECB
-        Dim _5 As ICryptoTransform = _4.CreateEncryptor()
-        Dim _6 As Byte() = System.Text.Encoding.UTF8.GetBytes(decrypted1)
-        _1 = _5.TransformFinalBlock(_6, 0, _6.Length)
-        Return Convert.ToBase64String(_1, 0, _1.Length)
+    Public Shared Function SimpleEncrypt(ByVal toEncrypt As String) As String
+        ' The same self-inverse character shift that the password setters (018 panel_change_pw,
+        ' 019 Password_tools) write to Islocked; no value gives Nothing, which means no lock.
+        Try
+            Dim encryptString As String
+            encryptString = Nothing
+            Dim i As Integer = 0
+            For i = 1 To toEncrypt.Length
+                If (Convert.ToInt32(toEncrypt(i - 1)) < 128) Then
+                    encryptString = Convert.ToString(Convert.ToInt32(toEncrypt(i - 1)) + 100)
+                ElseIf (Convert.ToInt32(toEncrypt(i - 1)) > 128) Then
+                    encryptString = Convert.ToString(Convert.ToInt32(toEncrypt(i - 1)) - 100)
+                End If
+                toEncrypt = toEncrypt.Remove(i - 1, 1).Insert(i - 1, ChrW(encryptString).ToString)
+            Next
+            Return toEncrypt
+
+        Catch ex As Exception
+        End Try
     End Function
 
 End Class
