@@ -60,6 +60,10 @@ Partial Class frmmain
         Me.ImageList1.ImageSize = New System.Drawing.Size(18, 18)
         Me.ImageList1.TransparentColor = System.Drawing.Color.Transparent
         '
+        'BackgroundWorker1
+        '
+        Me.BackgroundWorker1.WorkerSupportsCancellation = True
+        '
         'Label7
         '
         Me.Label7.AutoSize = True

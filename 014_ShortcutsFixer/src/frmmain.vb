@@ -49,6 +49,7 @@ Err_GetTarget:
         Try
 
             For Each shortcut As ManagementObject In s.Get()
+                If BackgroundWorker1.CancellationPending Then Exit For
                 lbl_info.Text = shortcut("Name").ToString
                 Dim target As String = get_target_of_the_shortuct(shortcut("Name")).ToString
                 ' Shortcuts with an empty target are never listed.
@@ -67,8 +68,8 @@ Err_GetTarget:
                         test.Checked = True
                         test.SubItems.Add("No")
                         test.SubItems.Add(shortcut("Name"))
-                        ImageList1.Images.Add("icons", Icon.ExtractAssociatedIcon(test.SubItems(3).Text))
-                        test.ImageKey = "icons"
+                        ImageList1.Images.Add(test.SubItems(3).Text, Icon.ExtractAssociatedIcon(test.SubItems(3).Text))
+                        test.ImageKey = test.SubItems(3).Text
                         lst_shortcuts.Items.Add(test)
                     End If
                 End If
@@ -161,7 +162,7 @@ Err_GetTarget:
 
         ' Each item has its own Try, so a failed delete leaves that item listed and the loop goes
         ' on.
-        For Each s As ListViewItem In lst_shortcuts.Items
+        For Each s As ListViewItem In New ArrayList(lst_shortcuts.Items)
             Try
                 If s.Checked Then
                     My.Computer.FileSystem.DeleteFile(s.SubItems(3).Text)
