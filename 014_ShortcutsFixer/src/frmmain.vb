@@ -68,9 +68,11 @@ Err_GetTarget:
                         test.Checked = True
                         test.SubItems.Add("No")
                         test.SubItems.Add(shortcut("Name"))
-                        ImageList1.Images.Add(test.SubItems(3).Text, Icon.ExtractAssociatedIcon(test.SubItems(3).Text))
+                        ' Rows and icons change on the form's thread: Mono's ListView, unlike Windows, does
+                        ' not pass a worker's change through the window, and painting meanwhile fails.
+                        Invoke(Sub() ImageList1.Images.Add(test.SubItems(3).Text, Icon.ExtractAssociatedIcon(test.SubItems(3).Text)))
                         test.ImageKey = test.SubItems(3).Text
-                        lst_shortcuts.Items.Add(test)
+                        Invoke(Sub() lst_shortcuts.Items.Add(test))
                     End If
                 End If
             Next
@@ -166,7 +168,8 @@ Err_GetTarget:
             Try
                 If s.Checked Then
                     My.Computer.FileSystem.DeleteFile(s.SubItems(3).Text)
-                    s.Remove()
+                    ' On the form's thread, as the scan adds rows.
+                    Invoke(Sub() s.Remove())
                 End If
             Catch ex As Exception
 
