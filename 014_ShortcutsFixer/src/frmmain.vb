@@ -49,6 +49,7 @@ Err_GetTarget:
         Try
 
             For Each shortcut As ManagementObject In s.Get()
+                If BackgroundWorker1.CancellationPending Then Exit For
                 lbl_info.Text = shortcut("Name").ToString
                 Dim target As String = get_target_of_the_shortuct(shortcut("Name")).ToString
                 ' Shortcuts with an empty target are never listed.
@@ -67,9 +68,11 @@ Err_GetTarget:
                         test.Checked = True
                         test.SubItems.Add("No")
                         test.SubItems.Add(shortcut("Name"))
-                        ImageList1.Images.Add("icons", Icon.ExtractAssociatedIcon(test.SubItems(3).Text))
-                        test.ImageKey = "icons"
-                        lst_shortcuts.Items.Add(test)
+                        ' Rows and icons change on the form's thread: Mono's ListView, unlike Windows, does
+                        ' not pass a worker's change through the window, and painting meanwhile fails.
+                        Invoke(Sub() ImageList1.Images.Add(test.SubItems(3).Text, Icon.ExtractAssociatedIcon(test.SubItems(3).Text)))
+                        test.ImageKey = test.SubItems(3).Text
+                        Invoke(Sub() lst_shortcuts.Items.Add(test))
                     End If
                 End If
             Next
@@ -161,11 +164,12 @@ Err_GetTarget:
 
         ' Each item has its own Try, so a failed delete leaves that item listed and the loop goes
         ' on.
-        For Each s As ListViewItem In lst_shortcuts.Items
+        For Each s As ListViewItem In New ArrayList(lst_shortcuts.Items)
             Try
                 If s.Checked Then
                     My.Computer.FileSystem.DeleteFile(s.SubItems(3).Text)
-                    s.Remove()
+                    ' On the form's thread, as the scan adds rows.
+                    Invoke(Sub() s.Remove())
                 End If
             Catch ex As Exception
 
