@@ -17,7 +17,7 @@ Class frmpreferences
     Dim i, j As Integer
     Dim HKLM_run_path As String = "Software\Microsoft\Windows\CurrentVersion\Run"
     Dim HKCU_run_path As String = "Software\Microsoft\Windows\CurrentVersion\Run"
-    Dim operations As New get_set_reg_paths
+    Dim operations As New class_lock_hide_disks
     Dim RecentFolderPath As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Recent)
     ''' <summary>
     ''' The first three characters of the system folder are the drive root. C:\Windows\system32

@@ -88,9 +88,9 @@ Public Class class_lock_hide_disks
         Dim subKey As Microsoft.Win32.RegistryKey
         Dim result As String
         subKey = reg_source.OpenSubKey(Regkey)
-        ' Registry value names ignore case, so lowercasing still matches; a missing value returns
-        ' Nothing.
-        result = subKey.GetValue(Trim(LCase(return_value)))
+        ' Registry value names ignore case (callers pass them lowercased); Mono's registry does not,
+        ' so the stored name is matched without case. A missing value returns Nothing.
+        result = subKey.GetValue(If(Array.Find(subKey.GetValueNames(), Function(n) String.Compare(n, Trim(return_value), True) = 0), Trim(return_value)))
         Return result
 
     End Function
@@ -110,7 +110,7 @@ Public Class class_lock_hide_disks
         End Try
 
     End Sub
-    Public Sub delete_values_local_machine(ByVal reg_source As String, ByVal data_name As String)
+    Public Sub delete_reg_values_local_machine(ByVal reg_source As String, ByVal data_name As String)
         Try
             Dim localMachine = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(reg_source, True)
             ' False makes a missing value no error.
@@ -118,6 +118,9 @@ Public Class class_lock_hide_disks
         Catch ex As Exception
             Dim str = "af"
         End Try
+    End Sub
+    Public Sub delete_reg_values(ByVal reg_source As String, ByVal data_name As String)
+        delete_values_current_user(reg_source, data_name)
     End Sub
     Public Sub delete_values_current_user(ByVal reg_source As String, ByVal data_name As String)
         Try

@@ -635,8 +635,8 @@ Public Class lock_hide_disks
 
             item2.Checked = False
         Next
-        operations.delete_values_local_machine("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoDrives")
-        operations.delete_values_local_machine("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoViewOnDrive")
+        operations.delete_reg_values_local_machine("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoDrives")
+        operations.delete_reg_values_local_machine("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "NoViewOnDrive")
     End Sub
 
     Private Sub lock_hide_disks_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
