@@ -6,9 +6,14 @@ Public Class class_lock_hide_disks
         Dim restart_explorer As String = MsgBox("The Settings have been saved! Do you want to settings to taken effect without restarting windows? " & vbNewLine & "Explorer will closed only", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Confirm")
 
         If restart_explorer = vbNo Then Exit Sub
-        ' The old Explorer is ended before the new one starts.
-        Shell("tskill explorer", AppWinStyle.MinimizedFocus, False)
-        Shell("explorer", AppWinStyle.MinimizedFocus, False)
+        ' The old Explorer is ended before the new one starts. Where tskill or explorer is missing
+        ' (a Windows edition without tskill, or no Windows), Shell throws and the user is told.
+        Try
+            Shell("tskill explorer", AppWinStyle.MinimizedFocus, False)
+            Shell("explorer", AppWinStyle.MinimizedFocus, False)
+        Catch ex As Exception
+            MsgBox("Failed to restart the explorer! " & ex.Message)
+        End Try
 
 
     End Sub
