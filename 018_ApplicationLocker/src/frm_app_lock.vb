@@ -24,7 +24,7 @@ Public Class frm_app_lock
 
     Private Sub remove_app()
         Dim i As ListViewItem
-        For Each i In lst_programs.SelectedItems
+        For Each i In New ArrayList(lst_programs.SelectedItems)
             lst_programs.Items.Remove(i)
             Dim MyRegKey As RegistryKey = Nothing
             Try
@@ -51,15 +51,15 @@ Public Class frm_app_lock
 
     Private Sub But_start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_start.Click
         'method
-        For Each itm As ListViewItem In lst_programs.Items
             'mods
             If lst_programs.Items.Count = 0 Then
                 MsgBox("t")
             Else
+                For Each itm As ListViewItem In lst_programs.Items
                 create_reg_value(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer\", "DisAllowRun", 1, Microsoft.Win32.RegistryValueKind.DWord)
                 create_reg_value(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer\DisallowRun", itm.SubItems.Item(1).Text, itm.Text, Microsoft.Win32.RegistryValueKind.String)
+                Next
             End If
-        Next
         'restart the explorer
         Dim explorer As New class_lock_hide_disks
         explorer.restart_the_explorer()
@@ -92,7 +92,10 @@ Public Class frm_app_lock
                         Dim key As String = value
                         itm.Text = v.GetValue(value).ToString
                         itm.SubItems.Add(key.ToString)
-                        Me.ImageList1.Images.Add(value, Icon.ExtractAssociatedIcon(value))
+                        Try
+                            Me.ImageList1.Images.Add(value, Icon.ExtractAssociatedIcon(value))
+                        Catch ex As Exception
+                        End Try
                         itm.ImageKey = value
                         Me.lst_programs.Items.Add(itm)
                     End If

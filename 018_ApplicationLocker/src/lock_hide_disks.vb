@@ -305,7 +305,7 @@ Public Class lock_hide_disks
             Dim regkey2 As RegistryKey = Registry.LocalMachine.OpenSubKey(sKeypath2)
             ' Registry value names are not case-sensitive, so the lower-cased name reads the same
             ' value. A missing value converts to 0, the loop never runs, and nothing is checked.
-            locked_disk_number = regkey2.GetValue(Trim(LCase("NoViewOnDrive")))
+            locked_disk_number = operations.get_reg_value(Registry.LocalMachine, sKeypath2, Trim(LCase("NoViewOnDrive")))
             Dim added_value As Double
             Dim x As Double = locked_disk_number
             Dim Quotient As Double
@@ -429,7 +429,7 @@ Public Class lock_hide_disks
             Dim sKeyPath As String = Nothing
             Dim sKeypath2 As String = "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer"
             Dim regkey2 As RegistryKey = Registry.LocalMachine.OpenSubKey(sKeypath2)
-            locked_disk_number = regkey2.GetValue(Trim(LCase("NoDrives")))
+            locked_disk_number = operations.get_reg_value(Registry.LocalMachine, sKeypath2, Trim(LCase("NoDrives")))
             Dim added_value As Double
             Dim x As Double = locked_disk_number
             Dim Quotient As Double
@@ -546,7 +546,7 @@ Public Class lock_hide_disks
             ' keeps whatever state it had.
             Dim regkey2 As RegistryKey = Registry.LocalMachine.OpenSubKey(sKeypath2)
             Dim usb_status As Double
-            usb_status = regkey2.GetValue(Trim(LCase("Start")))
+            usb_status = operations.get_reg_value(Registry.LocalMachine, sKeypath2, Trim(LCase("Start")))
 
             If usb_status = 3 Then
                 chk_usb_functions.Checked = False
@@ -597,9 +597,10 @@ Public Class lock_hide_disks
         get_hidden_disks_in_checked()
     End Sub
 
-    Private Sub group_main_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles group_main.Enter
+    Private Sub group_main_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Enter
 
-        ' Rebuilds every list and check from the registry each time focus enters the group.
+        ' Rebuilds every list and check from the registry each time focus enters the group (the
+        ' panel's only child; Mono raises the group's own Enter at every click inside it).
         ' Unsaved checks are lost.
         refresh_contents()
         lst_available_disks.Items.Clear()
