@@ -79,6 +79,8 @@ Public Class frm_app_lock
     End Sub
 
     Sub get_locked_apps()
+        ' Mono raises Load again when ShowInTaskbar recreates the window: the list is rebuilt, not doubled.
+        Me.lst_programs.Items.Clear()
         Try
             Dim MyRegKey As String = Nothing
             Const TOP_KEY As String = "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer\DisallowRun"
