@@ -14,6 +14,7 @@ Public Class MainForm
     Dim m_JoinFileName As String
     Dim m_SplitFileName As String
     Dim m_JoinFolder As String
+    Dim m_JoinOutFolder As String
     Dim m_SplitFolder As String
     Dim m_StreamWriter As System.IO.StreamWriter
     Dim m_StreamReader As System.IO.StreamReader
@@ -73,10 +74,11 @@ Public Class MainForm
 
     Private Sub MainForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        If (ToolStripStatusLabelStatus.Text = "Busy") Then
+        If (ToolStripStatusLabelStatus.Text <> "Idle") Then
             e.Cancel = True
+        Else
+            End
         End If
-        End
 
     End Sub
 
@@ -91,7 +93,7 @@ Public Class MainForm
         Try
 
             If (m_Part = 1 And m_IPart = 1) Then
-                m_StreamWriter = New StreamWriter(m_JoinFolder & m_ToJoin(0))
+                m_StreamWriter = New StreamWriter(m_JoinOutFolder & m_ToJoin(0))
                 m_NumberOfParts = Convert.ToInt32(m_ToJoin(1))
             End If
 
@@ -195,7 +197,8 @@ Public Class MainForm
                         m_PieceSize = m_FileSize - ((m_Part - 1) * m_PieceSize)
                     End If
                     If (m_IPart = 1) Then
-                        m_StreamWriter = New StreamWriter(m_SplitFolder & "\" & ReturnFileName(m_SplitFileName, "\") & "." & m_Part.ToString)
+                        If m_StreamWriter IsNot Nothing Then m_StreamWriter.Close()
+                        m_StreamWriter = New StreamWriter(m_SplitFolder & "\" & ReturnFileName(m_SplitFileName, Path.DirectorySeparatorChar) & "." & m_Part.ToString)
                         m_SmallParts = ReturnNumberOfParts(m_PieceSize, m_IPiece)
                     End If
 
@@ -311,7 +314,7 @@ Public Class MainForm
 
             LabelJoinFileName.Text = "File Name: " & m_ToJoin(0)
             LabelJoinNumberOfPieces.Text = "Number of Pieces: " & m_ToJoin(1)
-            TextBoxJoinFolder.Text = UntilFind(fileName, "\")
+            TextBoxJoinFolder.Text = UntilFind(fileName, Path.DirectorySeparatorChar)
             If TextBoxJoinFolder.Text.Length < 3 Then TextBoxJoinFolder.Text &= "\"
 
         Catch ex As NullReferenceException
@@ -345,7 +348,7 @@ Public Class MainForm
             TextBoxSplitFileName.Text = fileName
             m_SplitFileName = fileName
             m_SplitFolder = System.IO.Path.GetDirectoryName(fileName)
-            TextBoxSplitFolder.Text = UntilFind(fileName, "\")
+            TextBoxSplitFolder.Text = UntilFind(fileName, Path.DirectorySeparatorChar)
             If TextBoxSplitFolder.Text.Length < 3 Then TextBoxSplitFolder.Text &= "\"
 
             streamReader = New StreamReader(fileName)
@@ -691,13 +694,14 @@ Public Class MainForm
         ToolStripStatusLabelStatus.Text = "Please wait!..Joining files!"
         If (m_Part = 1 And m_IPart = 1) Then
             ButtonJoinFile.Enabled = False
-            m_JoinFolder = TextBoxJoinFolder.Text
-            If Not m_JoinFolder.Substring(m_JoinFolder.Length - 1) = "\" Then
-                m_JoinFolder &= "\"
+            m_JoinOutFolder = TextBoxJoinFolder.Text
+            If Not m_JoinOutFolder.Substring(m_JoinOutFolder.Length - 1) = "\" Then
+                m_JoinOutFolder &= "\"
             End If
         End If
 
-        If File.Exists(m_JoinFileName) Then
+        fullPath = m_JoinOutFolder & m_ToJoin(0)
+        If File.Exists(fullPath) Then
 
             Dim result As DialogResult = MessageBox.Show("File: " & System.IO.Path.GetFileName(fullPath) & " exists. Do you want to overwrite this file?", My.Application.Info.Title, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
 
@@ -778,10 +782,10 @@ Public Class MainForm
 
             If (CheckBoxGenerateJoinFile.Checked) Then
                 Dim fileStrings(1) As String
-                fileStrings(0) = ReturnFileName(m_SplitFileName, "\")
+                fileStrings(0) = ReturnFileName(m_SplitFileName, Path.DirectorySeparatorChar)
                 fileStrings(1) = m_NumberOfParts.ToString
                 Try
-                    FileSave(m_SplitFolder & "\" & ReturnFileName(m_SplitFileName, "\") & ".w7esj", fileStrings)
+                    FileSave(m_SplitFolder & "\" & ReturnFileName(m_SplitFileName, Path.DirectorySeparatorChar) & ".w7esj", fileStrings)
                     ToolStripStatusLabelMessage.Text = "Split succeeded!"
                     MsgBox("Split succeeded!", MsgBoxStyle.Information)
                     ProgressBarSplit.Visible = False
