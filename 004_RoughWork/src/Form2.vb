@@ -334,8 +334,8 @@ GetErrorInfo:
             intTemp = 0
 
             'Get past drive and directory names.
-            Do While strFileToEncrypt.IndexOf("\", intTemp) <> -1
-                intTemp2 = strFileToEncrypt.IndexOf("\", intTemp)
+            Do While strFileToEncrypt.IndexOf(Path.DirectorySeparatorChar, intTemp) <> -1
+                intTemp2 = strFileToEncrypt.IndexOf(Path.DirectorySeparatorChar, intTemp)
                 intTemp = intTemp2 + 1
             Loop
 
@@ -428,8 +428,8 @@ GetErrorInfo:
             intTemp = 0
 
             'Get past drive and directory names.
-            Do While strFileToDecrypt.IndexOf("\", intTemp) <> -1
-                intTemp2 = strFileToDecrypt.IndexOf("\", intTemp)
+            Do While strFileToDecrypt.IndexOf(Path.DirectorySeparatorChar, intTemp) <> -1
+                intTemp2 = strFileToDecrypt.IndexOf(Path.DirectorySeparatorChar, intTemp)
                 intTemp = intTemp2 + 1
             Loop
 
