@@ -69,12 +69,13 @@ Public Class delete_files_panel
         ' status label without the cross-thread exception.
         Control.CheckForIllegalCrossThreadCalls = False
         Try
-            For Each flItems As ListViewItem In lst_fileNames.Items
+            ' Over a copy of the rows: Mono's own collection skips the next row after each removal.
+            For Each flItems As ListViewItem In lst_fileNames.Items.Cast(Of ListViewItem).ToList()
                 ' The file is deleted before its row is removed, so a failed delete leaves that
                 ' row and every later one in the list.
                 My.Computer.FileSystem.DeleteFile(flItems.Text)
                 ' Set after the delete, so the status line names the file just removed.
-                Form1.ts_label.Text = "Current file : " & flItems.Text
+                CType(ParentForm, Form1).ts_label.Text = "Current file : " & flItems.Text
                 flItems.Remove()
             Next
 
@@ -86,6 +87,11 @@ Public Class delete_files_panel
     Private Sub bg_worker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bg_worker.RunWorkerCompleted
         Try
             MsgBox("Files Deleted Successfully!", MsgBoxStyle.Information, "Information")
+            lst_fileNames.Items.Clear()
+            txt_src_file.Text = ""
+            Form1.ts_label.Text = "Idle!"
+            Button1.Enabled = True
+            Button2.Enabled = False
         Catch ex As Exception
             MsgBox("Files Deleted Successfully!", MsgBoxStyle.Information, "Information")
             lst_fileNames.Items.Clear()

@@ -51,9 +51,9 @@ Public Class delete_folder
         ''if "ok" button open " select folder "
         If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
             directory = FolderBrowserDialog1.SelectedPath()
-            ' A three-character path is a drive root such as "C:\"; wiping a whole drive is
+            ' A drive root such as "C:\" (or "/" here) is refused: wiping a whole drive is
             ' refused.
-            If Len(directory) = 3 Then
+            If directory = Path.GetPathRoot(directory) Then
                 MsgBox("Please choose the directory! on " + FolderBrowserDialog1.SelectedPath + " Drive", MsgBoxStyle.Critical, "Error")
                 Exit Sub
             End If
