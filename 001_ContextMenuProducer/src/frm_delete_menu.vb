@@ -636,6 +636,7 @@ Public Class frm_delete_menu
     ''' </summary>
     Public Sub list_sendto()
         lst_context_menus.Items.Clear()
+        Try
         For Each foundFile As String In My.Computer.FileSystem.GetFiles( _
             Environment.GetFolderPath(Environment.SpecialFolder.SendTo), _
             FileIO.SearchOption.SearchTopLevelOnly, "*.*")
@@ -671,6 +672,9 @@ Public Class frm_delete_menu
 
             lst_context_menus.Items.Add(custItem)
         Next
+        Catch ex As Exception
+            ' Without a Send To folder (Mono answers "") GetFiles throws: the list stays empty.
+        End Try
         ' Setting the category here lets refresh and delete route to the Send To branch even when
         ' this method is called directly.
         txt_filter.Text = "Sendto"

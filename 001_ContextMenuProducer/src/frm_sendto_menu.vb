@@ -31,6 +31,10 @@ Public Class frm_sendto_menu
             MsgBox("Please Select File / Folder", MsgBoxStyle.Information)
             Exit Sub
         End If
+        If frm_delete_menu.send_to_path = "" Then
+            MsgBox("Send To folder not found!", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
         Try
             Dim wshShell As Object = CreateObject("WScript.Shell")
             Dim Shortcut = wshShell.CreateShortcut(frm_delete_menu.send_to_path & "\" & Trim(fav_name.Text) & ".lnk")
