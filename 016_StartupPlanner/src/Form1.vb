@@ -548,7 +548,7 @@ Public Class Form1
                     configure_startups.create_startup_allusers_run(li.Text, li.SubItems(1).Text)
                 Case "All Users\RunOnce"
                     configure_startups.delete_all_user_run_once(li.Text)
-                    configure_startups.create_startup_allusers_run_once_disabled(li.Text, li.SubItems(1).Text)
+                    configure_startups.create_startup_allusers_run_once(li.Text, li.SubItems(1).Text)
                 ' A disabled entry is written back into its section and removed from the disabled
                 ' key.
                 Case "All Users\Run Disabled"
@@ -560,10 +560,10 @@ Public Class Form1
                     configure_startups.create_startup_allusers_run_once(li.Text, li.SubItems(1).Text)
                     configure_startups.delete_all_user_run_once_disabled(li.Text)
                 Case "Current User\Run"
-                    configure_startups.create_startup_current_user_run_disabled(li.Text, li.SubItems(1).Text)
+                    configure_startups.delete_current_user_run(li.Text)
                     configure_startups.create_startup_current_user_run(li.Text, li.SubItems(1).Text)
                 Case "Current User\RunOnce"
-                    configure_startups.create_startup_current_user_run_once_disabled(li.Text, li.SubItems(1).Text)
+                    configure_startups.delete_current_user_run_once(li.Text)
                     configure_startups.create_startup_current_user_run_once(li.Text, li.SubItems(1).Text)
                 Case "Current User\Run Disabled"
                     configure_startups.create_startup_current_user_run(li.Text, li.SubItems(1).Text)
@@ -595,7 +595,7 @@ Public Class Form1
                     configure_startups.create_startup_allusers_run_disabled(li.Text, li.SubItems(1).Text)
                 Case "All Users\RunOnce Disabled"
                     configure_startups.delete_all_user_run_once_disabled(li.Text)
-                    configure_startups.create_startup_current_user_run_once(li.Text, li.SubItems(1).Text)
+                    configure_startups.create_startup_allusers_run_once_disabled(li.Text, li.SubItems(1).Text)
                 Case "Current User\Run"
                     configure_startups.delete_current_user_run(li.Text)
                     configure_startups.create_startup_current_user_run_disabled(li.Text, li.SubItems(1).Text)
@@ -603,11 +603,11 @@ Public Class Form1
                     configure_startups.delete_current_user_run_once(li.Text)
                     configure_startups.create_startup_current_user_run_once_disabled(li.Text, li.SubItems(1).Text)
                 Case "Current User\Run Disabled"
-                    configure_startups.delete_current_user_run(li.Text)
+                    configure_startups.delete_current_user_run_disabled(li.Text)
                     configure_startups.create_startup_current_user_run_disabled(li.Text, li.SubItems(1).Text)
                 Case "Current User\RunOnce Disabled"
-                    configure_startups.delete_current_user_run_once(li.Text)
-                    configure_startups.create_startup_current_user_run_once(li.Text, li.SubItems(1).Text)
+                    configure_startups.delete_current_user_run_once_disabled(li.Text)
+                    configure_startups.create_startup_current_user_run_once_disabled(li.Text, li.SubItems(1).Text)
             End Select
         Next
         refresh_form()
@@ -660,11 +660,11 @@ Public Class Form1
         If value.Contains("-") Then
             position = value.IndexOf("-")
             Dim position2 As Integer = value.IndexOf(".")
-            If position > position2 Then
+            If position > position2 And position > 0 Then
                 value = value.Substring(0, position - 1)
             End If
         End If
-        If value.Contains("/") Then
+        If value.IndexOf("/") > 0 Then
             position = value.IndexOf("/")
             value = value.Substring(0, position - 1)
         End If
