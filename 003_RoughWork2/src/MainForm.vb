@@ -702,7 +702,7 @@ Public Class MainForm
         Dim lngLength As Integer
         Dim strName As String
 
-        root = System.IO.Path.GetPathRoot(drive)
+        root = drive
         drives_array = New DirectoryInfo(root)
         folders_array = drives_array.GetDirectories("*.*")
         files_array = Directory.GetFiles(root)
@@ -718,7 +718,7 @@ Public Class MainForm
             Exit Sub
         Else
 
-            root = System.IO.Path.GetPathRoot(drive)
+            root = drive
 
 
             If root = drive Then
@@ -776,6 +776,8 @@ Public Class MainForm
                     End If
 
                     RaiseEvent Scan(Me, New ScanEventArgs("Count"))
+                    _CurrentPath = strFile
+                    RaiseEvent Scan(Me, New ScanEventArgs("Current Path"))
                     Application.DoEvents()
                 Next
             End If
@@ -903,7 +905,7 @@ Public Class MainForm
 
             folder_array = thefolder.GetDirectories("*.*")
 
-            If folder_array.Length = 0 And folder.LastIndexOf("\") = 2 And _ScanDrive Or _ScanFolder Then
+            If folder_array.Length = 0 And Path.GetDirectoryName(folder) = _Drive And _ScanDrive Or _ScanFolder Then
                 file_array = Directory.GetFiles(folder)
 
                 For Each strFile In file_array
@@ -1507,7 +1509,7 @@ Public Class MainForm
     Private Sub bg_worker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bg_worker.DoWork
         Control.CheckForIllegalCrossThreadCalls = False
         Dim attr As FileAttributes
-        For Each item As ListViewItem In lst_dust_files.Items
+        For Each item As ListViewItem In New ArrayList(lst_dust_files.Items)
             Try
                 attr = FileAttributes.Normal
                 File.SetAttributes(item.Text, attr)
@@ -1556,6 +1558,7 @@ Public Class MainForm
                         Else
                             bg_worker.RunWorkerAsync()
                         End If
+                        Exit For
                     Else
                         MsgBox("No files were found!", MsgBoxStyle.Information, "Information")
                     End If
@@ -1572,7 +1575,7 @@ Public Class MainForm
     ''' size total is then recounted.
     ''' </summary>
     Private Sub remove_app()
-        For Each item As ListViewItem In lst_dust_files.SelectedItems
+        For Each item As ListViewItem In New ArrayList(lst_dust_files.SelectedItems)
             If item.Text <> "No Dust Files Found!" Then lst_dust_files.Items.Remove(item)
         Next
         bg_worker_size_counter.RunWorkerAsync()
@@ -1694,7 +1697,7 @@ Public Class MainForm
 
     Private Sub bg_worker_recycle_bin_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bg_worker_recycle_bin.DoWork
         Control.CheckForIllegalCrossThreadCalls = False
-        For Each item As ListViewItem In lst_dust_files.Items
+        For Each item As ListViewItem In New ArrayList(lst_dust_files.Items)
             Try
                 ' OnlyErrorDialogs shows the shell's error prompts but no progress dialog.
                 ' Files go to the Recycle Bin rather than being removed.
@@ -1751,6 +1754,7 @@ Public Class MainForm
         ' "3.00 KB".
         TextBox1.Text = FormatBytes(Val(TextBox1.Text))
         ts_total_size.Text = "Estimated Size : " & TextBox1.Text
+        If lst_dust_files.Items.Count = 0 Then lst_dust_files.Items.Add("No Dust Files Found!")
     End Sub
 
 #End Region
