@@ -397,11 +397,13 @@ icon_errorHandler: 'Incase of Error
             dKiloBytes = bytes / 1024
             Return String.Format("{0:N0}", dKiloBytes) & " KB"
 
-        ElseIf bytes = 0 And bytes <= 1023 Then
+        ElseIf bytes >= 0 And bytes <= 1023 Then
 
             dKiloBytes = bytes
             Return String.Format("{0:N0}", bytes) & " bytes"
 
+        ElseIf bytes > 1073741823 Then
+            Return String.Format("{0:N2}", bytes / 1073741824) & " GB"
         End If
         Return ""
     End Function
@@ -557,12 +559,12 @@ icon_errorHandler: 'Incase of Error
         Dim FreeMemory As ULong
         Dim current As Long
         Dim Result As Long
-        ' Compute free space percent
+        ' Compute used memory percent
         TotalMemory = My.Computer.Info.TotalPhysicalMemory
         FreeMemory = My.Computer.Info.AvailablePhysicalMemory
         ' This is long integer so no need for Round function..
-        Result = ((FreeMemory / TotalMemory) * 100)
-        ToolStripProgressBarCpu.Value = CInt(Fix(PerformanceCounter1.NextValue()))
+        Result = (((TotalMemory - FreeMemory) / TotalMemory) * 100)
+        ToolStripProgressBarCpu.Value = Math.Max(ToolStripProgressBarCpu.Minimum, Math.Min(ToolStripProgressBarCpu.Maximum, CInt(Fix(PerformanceCounter1.NextValue()))))
         current = ToolStripProgressBarCpu.Value
         StatusLabelComputerStatus.Text = "CPU Usage: " + (current.ToString("00")) + "%,   Memory Usage: " + (Result.ToString("00")) + "%,"
     End Sub
@@ -625,7 +627,7 @@ icon_errorHandler: 'Incase of Error
                 Dim item As New ListViewItem()
                 item.Text = pm.ModuleName
                 item.SubItems.Add(pm.FileName)
-                item.SubItems.Add(pm.FileVersionInfo.FileDescription.ToString())
+                item.SubItems.Add(If(pm.FileVersionInfo.FileDescription, ""))
                 lvModules.Items.Add(item)
                 Try
                     moduleNames.Add(pm.ModuleName, pm)

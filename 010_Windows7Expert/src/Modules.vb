@@ -38,7 +38,7 @@ Partial Public Class Modules
                 item = New ListViewItem
                 item.Text = module_.ModuleName
                 item.SubItems.Add(module_.FileName)
-                item.SubItems.Add(module_.FileVersionInfo.FileDescription.ToString())
+                item.SubItems.Add(If(module_.FileVersionInfo.FileDescription, ""))
                 lvModules.Items.Add(item)
                 Try
                     ' A duplicate name raises ArgumentException, which is ignored. The row is
