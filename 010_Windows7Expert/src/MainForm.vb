@@ -680,7 +680,8 @@ icon_errorHandler: 'Incase of Error
         ' The OS check runs before the worker starts, so no process load begins when the program
         ' is about to end.
         check_os()
-        bg_worker_process.RunWorkerAsync()  'Loading All Process
+        ' Under Mono, ShowInTaskbar set in Activated recreates the window and raises Load again.
+        If Not bg_worker_process.IsBusy Then bg_worker_process.RunWorkerAsync()  'Loading All Process
     End Sub
 
     Private Sub MainForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
@@ -746,11 +747,14 @@ icon_errorHandler: 'Incase of Error
     End Sub
 
     ''' <summary>
-    ''' This runs on a worker thread. Turning off CheckForIllegalCrossThreadCalls lets it touch the
-    ''' form's controls without the cross-thread exception, and any other error is discarded.
+    ''' This runs on a worker thread, which hands the loading to the form's thread; any error is
+    ''' discarded.
     ''' </summary>
     Private Sub bg_worker_process_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bg_worker_process.DoWork
         Thread.Sleep(100)
+        ' Mono draws with libgdiplus, which breaks when two threads draw, so the list is filled
+        ' on the form's own thread.
+        Me.Invoke(CType(Sub()
         Try
             System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
             lbl_tips.Text = "Please wait..! Receiving Running Process..!"
@@ -759,6 +763,7 @@ icon_errorHandler: 'Incase of Error
             refresh_form()
         Catch ex As Exception
         End Try
+                        End Sub, MethodInvoker))
     End Sub
 
     Private Sub bg_worker_process_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bg_worker_process.RunWorkerCompleted
