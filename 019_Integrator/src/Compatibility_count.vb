@@ -167,7 +167,7 @@ Public Class Compatibility_count
 
         If persistedKey IsNot Nothing Then persistedKey.Close()
 
-        key.Close()
+        If key IsNot Nothing Then key.Close()
     End Sub
     Private Sub ts_analyze_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ts_analyze.Click
         get_keys()

@@ -271,10 +271,11 @@ Public Class Startup_programs
         count_programs()
     End Sub
     ''' <summary>
-    ''' Writes the summary into lbl_total_count. With an empty list the loop never runs and the
-    ''' label keeps its earlier text. The last pass through the loop decides the text.
+    ''' Writes the summary into lbl_total_count. An empty list says so, as 016's planner does. The
+    ''' last pass through the loop decides the text.
     ''' </summary>
     Public Sub count_programs()
+        If lst_programs.Items.Count = 0 Then lbl_total_count.Text = "No Startup Items found!"
         Dim checked_items As Integer
         Dim item As ListViewItem
         For Each item In lst_programs.Items

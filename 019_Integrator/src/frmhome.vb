@@ -547,6 +547,24 @@ Public Class frmhome
         rc = ShellExecute(hwnd, lpOperation, lpFile, lpParameters, lpDirectory, 1)
 
     End Sub
+    ''' <summary>
+    ''' Each status link gets a balloon naming the program its click starts.
+    ''' </summary>
+    Private Sub label_MouseHover(sender As Object, e As EventArgs)
+        If sender Is lbl_process Then
+            SetupToolTip(lbl_process, "Process Optimizer", "Launch the Process Optimizer and you can close multiple unwanted running applications.")
+        ElseIf sender Is lbl_services Then
+            SetupToolTip(lbl_services, "Services Optimizer", "Start or Stop the System Services")
+        ElseIf sender Is lbl_compatibility Then
+            SetupToolTip(lbl_compatibility, "Program Mode", "Cleans up your programs compatibility")
+        ElseIf sender Is lbl_installed_programs Then
+            SetupToolTip(lbl_installed_programs, "Program Uninstaller", "Uninstall Unwanted Applications")
+        ElseIf sender Is lbl_startup_list Then
+            SetupToolTip(lbl_startup_list, "Startup Planner", "Manage your System Startup")
+        ElseIf sender Is lbl_memory Then
+            SetupToolTip(lbl_memory, "Free RAM Memory", "Configure and freed up your RAM Memory")
+        End If
+    End Sub
     Public Sub SetupToolTip(myControl As Control, _
                       myTitle As String, _
                       myText As String)
@@ -629,7 +647,6 @@ Public Class frmhome
     ''' UI thread for about a second.
     ''' </summary>
     Private Sub Timer_tools_view_Tick(sender As System.Object, e As System.EventArgs) Handles Timer_tools_view.Tick
-        Panel_bg_original.Controls.Clear()
         Panel3.Visible = True
         get_last_window()
         Timer_tools_view.Enabled = False
