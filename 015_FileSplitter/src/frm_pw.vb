@@ -16,8 +16,8 @@ Public Class frm_pw
 
             If Trim(txt_original.Text) = Trim(txt_pw.Text) Then
 
-                My.Application.MainForm.Show()
-                My.Application.MainForm.ShowInTaskbar = True
+                My.Application.ApplicationContext.MainForm.Show()
+                My.Application.ApplicationContext.MainForm.ShowInTaskbar = True
                 Me.txt_validate.Text = "ok"
                 txt_pw.Text = ""
                 Me.Hide()
@@ -41,8 +41,8 @@ Public Class frm_pw
 
             If Trim(txt_original.Text) = Trim(txt_pw.Text) Then
 
-                My.Application.MainForm.Show()
-                My.Application.MainForm.ShowInTaskbar = True
+                My.Application.ApplicationContext.MainForm.Show()
+                My.Application.ApplicationContext.MainForm.ShowInTaskbar = True
                 Me.txt_validate.Text = "ok"
                 txt_pw.Text = ""
                 Me.Hide()

@@ -99,7 +99,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' lst_about_video needs at least 19 rows. Rows 10, 13, 17 and 18 are filled once here, the
-    ''' rest once per video controller, and rows 14 and 15 by monitor_info.
+    ''' rest once per video controller, and rows 14 to 16 by monitor_info.
     ''' </summary>
     Public Sub video_info()
 
@@ -133,9 +133,6 @@ Partial Public Class Form1
             lst_about_video.Items(9).SubItems.Add(queryObj("VideoArchitecture")).ToString()
             lst_about_video.Items(11).SubItems.Add(queryObj("CurrentNumberofColors")).ToString()
             lst_about_video.Items(12).SubItems.Add(queryObj("CurrentRefreshRate") & "Hz").ToString()
-            ' monitor_info also adds PNPDeviceID to row 16. The order of that row's subitems
-            ' depends on which of the two methods runs first.
-            lst_about_video.Items(16).SubItems.Add(queryObj("PNPDeviceID")).ToString()
         Next
     End Sub
 

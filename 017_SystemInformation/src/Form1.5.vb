@@ -287,13 +287,13 @@ Partial Public Class Form1
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         total_phy_memory.Text = FormatBytes(My.Computer.Info.TotalPhysicalMemory())
-        used_phy_memory.Text = FormatBytes(My.Computer.Info.AvailablePhysicalMemory())
+        free_phy_memory.Text = FormatBytes(My.Computer.Info.AvailablePhysicalMemory())
         Dim freephy As Double
         ' The difference is worked out in Double and converted back to ULong when it is passed to
         ' FormatBytes.
         freephy = Val(My.Computer.Info.TotalPhysicalMemory()) - Val(My.Computer.Info.AvailablePhysicalMemory())
 
-        free_phy_memory.Text = FormatBytes(freephy)
+        used_phy_memory.Text = FormatBytes(freephy)
         tot_virtual_memory.Text = FormatBytes(My.Computer.Info.TotalVirtualMemory())
         free_virtual_memory.Text = FormatBytes(My.Computer.Info.AvailableVirtualMemory())
         Dim usedvirtual As Double
@@ -311,9 +311,8 @@ Partial Public Class Form1
 
     Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
         Dim diff As TimeSpan = Date.Now - dtBootTime
-        ' Hours is only the 0-23 part of the TimeSpan, so whole days are not shown. For example, 1
-        ' day 2 h 5 min 9 s shows "2 : 5 : 9".
-        os_elapsed.Text = diff.Hours.ToString() & " : " + diff.Minutes.ToString() + " : " + diff.Seconds.ToString()
+        ' TotalHours counts whole days too. For example, 1 day 2 h 5 min 9 s shows "26 : 5 : 9".
+        os_elapsed.Text = Math.Floor(diff.TotalHours).ToString() & " : " + diff.Minutes.ToString() + " : " + diff.Seconds.ToString()
     End Sub
 
     Private Sub drives_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drives.SelectedIndexChanged
@@ -646,6 +645,121 @@ theerror:
         disk_drive_info()
         cd_rom_info()
 
+    End Sub
+
+    Private Sub lbl_link_bios_mainboard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbl_link_bios_mainboard.Click
+        lbl_link_bios_mainboard.ForeColor = Color.Fuchsia
+        lbl_link_disks.ForeColor = Color.Black
+        lbl_link_drives.ForeColor = Color.Black
+        lbl_link_general.ForeColor = Color.Black
+        lbl_link_iodevices.ForeColor = Color.Black
+        lbl_link_memory.ForeColor = Color.Black
+        lbl_link_os.ForeColor = Color.Black
+        lbl_link_power_status.ForeColor = Color.Black
+        lbl_link_processor.ForeColor = Color.Black
+        lbl_link_system_folders.ForeColor = Color.Black
+        lbl_link_user_info.ForeColor = Color.Black
+        group_general.Visible = False
+        group_bios_mainboard.Visible = True
+        group_disks.Visible = False
+        group_drives.Visible = False
+        group_memory.Visible = False
+        group_os.Visible = False
+        group_power_status.Visible = False
+        group_processor.Visible = False
+        group_system_folders.Visible = False
+        group_external_drive.Visible = False
+        group_user_info.Visible = False
+        group_bios_mainboard.Left = 185
+        group_bios_mainboard.Top = 60
+        bios_info()
+        mainboard_info()
+    End Sub
+
+    Private Sub lbl_link_memory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbl_link_memory.Click
+        lbl_link_bios_mainboard.ForeColor = Color.Black
+        lbl_link_disks.ForeColor = Color.Black
+        lbl_link_drives.ForeColor = Color.Black
+        lbl_link_general.ForeColor = Color.Black
+        lbl_link_iodevices.ForeColor = Color.Black
+        lbl_link_memory.ForeColor = Color.Fuchsia
+        lbl_link_os.ForeColor = Color.Black
+        lbl_link_power_status.ForeColor = Color.Black
+        lbl_link_processor.ForeColor = Color.Black
+        lbl_link_system_folders.ForeColor = Color.Black
+        lbl_link_user_info.ForeColor = Color.Black
+        group_general.Visible = False
+        group_bios_mainboard.Visible = False
+        group_disks.Visible = False
+        group_drives.Visible = False
+        group_memory.Visible = True
+        group_os.Visible = False
+        group_power_status.Visible = False
+        group_processor.Visible = False
+        group_system_folders.Visible = False
+        group_external_drive.Visible = False
+        group_user_info.Visible = False
+        group_memory.Left = 185
+        group_memory.Top = 60
+        ' Timer1 keeps the memory labels filled.
+    End Sub
+
+    Private Sub lbl_link_processor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbl_link_processor.Click
+        lbl_link_bios_mainboard.ForeColor = Color.Black
+        lbl_link_disks.ForeColor = Color.Black
+        lbl_link_drives.ForeColor = Color.Black
+        lbl_link_general.ForeColor = Color.Black
+        lbl_link_iodevices.ForeColor = Color.Black
+        lbl_link_memory.ForeColor = Color.Black
+        lbl_link_os.ForeColor = Color.Black
+        lbl_link_power_status.ForeColor = Color.Black
+        lbl_link_processor.ForeColor = Color.Fuchsia
+        lbl_link_system_folders.ForeColor = Color.Black
+        lbl_link_user_info.ForeColor = Color.Black
+        group_general.Visible = False
+        group_bios_mainboard.Visible = False
+        group_disks.Visible = False
+        group_drives.Visible = False
+        group_memory.Visible = False
+        group_os.Visible = False
+        group_power_status.Visible = False
+        group_processor.Visible = True
+        group_system_folders.Visible = False
+        group_external_drive.Visible = False
+        group_user_info.Visible = False
+        group_processor.Left = 185
+        group_processor.Top = 60
+        processor_info()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the removable storage devices this computer has used: one subkey of USBSTOR per kind
+    ''' of device, one subkey under it per device, with its FriendlyName.
+    ''' </summary>
+    Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.Click
+        Dim used As String = ""
+        Dim usbstor As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Enum\USBSTOR")
+        If Not usbstor Is Nothing Then
+            For Each kind As String In usbstor.GetSubKeyNames()
+                For Each device As String In usbstor.OpenSubKey(kind).GetSubKeyNames()
+                    used = used & usbstor.OpenSubKey(kind & "\" & device).GetValue("FriendlyName", kind) & vbCrLf
+                Next
+            Next
+            usbstor.Close()
+        End If
+        If used = "" Then used = "No removable storage has been used on this computer."
+        MsgBox(used, MsgBoxStyle.Information, Label2.Text)
+    End Sub
+
+    ''' <summary>
+    ''' The caption beside the file-system value reads the chosen drive's file system again.
+    ''' </summary>
+    Private Sub Label84_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label84.Click
+        On Error GoTo theerror
+        file_system.Text = My.Computer.FileSystem.GetDriveInfo(drives.SelectedItem.ToString).DriveFormat
+        Exit Sub
+theerror:
+        file_system.Text = "Unavailable"
     End Sub
 
 

@@ -1420,6 +1420,7 @@ Partial Class Form1
         Me.TabControl2.Controls.Add(Me.TabPage2)
         Me.TabControl2.Controls.Add(Me.TabPage9)
         Me.TabControl2.Controls.Add(Me.TabPage10)
+        Me.TabControl2.ImageList = Me.ImageList1
         Me.TabControl2.Location = New System.Drawing.Point(8, 25)
         Me.TabControl2.Name = "TabControl2"
         Me.TabControl2.SelectedIndex = 0
