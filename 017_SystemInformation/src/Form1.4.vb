@@ -35,6 +35,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub pwr_status()
+        ' As on the disk page, a status the platform cannot give (Mono: NotImplementedException)
+        ' shows every field as "Unavailable".
+        On Error GoTo theerror
 
         lbl_pwr_charge_status.Text = SystemInformation.PowerStatus.BatteryChargeStatus().ToString()
         ' BatteryFullLifetime and BatteryLifeRemaining are in seconds and report -1 when unknown.
@@ -45,6 +48,13 @@ Partial Public Class Form1
         lbl_pwr_linestatus.Text = SystemInformation.PowerStatus.PowerLineStatus().ToString()
         lbl_pwr_remain.Text = SystemInformation.PowerStatus.BatteryLifeRemaining().ToString()
 
+        Exit Sub
+theerror:
+        lbl_pwr_charge_status.Text = "Unavailable"
+        lbl_pwr_full_lifetime.Text = "Unavailable"
+        lbl_pwr_lifepercent.Text = "Unavailable"
+        lbl_pwr_linestatus.Text = "Unavailable"
+        lbl_pwr_remain.Text = "Unavailable"
     End Sub
 
     ''' <summary>
