@@ -91,6 +91,10 @@ Public Class SystemInformationTests
         Assert.Equal(Color.Black, form.lbl_link_general.ForeColor)
         Assert.Equal(CpuModel(), form.lst_about_processor.Items(0).SubItems(1).Text)
         Assert.NotEqual("", form.lst_about_processor.Items(4).SubItems(1).Text)
+        ' Mono raises Load again when the window is recreated (ShowInTaskbar): the page stays.
+        Raise(form, "OnLoad", EventArgs.Empty)
+        Assert.True(form.group_processor.Visible)
+        Assert.Equal(2, form.lst_general.Items(0).SubItems.Count)
 
         Raise(form.lbl_link_bios_mainboard, "OnClick", EventArgs.Empty)
         Assert.True(form.group_bios_mainboard.Visible)

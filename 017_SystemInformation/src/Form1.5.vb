@@ -232,6 +232,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Under Mono, ShowInTaskbar set in Activated recreates the window and raises Load again.
+        Static loaded As Boolean
+        If loaded Then Exit Sub
+        loaded = True
 
         frmsplash.Timer1.Enabled = False
         check_os()
