@@ -1,12 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' This binds the ANSI entry point, so strings are marshalled as ANSI. A result of 32 or less
-    ''' means the launch failed. No caller checks it, so a missing tool fails without a message.
-    ''' </summary>
-    Private Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hwnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
-
     Sub check_os()
         ' Mid is 1-based, so this takes characters 11 to 19 of the OS name. For example,
         ' "Microsoft Windows 7 Professional" gives "windows 7", because "Microsoft " fills the
@@ -212,7 +206,14 @@ Partial Public Class Form1
         ' Shell starts cmd and returns without waiting. The pause gives the console time to take
         ' focus, because SendKeys types into whatever window has focus. If cmd starts slowly, the
         ' keys can land in another window.
-        Dim retval As Integer = Shell("cmd", AppWinStyle.NormalFocus)
+        Dim retval As Integer
+        ' Where cmd is missing (no Windows here), Shell throws: the user is told and nothing is typed.
+        Try
+            retval = Shell("cmd", AppWinStyle.NormalFocus)
+        Catch ex As Exception
+            MsgBox("Failed to start cmd! " & ex.Message, MsgBoxStyle.Critical, "Error")
+            Exit Sub
+        End Try
         Threading.Thread.Sleep(200)
         ' With wait set to True, each call returns only after its keys are processed, so the
         ' letters arrive in order before Enter.
@@ -224,7 +225,14 @@ Partial Public Class Form1
     End Sub
 
     Sub link_route()
-        Dim retval As Integer = Shell("cmd", AppWinStyle.NormalFocus)
+        Dim retval As Integer
+        ' Where cmd is missing (no Windows here), Shell throws: the user is told and nothing is typed.
+        Try
+            retval = Shell("cmd", AppWinStyle.NormalFocus)
+        Catch ex As Exception
+            MsgBox("Failed to start cmd! " & ex.Message, MsgBoxStyle.Critical, "Error")
+            Exit Sub
+        End Try
         Threading.Thread.Sleep(200)
         ' The command is typed as a single string and then submitted with Enter. The console stays
         ' open afterwards for further commands.
@@ -232,13 +240,27 @@ Partial Public Class Form1
         My.Computer.Keyboard.SendKeys("{Enter}", True)
     End Sub
     Sub link_ipconfig()
-        Dim retval As Integer = Shell("cmd", AppWinStyle.NormalFocus)
+        Dim retval As Integer
+        ' Where cmd is missing (no Windows here), Shell throws: the user is told and nothing is typed.
+        Try
+            retval = Shell("cmd", AppWinStyle.NormalFocus)
+        Catch ex As Exception
+            MsgBox("Failed to start cmd! " & ex.Message, MsgBoxStyle.Critical, "Error")
+            Exit Sub
+        End Try
         Threading.Thread.Sleep(200)
         My.Computer.Keyboard.SendKeys("ipconfig", True)
         My.Computer.Keyboard.SendKeys("{Enter}", True)
     End Sub
     Sub link_netstat()
-        Dim retval As Integer = Shell("cmd", AppWinStyle.NormalFocus)
+        Dim retval As Integer
+        ' Where cmd is missing (no Windows here), Shell throws: the user is told and nothing is typed.
+        Try
+            retval = Shell("cmd", AppWinStyle.NormalFocus)
+        Catch ex As Exception
+            MsgBox("Failed to start cmd! " & ex.Message, MsgBoxStyle.Critical, "Error")
+            Exit Sub
+        End Try
         Threading.Thread.Sleep(200)
         My.Computer.Keyboard.SendKeys("netstat", True)
         My.Computer.Keyboard.SendKeys("{Enter}", True)
@@ -271,7 +293,14 @@ Partial Public Class Form1
     Private Sub LinkLabel6_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel6.LinkClicked
         ' sfc is typed into a plain console and is not started elevated, so whatever it needs
         ' beyond the user's rights depends on how this process was launched.
-        Dim retval As Integer = Shell("cmd", AppWinStyle.NormalFocus)
+        Dim retval As Integer
+        ' Where cmd is missing (no Windows here), Shell throws: the user is told and nothing is typed.
+        Try
+            retval = Shell("cmd", AppWinStyle.NormalFocus)
+        Catch ex As Exception
+            MsgBox("Failed to start cmd! " & ex.Message, MsgBoxStyle.Critical, "Error")
+            Exit Sub
+        End Try
         Threading.Thread.Sleep(200)
         My.Computer.Keyboard.SendKeys("sfc", True)
         My.Computer.Keyboard.SendKeys("{Enter}", True)
@@ -382,6 +411,10 @@ Partial Public Class Form1
     Private Sub lbl_cpanel_Click(sender As Object, e As EventArgs) Handles lbl_cpanel.Click
         ' Shell finds "control" through the PATH and returns without waiting, so this click does
         ' not block the form.
-        Shell("control", AppWinStyle.NormalFocus)
+        Try
+            Shell("control", AppWinStyle.NormalFocus)
+        Catch ex As Exception
+            MsgBox("Failed to start the Control Panel! " & ex.Message, MsgBoxStyle.Critical, "Error")
+        End Try
     End Sub
 End Class
