@@ -35,6 +35,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub pwr_status()
+        ' As on the disk page, a status the platform cannot give (Mono: NotImplementedException)
+        ' shows every field as "Unavailable".
+        On Error GoTo theerror
 
         lbl_pwr_charge_status.Text = SystemInformation.PowerStatus.BatteryChargeStatus().ToString()
         ' BatteryFullLifetime and BatteryLifeRemaining are in seconds and report -1 when unknown.
@@ -45,6 +48,13 @@ Partial Public Class Form1
         lbl_pwr_linestatus.Text = SystemInformation.PowerStatus.PowerLineStatus().ToString()
         lbl_pwr_remain.Text = SystemInformation.PowerStatus.BatteryLifeRemaining().ToString()
 
+        Exit Sub
+theerror:
+        lbl_pwr_charge_status.Text = "Unavailable"
+        lbl_pwr_full_lifetime.Text = "Unavailable"
+        lbl_pwr_lifepercent.Text = "Unavailable"
+        lbl_pwr_linestatus.Text = "Unavailable"
+        lbl_pwr_remain.Text = "Unavailable"
     End Sub
 
     ''' <summary>
@@ -99,7 +109,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' lst_about_video needs at least 19 rows. Rows 10, 13, 17 and 18 are filled once here, the
-    ''' rest once per video controller, and rows 14 and 15 by monitor_info.
+    ''' rest once per video controller, and rows 14 to 16 by monitor_info.
     ''' </summary>
     Public Sub video_info()
 
@@ -133,9 +143,6 @@ Partial Public Class Form1
             lst_about_video.Items(9).SubItems.Add(queryObj("VideoArchitecture")).ToString()
             lst_about_video.Items(11).SubItems.Add(queryObj("CurrentNumberofColors")).ToString()
             lst_about_video.Items(12).SubItems.Add(queryObj("CurrentRefreshRate") & "Hz").ToString()
-            ' monitor_info also adds PNPDeviceID to row 16. The order of that row's subitems
-            ' depends on which of the two methods runs first.
-            lst_about_video.Items(16).SubItems.Add(queryObj("PNPDeviceID")).ToString()
         Next
     End Sub
 
