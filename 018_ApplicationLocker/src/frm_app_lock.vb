@@ -24,7 +24,7 @@ Public Class frm_app_lock
 
     Private Sub remove_app()
         Dim i As ListViewItem
-        For Each i In New ArrayList(lst_programs.SelectedItems)
+        For Each i In lst_programs.SelectedItems
             lst_programs.Items.Remove(i)
             Dim MyRegKey As RegistryKey = Nothing
             Try
@@ -56,7 +56,7 @@ Public Class frm_app_lock
                 MsgBox("t")
             Else
                 For Each itm As ListViewItem In lst_programs.Items
-                create_reg_value(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer\", "DisAllowRun", 1, Microsoft.Win32.RegistryValueKind.DWord)
+                create_reg_value(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", "DisAllowRun", 1, Microsoft.Win32.RegistryValueKind.DWord)
                 create_reg_value(Registry.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer\DisallowRun", itm.SubItems.Item(1).Text, itm.Text, Microsoft.Win32.RegistryValueKind.String)
                 Next
             End If
