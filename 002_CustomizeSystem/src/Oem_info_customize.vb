@@ -123,7 +123,10 @@ Public Class Oem_info_customize
         '   Version (CurrentVersion), Build Number (CurrentBuildNumber) data 
         '   under HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows NT\CurrentVersion registry key.
         ' Save the Install Name under HKEY_CURRENT_USER\Software\Microsoft\MS Setup (ACME)\User Info (DefName) registry key.
-        Dim user_info_key As String = System.Security.Principal.WindowsIdentity.GetCurrent().User.Value & "\Software\Microsoft\MS Setup (ACME)\User Info"
+        Dim user_info_key As String = Nothing
+        ' Mono has no account SID (User throws NotImplementedException): the key stays Nothing and
+        ' set_regvalue's own Catch skips the two HKEY_USERS copies.
+        Try : user_info_key = System.Security.Principal.WindowsIdentity.GetCurrent().User.Value & "\Software\Microsoft\MS Setup (ACME)\User Info" : Catch ex As Exception : End Try
         ' user_info_key starts with the SID of the account running this process. HKEY_USERS under
         ' that SID is the hive that HKCU maps to for the same account, so DefName and DefCompany
         ' are written to that hive by both paths.

@@ -77,7 +77,7 @@ Public Class customize_taskbar
                 grp_notify_icons.Enabled = True
             End If
         Catch ex As Exception
-            chk_notify_ballon_tips.Checked = False
+            chk_disable_notify_grp.Checked = False
             grp_notify_icons.Enabled = True
         End Try
 
