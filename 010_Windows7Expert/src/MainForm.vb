@@ -397,11 +397,13 @@ icon_errorHandler: 'Incase of Error
             dKiloBytes = bytes / 1024
             Return String.Format("{0:N0}", dKiloBytes) & " KB"
 
-        ElseIf bytes = 0 And bytes <= 1023 Then
+        ElseIf bytes >= 0 And bytes <= 1023 Then
 
             dKiloBytes = bytes
             Return String.Format("{0:N0}", bytes) & " bytes"
 
+        ElseIf bytes > 1073741823 Then
+            Return String.Format("{0:N2}", bytes / 1073741824) & " GB"
         End If
         Return ""
     End Function
@@ -557,12 +559,12 @@ icon_errorHandler: 'Incase of Error
         Dim FreeMemory As ULong
         Dim current As Long
         Dim Result As Long
-        ' Compute free space percent
+        ' Compute used memory percent
         TotalMemory = My.Computer.Info.TotalPhysicalMemory
         FreeMemory = My.Computer.Info.AvailablePhysicalMemory
         ' This is long integer so no need for Round function..
-        Result = ((FreeMemory / TotalMemory) * 100)
-        ToolStripProgressBarCpu.Value = CInt(Fix(PerformanceCounter1.NextValue()))
+        Result = (((TotalMemory - FreeMemory) / TotalMemory) * 100)
+        ToolStripProgressBarCpu.Value = Math.Max(ToolStripProgressBarCpu.Minimum, Math.Min(ToolStripProgressBarCpu.Maximum, CInt(Fix(PerformanceCounter1.NextValue()))))
         current = ToolStripProgressBarCpu.Value
         StatusLabelComputerStatus.Text = "CPU Usage: " + (current.ToString("00")) + "%,   Memory Usage: " + (Result.ToString("00")) + "%,"
     End Sub
@@ -625,7 +627,7 @@ icon_errorHandler: 'Incase of Error
                 Dim item As New ListViewItem()
                 item.Text = pm.ModuleName
                 item.SubItems.Add(pm.FileName)
-                item.SubItems.Add(pm.FileVersionInfo.FileDescription.ToString())
+                item.SubItems.Add(If(pm.FileVersionInfo.FileDescription, ""))
                 lvModules.Items.Add(item)
                 Try
                     moduleNames.Add(pm.ModuleName, pm)
@@ -678,7 +680,8 @@ icon_errorHandler: 'Incase of Error
         ' The OS check runs before the worker starts, so no process load begins when the program
         ' is about to end.
         check_os()
-        bg_worker_process.RunWorkerAsync()  'Loading All Process
+        ' Under Mono, ShowInTaskbar set in Activated recreates the window and raises Load again.
+        If Not bg_worker_process.IsBusy Then bg_worker_process.RunWorkerAsync()  'Loading All Process
     End Sub
 
     Private Sub MainForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
@@ -744,11 +747,14 @@ icon_errorHandler: 'Incase of Error
     End Sub
 
     ''' <summary>
-    ''' This runs on a worker thread. Turning off CheckForIllegalCrossThreadCalls lets it touch the
-    ''' form's controls without the cross-thread exception, and any other error is discarded.
+    ''' This runs on a worker thread, which hands the loading to the form's thread; any error is
+    ''' discarded.
     ''' </summary>
     Private Sub bg_worker_process_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bg_worker_process.DoWork
         Thread.Sleep(100)
+        ' Mono draws with libgdiplus, which breaks when two threads draw, so the list is filled
+        ' on the form's own thread.
+        Me.Invoke(CType(Sub()
         Try
             System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
             lbl_tips.Text = "Please wait..! Receiving Running Process..!"
@@ -757,6 +763,7 @@ icon_errorHandler: 'Incase of Error
             refresh_form()
         Catch ex As Exception
         End Try
+                        End Sub, MethodInvoker))
     End Sub
 
     Private Sub bg_worker_process_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bg_worker_process.RunWorkerCompleted
