@@ -307,6 +307,7 @@ Public Class CustomizeSystemTests
                 icon_key.SetValue("OldIconPath", "/tmp/old.ico,1")
             End Using
             classes.CreateSubKey(".h4none").SetValue(Nothing, "h4none_file")   ' a type without an icon
+            classes.CreateSubKey(".h4abc").SetValue(Nothing, "h4test_file")
 
             Dim panel As New file_type_icons()
             Dim form As Form = Host(panel)
@@ -314,6 +315,14 @@ Public Class CustomizeSystemTests
             Assert.Equal({"H4 test file", "h4test_file", "/tmp/new.ico,0", "/tmp/old.ico,1"}, {row.SubItems(1).Text, row.SubItems(2).Text, row.SubItems(3).Text, row.SubItems(4).Text})
             Assert.Equal(Color.Red, row.ForeColor)
             Assert.DoesNotContain(panel.ListBoxFileType.Items.Cast(Of ListViewItem)(), Function(i) i.Text = ".h4none")
+
+            ' The first header click sorts descending, the next ascending.
+            Dim order = Function() panel.ListBoxFileType.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).Where(Function(t) t.StartsWith(".h4")).ToArray()
+            Dim click_header = Sub() panel.ListBoxFileType.GetType().GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(panel.ListBoxFileType, {New ColumnClickEventArgs(0)})
+            click_header()
+            Assert.Equal({".h4test", ".h4abc"}, order())
+            click_header()
+            Assert.Equal({".h4abc", ".h4test"}, order())
 
             row.Selected = True
             Application.DoEvents()
@@ -325,7 +334,7 @@ Public Class CustomizeSystemTests
             row = panel.ListBoxFileType.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = ".h4test")
             Assert.Equal("No", row.SubItems(4).Text)
         Finally
-            For Each name As String In {".h4test", "h4test_file", ".h4none"}
+            For Each name As String In {".h4test", "h4test_file", ".h4none", ".h4abc"}
                 classes.DeleteSubKeyTree(name, False)
             Next
         End Try
