@@ -103,8 +103,12 @@ Partial Public Class form1
                         ImageList1.Images.Add(ReturnFilePath(icon_file), Icon.ExtractAssociatedIcon(ReturnFilePath(icon_file)))
                         item.ImageKey = ReturnFilePath(icon_file)
                     Catch ex As Exception
-                        ImageList1.Images.Add(err_img, Icon.ExtractAssociatedIcon(err_img))
-                        item.ImageKey = err_img
+                        ' Where msiexec.exe cannot be read either, the row goes without an icon.
+                        Try
+                            ImageList1.Images.Add(err_img, Icon.ExtractAssociatedIcon(err_img))
+                            item.ImageKey = err_img
+                        Catch
+                        End Try
                     End Try
 
                     '[6]
@@ -186,8 +190,12 @@ Partial Public Class form1
                         ImageList1.Images.Add(ReturnFilePath(icon_file), Icon.ExtractAssociatedIcon(ReturnFilePath(icon_file)))
                         item.ImageKey = ReturnFilePath(icon_file)
                     Catch ex As Exception
-                        ImageList1.Images.Add(err_img, Icon.ExtractAssociatedIcon(err_img))
-                        item.ImageKey = err_img
+                        ' Where msiexec.exe cannot be read either, the row goes without an icon.
+                        Try
+                            ImageList1.Images.Add(err_img, Icon.ExtractAssociatedIcon(err_img))
+                            item.ImageKey = err_img
+                        Catch
+                        End Try
                     End Try
 
                     '[6]
@@ -375,9 +383,12 @@ Partial Public Class form1
     Private Sub form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         check_os()
         ' Fill the listview.
+        ' Under Mono, ShowInTaskbar set in Activated recreates the window and raises Load again.
+        If Not bg_worker.IsBusy Then
         lstPrograms.Items.Clear()
         ' RunWorkerAsync needs the worker to be idle, or it throws InvalidOperationException.
         bg_worker.RunWorkerAsync()
+        End If
 
     End Sub
 
@@ -436,6 +447,9 @@ Partial Public Class form1
         End If
         Exit Sub
 L0:
+        ' Where msiexec.exe cannot be read either, the picture stays as it is.
+        On Error GoTo -1
+        On Error Resume Next
         Dim err_icon As Icon = Icon.ExtractAssociatedIcon(System.Environment.SystemDirectory & "\msiexec.exe")
         PictureBox1.Image = err_icon.ToBitmap
 
@@ -526,11 +540,21 @@ L0:
     Private Sub chk_microsoft_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chk_microsoft.CheckedChanged
         ' The list is rebuilt on the worker, and refresh_programs reads chk_microsoft to pick the
         ' filtered or full list.
-        bg_worker.RunWorkerAsync()
+        ' RunWorkerAsync throws while the worker is still busy: the click is then ignored.
+        Try
+            bg_worker.RunWorkerAsync()
+        Catch ex As Exception
+
+        End Try
     End Sub
 
     Private Sub tool_refresh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tool_refresh.Click
-        bg_worker.RunWorkerAsync()
+        ' RunWorkerAsync throws while the worker is still busy: the click is then ignored.
+        Try
+            bg_worker.RunWorkerAsync()
+        Catch ex As Exception
+
+        End Try
     End Sub
 
     Private Sub UninstallToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UninstallToolStripMenuItem.Click
