@@ -725,11 +725,10 @@ L0:
             End If
 
 
-            If value.Contains("/") Then
+            If value.IndexOf("/") > 0 Then
                 Dim i As Integer = value.IndexOf("/")
                 ' The -1 drops the space before the switch, so "C:\App\setup.exe /u" becomes
-                ' "C:\App\setup.exe". A value that begins with "/" gives a negative length, which
-                ' throws and returns "".
+                ' "C:\App\setup.exe". A value that begins with "/" is a path, not a switch.
                 value = value.Substring(0, i - 1)
             End If
             If value.Contains(",") Then
