@@ -81,6 +81,9 @@ Public Class ContextMenuProducerTests
             form.ts_file_filter.PerformClick()
             Dim file As ListViewItem = Row(form, Prefix & "file")
             Assert.Equal({"H5 File", "/bin/ls -l %1"}, {file.SubItems(1).Text, file.SubItems(2).Text})
+            ' The path is the command without its arguments, and its icon is keyed by it.
+            Assert.Equal("/bin/ls", file.SubItems(3).Text)
+            Assert.Equal("/bin/ls", file.ImageKey)
             ' This machine has no Send To folder: the list is empty, not an exception.
             form.bg_menu_sendto.PerformClick()
             Assert.Equal("Sendto", form.txt_filter.Text)

@@ -705,9 +705,9 @@ Public Class frm_delete_menu
                     value = value.Substring(0, index - 1)
                 End If
             End If
-            If value.Contains(Chr(47)) Then
+            If value.IndexOf(Chr(47)) > 0 Then
                 index = value.IndexOf("/")
-                ' C:\a.exe /s becomes C:\a.exe. A "/" at position 0 throws and returns "".
+                ' C:\a.exe /s becomes C:\a.exe. A "/" at position 0 begins a path, not a switch.
                 value = value.Substring(0, index - 1)
             End If
             If value.Contains(" %") Then
