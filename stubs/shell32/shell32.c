@@ -81,13 +81,14 @@ static int is_url(const char *f)
 static char *on_path(const char *name)
 {
     const char *path = getenv("PATH");
-    if (!path || strchr(name, '/'))
+    if (!path || !*name || strchr(name, '/'))
         return NULL;
     char *copy = strdup(path), *save = NULL;
     for (char *dir = strtok_r(copy, ":", &save); dir; dir = strtok_r(NULL, ":", &save)) {
         char *full = malloc(strlen(dir) + strlen(name) + 2);
         sprintf(full, "%s/%s", dir, name);
-        if (access(full, X_OK) == 0) {
+        struct stat st;
+        if (stat(full, &st) == 0 && S_ISREG(st.st_mode) && access(full, X_OK) == 0) {
             free(copy);
             return full;
         }
