@@ -61,6 +61,11 @@ Public Class ProgramUninstallerTests
     Private Shared Function NewForm() As form1
         Dim form As New form1()
         form.Show()
+        ' Under Mono the first activation (ShowInTaskbar set) raises Load again, which may list once more.
+        Dim until As Date = Date.Now.AddSeconds(5)
+        Do Until form.ShowInTaskbar OrElse Date.Now > until
+            Application.DoEvents()
+        Loop
         WaitForList(form)
         Return form
     End Function
