@@ -1700,8 +1700,9 @@ Public Class MainForm
         For Each item As ListViewItem In New ArrayList(lst_dust_files.Items)
             Try
                 ' OnlyErrorDialogs shows the shell's error prompts but no progress dialog.
-                ' Files go to the Recycle Bin rather than being removed.
-                My.Computer.FileSystem.DeleteFile(item.Text, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                ' Files go to the Recycle Bin rather than being removed. (Mono's My.Computer.FileSystem
+                ' proxy passes these options on to DeleteDirectory, so FileIO.FileSystem is called.)
+                FileIO.FileSystem.DeleteFile(item.Text, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
                 item.Remove()
             Catch ex As Exception
             End Try

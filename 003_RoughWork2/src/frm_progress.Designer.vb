@@ -133,7 +133,7 @@ Partial Class frm_progress
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(420, 189)
+        Me.ClientSize = New System.Drawing.Size(420, 215)
         Me.ControlBox = False
         Me.Controls.Add(Me.btn_cancel)
         Me.Controls.Add(Me.btn_background)
