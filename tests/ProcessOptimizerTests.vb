@@ -176,6 +176,23 @@ Public Class ProcessOptimizerTests
     End Sub
 
     <Fact>
+    Public Sub Desktop_shortcut_points_at_the_selected_program()
+        Dim f As MainForm = Loaded()
+        Dim me_pid As Integer = Process.GetCurrentProcess().Id
+        SelectOnly(f, me_pid)
+        Dim lnk As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Desktop), Row(f, me_pid).Text & ".lnk")
+        Try
+            Using d As New Dialogs(DialogResult.OK)
+                f.ts_desktop.PerformClick()
+                Assert.StartsWith("Shortcut Created on", d.Texts(0))
+            End Using
+            Assert.Equal(Process.GetCurrentProcess().MainModule.FileName, CreateObject("WScript.Shell").CreateShortcut(lnk).TargetPath)
+        Finally
+            File.Delete(lnk)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Add_forms_ask_for_a_name_and_a_file_and_Cancel_writes_nothing()
         Dim f As MainForm = Loaded()
         SelectOnly(f, Process.GetCurrentProcess().Id)

@@ -825,6 +825,7 @@ icon_errorHandler: 'Incase of Error
         Dim DesktopPath As Object
         myShell = CreateObject("WScript.Shell")
         DesktopPath = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Desktop)
+        My.Computer.FileSystem.CreateDirectory(DesktopPath) ' Windows always has one; a Linux home may not
         myShortCutObj = myShell.CreateShortcut(DesktopPath & "\" & shortcut_name & ".lnk")
         myShortCutObj.Description = shortcut_path
         myShortCutObj.TargetPath = shortcut_path

@@ -16,17 +16,6 @@ Namespace My
             Me.MainForm = My.Forms.MainForm
         End Sub
 
-        ' frm_pw shows the program's main form through My.Application.MainForm, which the base
-        ' class keeps Protected.
-        Friend Shadows Property MainForm() As Global.System.Windows.Forms.Form
-            Get
-                Return MyBase.MainForm
-            End Get
-            Set(ByVal value As Global.System.Windows.Forms.Form)
-                MyBase.MainForm = value
-            End Set
-        End Property
-
     End Class
 
 End Namespace
