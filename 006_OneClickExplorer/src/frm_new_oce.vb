@@ -117,6 +117,7 @@ Public Class frm_new_oce
         ' Saved shortcuts live in an ocefiles folder under the current directory; each file's text
         ' is the target to open.
         folderName = My.Computer.FileSystem.CurrentDirectory & "\ocefiles"
+        My.Computer.FileSystem.CreateDirectory(folderName) ' Missing until Preferences has run once
 
         ' Add each saved shortcut file to the list and the search suggestions.
         For Each foundFile As String In My.Computer.FileSystem.GetFiles(folderName, FileIO.SearchOption.SearchAllSubDirectories, "*.*")

@@ -323,8 +323,8 @@ Class frmpreferences
 
             Catch ex As Exception
                 ' ExtractAssociatedIcon throws for a target that no longer exists, so stale
-                ' shortcuts show this icon.
-                ImageList2.Images.Add(err_img, Drawing.Icon.ExtractAssociatedIcon(err_img))
+                ' shortcuts show the icon of the favourite's own file.
+                ImageList2.Images.Add(err_img, Drawing.Icon.ExtractAssociatedIcon(listitm))
                 list.ImageKey = err_img
             End Try
             ListView1.Items.Add(list)
