@@ -226,4 +226,31 @@ Public Class ProcessOptimizerTests
         inspector.Close()
     End Sub
 
+    <Fact>
+    Public Sub Gate_hides_the_list_until_the_right_password()
+        Const config As String = "HKEY_LOCAL_MACHINE\SYSTEM\Setup\Sys_Status\Config"
+        Dim app As Object = Windows_7_Expert.My.MyProject.Application
+        app.GetType().GetMethod("OnCreateMainForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(app, Nothing)
+        Dim f As MainForm = Loaded()
+        Dim gate As frm_pw = Windows_7_Expert.My.MyProject.Forms.frm_pw
+        Dim activated As MethodInfo = GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Assert.Null(Registry.GetValue(config, "Islocked", Nothing))
+        Try
+            Registry.SetValue(config, "Islocked", frm_pw.SimpleEncrypt("h7secret"))
+            activated.Invoke(f, {EventArgs.Empty})
+            Application.DoEvents()
+            Assert.True(gate.Visible)
+            Assert.False(f.Visible)
+            gate.txt_pw.Text = "h7secret"
+            gate.txt_pw.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(gate.txt_pw, {New KeyEventArgs(Keys.Enter)})
+            Assert.True(f.Visible)
+            Assert.False(gate.Visible)
+        Finally
+            Using key As RegistryKey = Registry.LocalMachine.OpenSubKey("SYSTEM\Setup\Sys_Status\Config", True)
+                key.DeleteValue("Islocked", False)
+            End Using
+            gate.txt_validate.Text = ""
+        End Try
+    End Sub
+
 End Class

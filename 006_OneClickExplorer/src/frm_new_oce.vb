@@ -66,9 +66,9 @@ Public Class frm_new_oce
 
     Private Sub timer_open_ctrl_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timer_open_ctrl.Tick
         Me.Height = Me.Height + 10
-        ' Height climbs from 20 in steps of 10, so it hits 230 after 21 ticks; the exact-equality
-        ' stop needs every change to stay on that grid, or the timers never stop.
-        If Me.Height = 230 Then
+        ' Height climbs from 20 in steps of 10, so it reaches 230 after 21 ticks (232 from the 22
+        ' that a window manager keeping Mono's minimum window height gives the closed strip).
+        If Me.Height >= 230 Then
             timer_open.Enabled = False
             timer_open_ctrl.Enabled = False
             ' Re-anchors the bottom edge 3 pixels above the working area, correcting any drift
@@ -83,7 +83,7 @@ Public Class frm_new_oce
 
     Private Sub Timer_close_ctrl_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_close_ctrl.Tick
         Me.Height = Me.Height - 10
-        If Me.Height = 20 Then
+        If Me.Height < 30 Then
             Timer_close.Enabled = False
             Timer_close_ctrl.Enabled = False
             Me.Top = (SystemInformation.WorkingArea.Height) - (Me.Height + 3)
@@ -91,9 +91,9 @@ Public Class frm_new_oce
     End Sub
 
     Public Sub open_close()
-        ' Any height other than 20 counts as open, so a click during an opening animation reverses
-        ' it into a close.
-        If Me.Height = 20 Then
+        ' Any height from one step up counts as open, so a click during an opening animation
+        ' reverses it into a close.
+        If Me.Height < 30 Then
             pb_up_or_down.Image = My.Resources.down
             timer_open.Enabled = True
             timer_open_ctrl.Enabled = True
