@@ -269,6 +269,9 @@ Public Class OneClickExplorerTests
             Raise(gate.txt_pw, "OnKeyDown", New KeyEventArgs(Keys.Enter))
             Assert.True(strip.Visible)
             Assert.False(gate.Visible)
+            Wait(Function() Not strip.timer_open_ctrl.Enabled)
+            Application.DoEvents()
+            Assert.InRange(strip.Height, 230, 239)
         Finally
             Using key As RegistryKey = Registry.LocalMachine.OpenSubKey("SYSTEM\Setup\Sys_Status\Config", True)
                 key.DeleteValue("Islocked", False)

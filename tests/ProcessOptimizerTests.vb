@@ -58,6 +58,9 @@ Public Class ProcessOptimizerTests
         Row(f, me_pid).Checked = True
         Assert.StartsWith("1 Processes were selected", f.ts_selected_processes.Text)
         Row(f, me_pid).Checked = False
+        f.lvProcesses.GetType().GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.lvProcesses, {New ColumnClickEventArgs(0)})
+        Dim shown As String() = f.lvProcesses.Items.Cast(Of ListViewItem)().Select(Function(r) r.Text).ToArray()
+        Assert.Equal(shown.OrderByDescending(Function(t) t, StringComparer.CurrentCulture).ToArray(), shown)
     End Sub
 
     <Fact>

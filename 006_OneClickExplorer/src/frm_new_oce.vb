@@ -163,7 +163,12 @@ Public Class frm_new_oce
             Call refresh_contents()
         End If
     End Sub
+    Dim strip_loaded As Boolean
     Private Sub frm_new_oce_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when frm_pw sets ShowInTaskbar (the window is recreated at the
+        ' default place): the strip only goes back to its corner.
+        If strip_loaded Then Me.Location = New Point(SystemInformation.WorkingArea.Width - (Me.Width + 3), SystemInformation.WorkingArea.Height - (Me.Height + 3)) : Exit Sub
+        strip_loaded = True
         Call allign_ctrls()
         Call refresh_contents()
         ' Panel_bg only marks the slot; the visible panel is moved onto its location.
