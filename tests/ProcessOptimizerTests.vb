@@ -44,6 +44,9 @@ Public Class ProcessOptimizerTests
     <Fact>
     Public Sub Lists_the_running_processes_and_shows_the_selected_ones_details()
         Dim f As MainForm = Loaded()
+        Dim details As Boolean = f.Panel_process_file_info.Visible
+        f.ToolStripButton2.PerformClick()
+        Assert.NotEqual(details, f.Panel_process_file_info.Visible)
         f.tool_refresh.PerformClick()
         f = Loaded()
         Assert.False(f.ts_options.Enabled)
@@ -58,6 +61,9 @@ Public Class ProcessOptimizerTests
         Row(f, me_pid).Checked = True
         Assert.StartsWith("1 Processes were selected", f.ts_selected_processes.Text)
         Row(f, me_pid).Checked = False
+        f.RefreshContextMenuItem.PerformClick()
+        Assert.Equal("0 Processes were selected for Terminate     |   ", f.ts_selected_processes.Text)
+        Assert.False(f.ts_options.Enabled)
         f.lvProcesses.GetType().GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.lvProcesses, {New ColumnClickEventArgs(0)})
         Dim shown As String() = f.lvProcesses.Items.Cast(Of ListViewItem)().Select(Function(r) r.Text).ToArray()
         Assert.Equal(shown.OrderByDescending(Function(t) t, StringComparer.CurrentCulture).ToArray(), shown)
