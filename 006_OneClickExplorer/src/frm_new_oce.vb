@@ -66,9 +66,9 @@ Public Class frm_new_oce
 
     Private Sub timer_open_ctrl_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timer_open_ctrl.Tick
         Me.Height = Me.Height + 10
-        ' Height climbs from 20 in steps of 10, so it hits 230 after 21 ticks; the exact-equality
-        ' stop needs every change to stay on that grid, or the timers never stop.
-        If Me.Height = 230 Then
+        ' Height climbs from 20 in steps of 10, so it reaches 230 after 21 ticks (232 from the 22
+        ' that a window manager keeping Mono's minimum window height gives the closed strip).
+        If Me.Height >= 230 Then
             timer_open.Enabled = False
             timer_open_ctrl.Enabled = False
             ' Re-anchors the bottom edge 3 pixels above the working area, correcting any drift
@@ -83,7 +83,7 @@ Public Class frm_new_oce
 
     Private Sub Timer_close_ctrl_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_close_ctrl.Tick
         Me.Height = Me.Height - 10
-        If Me.Height = 20 Then
+        If Me.Height < 30 Then
             Timer_close.Enabled = False
             Timer_close_ctrl.Enabled = False
             Me.Top = (SystemInformation.WorkingArea.Height) - (Me.Height + 3)
@@ -91,9 +91,9 @@ Public Class frm_new_oce
     End Sub
 
     Public Sub open_close()
-        ' Any height other than 20 counts as open, so a click during an opening animation reverses
-        ' it into a close.
-        If Me.Height = 20 Then
+        ' Any height from one step up counts as open, so a click during an opening animation
+        ' reverses it into a close.
+        If Me.Height < 30 Then
             pb_up_or_down.Image = My.Resources.down
             timer_open.Enabled = True
             timer_open_ctrl.Enabled = True
@@ -117,6 +117,7 @@ Public Class frm_new_oce
         ' Saved shortcuts live in an ocefiles folder under the current directory; each file's text
         ' is the target to open.
         folderName = My.Computer.FileSystem.CurrentDirectory & "\ocefiles"
+        My.Computer.FileSystem.CreateDirectory(folderName) ' Missing until Preferences has run once
 
         ' Add each saved shortcut file to the list and the search suggestions.
         For Each foundFile As String In My.Computer.FileSystem.GetFiles(folderName, FileIO.SearchOption.SearchAllSubDirectories, "*.*")
@@ -162,7 +163,12 @@ Public Class frm_new_oce
             Call refresh_contents()
         End If
     End Sub
+    Dim strip_loaded As Boolean
     Private Sub frm_new_oce_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when frm_pw sets ShowInTaskbar (the window is recreated at the
+        ' default place): the strip only goes back to its corner.
+        If strip_loaded Then Me.Location = New Point(SystemInformation.WorkingArea.Width - (Me.Width + 3), SystemInformation.WorkingArea.Height - (Me.Height + 3)) : Exit Sub
+        strip_loaded = True
         Call allign_ctrls()
         Call refresh_contents()
         ' Panel_bg only marks the slot; the visible panel is moved onto its location.
