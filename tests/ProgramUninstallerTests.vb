@@ -50,12 +50,14 @@ Public Class ProgramUninstallerTests
     ''' Shows the form and waits for its worker and the timer that shows the list again.
     ''' </summary>
     Private Shared Sub WaitForList(ByVal form As form1)
+        ' Done when the list has stayed shown with the worker idle for half a second.
         Dim until As Date = Date.Now.AddSeconds(20)
+        Dim idle_since As Date = Date.Now
         Do
             Application.DoEvents()
             Threading.Thread.Sleep(20)
-        Loop Until (Not form.bg_worker.IsBusy AndAlso form.lstPrograms.Visible AndAlso Not form.Timer1.Enabled) OrElse Date.Now > until
-        Application.DoEvents()
+            If form.bg_worker.IsBusy OrElse Not form.lstPrograms.Visible OrElse form.Timer1.Enabled Then idle_since = Date.Now
+        Loop Until Date.Now - idle_since > TimeSpan.FromMilliseconds(500) OrElse Date.Now > until
     End Sub
 
     Private Shared Function NewForm() As form1
@@ -115,6 +117,7 @@ Public Class ProgramUninstallerTests
             Assert.NotNull(Row(form, "H5 Test Microsoft Tool"))
             Dim texts = Function() form.lstPrograms.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToList()
             Dim click As MethodInfo = GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Assert.Contains("H5 Test Editor", texts())
             click.Invoke(form.lstPrograms, {New ColumnClickEventArgs(0)})
             Assert.Equal(texts().OrderByDescending(Function(t) t, StringComparer.CurrentCulture), texts())
             click.Invoke(form.lstPrograms, {New ColumnClickEventArgs(0)})
