@@ -39,7 +39,7 @@ Public Class ApplicationLockerTests
             Using d As New Dialogs(DialogResult.No)
                 form.But_start.PerformClick()
             End Using
-            form.Hide()
+            form.Dispose()
             Assert.Equal(1, Value(Registry.CurrentUser, policies, "DisAllowRun"))
             Assert.Equal("gone.exe", Value(Registry.CurrentUser, policies & "\DisallowRun", gone))
 
@@ -53,8 +53,8 @@ Public Class ApplicationLockerTests
                 reopened.lst_programs.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(1).Text = program).Selected = True
                 reopened.but_remove_app.PerformClick()
             Next
-            reopened.Hide()
             Assert.DoesNotContain(reopened.lst_programs.Items.Cast(Of ListViewItem)(), Function(i) i.SubItems(1).Text = gone OrElse i.SubItems(1).Text = present)
+            reopened.Dispose()
             Assert.Null(Value(Registry.CurrentUser, policies & "\DisallowRun", gone))
             Assert.Null(Value(Registry.CurrentUser, policies & "\DisallowRun", present))
         Finally
@@ -75,7 +75,7 @@ Public Class ApplicationLockerTests
             form.But_start.PerformClick()
             Assert.Equal("t", d.Texts(0))
         End Using
-        form.Hide()
+        form.Dispose()
         Assert.Null(Value(Registry.CurrentUser, policies, "DisAllowRun"))
     End Sub
 

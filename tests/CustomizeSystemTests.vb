@@ -77,7 +77,7 @@ Public Class CustomizeSystemTests
         form.link_taskbar.GetType().GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.link_taskbar, {New LinkLabelLinkClickedEventArgs(form.link_taskbar.Links(0))})
         Assert.IsType(Of customize_taskbar)(form.Panel1.Controls(0))
         Assert.Equal(1, form.Panel1.Controls.Count)
-        form.Hide()
+        form.Dispose()
     End Sub
 
     <Fact>
