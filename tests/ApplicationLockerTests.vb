@@ -173,4 +173,33 @@ Public Class ApplicationLockerTests
         Assert.Null(Value(Registry.LocalMachine, "SYSTEM\Setup\Sys_Status\Config", "Islocked"))
     End Sub
 
+    <Fact>
+    Public Sub Gate_opens_without_Islocked_and_after_the_right_password()
+        Const config As String = "HKEY_LOCAL_MACHINE\SYSTEM\Setup\Sys_Status\Config"
+        Dim app As Object = Application_Locker.My.MyProject.Application
+        app.GetType().GetMethod("OnCreateMainForm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(app, Nothing)
+        Dim main As frm_app_lock = Application_Locker.My.MyProject.Forms.frm_app_lock
+        Dim gate As frm_pw = Application_Locker.My.MyProject.Forms.frm_pw
+        Dim activated As Reflection.MethodInfo = GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        main.Show()
+        activated.Invoke(main, {EventArgs.Empty})
+        Assert.True(main.Visible)
+        Assert.False(gate.Visible)
+        Try
+            Registry.SetValue(config, "Islocked", frm_pw.SimpleEncrypt("h4secret10"))
+            activated.Invoke(main, {EventArgs.Empty})
+            Application.DoEvents()
+            Assert.True(gate.Visible)
+            Assert.False(main.Visible)
+            gate.txt_pw.Text = "h4secret10"
+            Assert.True(main.Visible)
+            Assert.Equal("ok", gate.txt_validate.Text)
+        Finally
+            Using key As RegistryKey = Registry.LocalMachine.OpenSubKey("SYSTEM\Setup\Sys_Status\Config", True)
+                key.DeleteValue("Islocked", False)
+            End Using
+            main.Dispose()
+        End Try
+    End Sub
+
 End Class

@@ -77,6 +77,7 @@ Public Class CustomizeSystemTests
         form.link_taskbar.GetType().GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.link_taskbar, {New LinkLabelLinkClickedEventArgs(form.link_taskbar.Links(0))})
         Assert.IsType(Of customize_taskbar)(form.Panel1.Controls(0))
         Assert.Equal(1, form.Panel1.Controls.Count)
+        form.Panel1.Controls.Clear()   ' the pages are shared instances: they outlive this form
         form.Dispose()
     End Sub
 
@@ -337,6 +338,36 @@ Public Class CustomizeSystemTests
             For Each name As String In {".h4test", "h4test_file", ".h4none", ".h4abc"}
                 classes.DeleteSubKeyTree(name, False)
             Next
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Gate_opens_without_Islocked_and_after_the_right_password()
+        Const config As String = "HKEY_LOCAL_MACHINE\SYSTEM\Setup\Sys_Status\Config"
+        Dim app As Object = Customize_System.My.MyProject.Application
+        app.GetType().GetMethod("OnCreateMainForm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(app, Nothing)
+        Dim main As frmmain = Customize_System.My.MyProject.Forms.frmmain
+        Dim gate As frm_pw = Customize_System.My.MyProject.Forms.frm_pw
+        Dim activated As Reflection.MethodInfo = GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        main.Show()
+        activated.Invoke(main, {EventArgs.Empty})
+        Assert.True(main.Visible)
+        Assert.False(gate.Visible)
+        Try
+            Registry.SetValue(config, "Islocked", frm_pw.SimpleEncrypt("h4secret10"))
+            activated.Invoke(main, {EventArgs.Empty})
+            Application.DoEvents()
+            Assert.True(gate.Visible)
+            Assert.False(main.Visible)
+            gate.txt_pw.Text = "h4secret10"
+            Assert.True(main.Visible)
+            Assert.Equal("ok", gate.txt_validate.Text)
+        Finally
+            Using key As RegistryKey = Registry.LocalMachine.OpenSubKey("SYSTEM\Setup\Sys_Status\Config", True)
+                key.DeleteValue("Islocked", False)
+            End Using
+            main.Panel1.Controls.Clear()
+            main.Dispose()
         End Try
     End Sub
 
