@@ -39,7 +39,7 @@ Public Class ApplicationLockerTests
             Using d As New Dialogs(DialogResult.No)
                 form.But_start.PerformClick()
             End Using
-            form.Hide()
+            form.Dispose()
             Assert.Equal(1, Value(Registry.CurrentUser, policies, "DisAllowRun"))
             Assert.Equal("gone.exe", Value(Registry.CurrentUser, policies & "\DisallowRun", gone))
 
@@ -53,8 +53,8 @@ Public Class ApplicationLockerTests
                 reopened.lst_programs.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(1).Text = program).Selected = True
                 reopened.but_remove_app.PerformClick()
             Next
-            reopened.Hide()
             Assert.DoesNotContain(reopened.lst_programs.Items.Cast(Of ListViewItem)(), Function(i) i.SubItems(1).Text = gone OrElse i.SubItems(1).Text = present)
+            reopened.Dispose()
             Assert.Null(Value(Registry.CurrentUser, policies & "\DisallowRun", gone))
             Assert.Null(Value(Registry.CurrentUser, policies & "\DisallowRun", present))
         Finally
@@ -75,7 +75,7 @@ Public Class ApplicationLockerTests
             form.But_start.PerformClick()
             Assert.Equal("t", d.Texts(0))
         End Using
-        form.Hide()
+        form.Dispose()
         Assert.Null(Value(Registry.CurrentUser, policies, "DisAllowRun"))
     End Sub
 
@@ -171,6 +171,35 @@ Public Class ApplicationLockerTests
         End Using
         form.Close()
         Assert.Null(Value(Registry.LocalMachine, "SYSTEM\Setup\Sys_Status\Config", "Islocked"))
+    End Sub
+
+    <Fact>
+    Public Sub Gate_opens_without_Islocked_and_after_the_right_password()
+        Const config As String = "HKEY_LOCAL_MACHINE\SYSTEM\Setup\Sys_Status\Config"
+        Dim app As Object = Application_Locker.My.MyProject.Application
+        app.GetType().GetMethod("OnCreateMainForm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(app, Nothing)
+        Dim main As frm_app_lock = Application_Locker.My.MyProject.Forms.frm_app_lock
+        Dim gate As frm_pw = Application_Locker.My.MyProject.Forms.frm_pw
+        Dim activated As Reflection.MethodInfo = GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        main.Show()
+        activated.Invoke(main, {EventArgs.Empty})
+        Assert.True(main.Visible)
+        Assert.False(gate.Visible)
+        Try
+            Registry.SetValue(config, "Islocked", frm_pw.SimpleEncrypt("h4secret10"))
+            activated.Invoke(main, {EventArgs.Empty})
+            Application.DoEvents()
+            Assert.True(gate.Visible)
+            Assert.False(main.Visible)
+            gate.txt_pw.Text = "h4secret10"
+            Assert.True(main.Visible)
+            Assert.Equal("ok", gate.txt_validate.Text)
+        Finally
+            Using key As RegistryKey = Registry.LocalMachine.OpenSubKey("SYSTEM\Setup\Sys_Status\Config", True)
+                key.DeleteValue("Islocked", False)
+            End Using
+            main.Dispose()
+        End Try
     End Sub
 
 End Class
