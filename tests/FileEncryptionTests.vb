@@ -17,7 +17,9 @@ Friend Class FileDialogAnswer
     Public Sub New(ByVal dialog As FileDialog, ByVal answer As String)
         Me.dialog = dialog
         Me.answer = answer
-        timer.Interval = 50
+        ' Opens in the answer's folder, not in the last folder any dialog on this machine used.
+        dialog.InitialDirectory = Path.GetDirectoryName(answer)
+        timer.Interval = 200
         timer.Start()
     End Sub
 
@@ -27,8 +29,8 @@ Friend Class FileDialogAnswer
 
     Private Sub timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles timer.Tick
         Dim form As Form = CType(Field("form"), Form)
+        ' Answered on every tick while the dialog stays up (a click while it still loads is lost).
         If form IsNot Nothing AndAlso form.Visible Then
-            timer.Stop()
             CType(Field("fileNameComboBox"), ComboBox).Text = answer
             CType(Field("openSaveButton"), Button).PerformClick()
         End If
