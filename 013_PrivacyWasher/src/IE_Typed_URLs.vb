@@ -111,7 +111,8 @@ Public Class IE_Typed_URLs
     End Sub
 
     Private Sub clean_urls()
-        For Each lx As ListViewItem In lst_typed_urls.CheckedItems
+        ' Over a copy of the rows: Mono's own collection skips the next row after each removal.
+        For Each lx As ListViewItem In lst_typed_urls.CheckedItems.Cast(Of ListViewItem).ToList()
             lst_typed_urls.Items.Remove(lx)
             Dim rgRegistry As RegistryKey = Nothing
             Try

@@ -200,7 +200,8 @@ Public Class Recent_Files
     End Sub
 
     Sub Clean_recent()
-        For Each item As ListViewItem In listViewrecentfiles.CheckedItems
+        ' Over a copy of the rows: Mono's own collection skips the next row after each removal.
+        For Each item As ListViewItem In listViewrecentfiles.CheckedItems.Cast(Of ListViewItem).ToList()
             Try
                 ' The shortcut path is rebuilt from the row text plus ".lnk", so a row listed from
                 ' a file with another extension fails here, the error is ignored and the row
