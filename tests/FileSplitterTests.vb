@@ -177,6 +177,14 @@ Public Class FileSplitterTests
             Assert.True(main.Visible)
             Assert.False(gate.Visible)
             Assert.Equal("ok", gate.txt_validate.Text)
+            ' A ten-character password is checked as its tenth character is typed.
+            Microsoft.Win32.Registry.SetValue(config, "Islocked", frm_pw.SimpleEncrypt("h1secret10"))
+            gate.txt_validate.Text = ""
+            Raise(main, "OnActivated", EventArgs.Empty)
+            Assert.True(gate.Visible)
+            gate.txt_pw.Text = "h1secret10"
+            Assert.True(main.Visible)
+            Assert.False(gate.Visible)
         Finally
             Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\Setup\Sys_Status\Config", True)
                 key.DeleteValue("Islocked", False)
