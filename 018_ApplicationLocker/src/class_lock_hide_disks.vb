@@ -6,9 +6,14 @@ Public Class class_lock_hide_disks
         Dim restart_explorer As String = MsgBox("The Settings have been saved! Do you want to settings to taken effect without restarting windows? " & vbNewLine & "Explorer will closed only", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Confirm")
 
         If restart_explorer = vbNo Then Exit Sub
-        ' The old Explorer is ended before the new one starts.
-        Shell("tskill explorer", AppWinStyle.MinimizedFocus, False)
-        Shell("explorer", AppWinStyle.MinimizedFocus, False)
+        ' The old Explorer is ended before the new one starts. Where tskill or explorer is missing
+        ' (a Windows edition without tskill, or no Windows), Shell throws and the user is told.
+        Try
+            Shell("tskill explorer", AppWinStyle.MinimizedFocus, False)
+            Shell("explorer", AppWinStyle.MinimizedFocus, False)
+        Catch ex As Exception
+            MsgBox("Failed to restart the explorer! " & ex.Message)
+        End Try
 
 
     End Sub
@@ -88,9 +93,9 @@ Public Class class_lock_hide_disks
         Dim subKey As Microsoft.Win32.RegistryKey
         Dim result As String
         subKey = reg_source.OpenSubKey(Regkey)
-        ' Registry value names ignore case, so lowercasing still matches; a missing value returns
-        ' Nothing.
-        result = subKey.GetValue(Trim(LCase(return_value)))
+        ' Registry value names ignore case (callers pass them lowercased); Mono's registry does not,
+        ' so the stored name is matched without case. A missing value returns Nothing.
+        result = subKey.GetValue(If(Array.Find(subKey.GetValueNames(), Function(n) String.Compare(n, Trim(return_value), True) = 0), Trim(return_value)))
         Return result
 
     End Function
@@ -110,7 +115,7 @@ Public Class class_lock_hide_disks
         End Try
 
     End Sub
-    Public Sub delete_values_local_machine(ByVal reg_source As String, ByVal data_name As String)
+    Public Sub delete_reg_values_local_machine(ByVal reg_source As String, ByVal data_name As String)
         Try
             Dim localMachine = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(reg_source, True)
             ' False makes a missing value no error.
@@ -118,6 +123,9 @@ Public Class class_lock_hide_disks
         Catch ex As Exception
             Dim str = "af"
         End Try
+    End Sub
+    Public Sub delete_reg_values(ByVal reg_source As String, ByVal data_name As String)
+        delete_values_current_user(reg_source, data_name)
     End Sub
     Public Sub delete_values_current_user(ByVal reg_source As String, ByVal data_name As String)
         Try
