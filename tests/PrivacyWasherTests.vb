@@ -112,9 +112,9 @@ Public Class PrivacyWasherTests
         panel.lst_typed_urls.Items(1).Checked = False
         Dim kept As String = panel.lst_typed_urls.Items(1).Text
         Using d As New Dialogs(DialogResult.Yes)
-            ' After cleaning, the code restarts Explorer with Shell("tskill explorer"): no such
-            ' tool here, so that last step fails, after the values are gone.
-            Assert.ThrowsAny(Of Exception)(Sub() panel.Button_clean.PerformClick())
+            panel.Button_clean.PerformClick()
+            ' No tskill here: restarting Explorer fails and the user is told.
+            Assert.StartsWith("Failed to restart the explorer! ", d.Texts.Last())
         End Using
         Assert.Equal(New String() {kept}, Values(typed))
         Assert.Equal(New String() {kept}, panel.lst_typed_urls.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
@@ -177,9 +177,9 @@ Public Class PrivacyWasherTests
         Assert.Equal("No", rows(0).SubItems(2).Text)
         rows(1).Checked = True
         Using d As New Dialogs(DialogResult.Yes)
-            ' After cleaning, the code restarts Explorer with Shell("tskill explorer"): no such
-            ' tool here, so that last step fails, after the shortcut is gone.
-            Assert.ThrowsAny(Of Exception)(Sub() panel.Button_clean.PerformClick())
+            panel.Button_clean.PerformClick()
+            ' No tskill here: restarting Explorer fails and the user is told.
+            Assert.StartsWith("Failed to restart the explorer! ", d.Texts.Last())
         End Using
         WaitUntil(Function() Not panel.bg_get_files.IsBusy AndAlso panel.listViewrecentfiles.Visible)
         Assert.False(File.Exists(Path.Combine(recent, "notes.lnk")))

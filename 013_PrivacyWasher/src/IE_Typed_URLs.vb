@@ -136,8 +136,14 @@ Public Class IE_Typed_URLs
         Else
             clean_urls()
             ' Explorer is ended and started again so the shell picks up the removed entries.
-            Shell("tskill explorer")
-            Shell("explorer")
+            ' Where tskill or explorer is missing, Shell throws and the user is told (as
+            ' class_lock_hide_disks.restart_the_explorer does).
+            Try
+                Shell("tskill explorer")
+                Shell("explorer")
+            Catch ex As Exception
+                MsgBox("Failed to restart the explorer! " & ex.Message)
+            End Try
         End If
     End Sub
 End Class

@@ -195,8 +195,14 @@ Public Class Recent_Files
         End If
         Clean_recent()
         ' Shell does not wait, so explorer may start before tskill has finished.
-        Call Shell("tskill explorer")
-        Call Shell("explorer")
+        ' Where tskill or explorer is missing, Shell throws and the user is told (as
+        ' class_lock_hide_disks.restart_the_explorer does).
+        Try
+            Call Shell("tskill explorer")
+            Call Shell("explorer")
+        Catch ex As Exception
+            MsgBox("Failed to restart the explorer! " & ex.Message)
+        End Try
     End Sub
 
     Sub Clean_recent()
