@@ -187,4 +187,28 @@ Public Class PrivacyWasherTests
         Directory.Delete(recent, True)
     End Sub
 
+    <Fact>
+    Public Sub Clean_recent_and_recycle_bin_run_and_give_the_panel_back_temp_answered_no_does_nothing()
+        Dim form As frmmain = MainForm()
+        Click(form.link_privacy)
+        Dim panel As Clean_privacy = Clean_privacy.CreateInstance()
+        For Each button As Button In New Button() {panel.Button_recent, panel.Button_recycle}
+            Using d As New Dialogs(DialogResult.Yes)
+                button.PerformClick()
+                Assert.True(panel.Panel_info.Visible)
+                WaitUntil(Function() panel.lst_privacy.Visible)
+                Assert.Single(d.Texts)
+            End Using
+            Assert.True(panel.Button_clean.Enabled)
+            Assert.False(panel.Panel_info.Visible)
+        Next
+        ' Answering No leaves this user's temporary folder alone.
+        Using d As New Dialogs(DialogResult.No)
+            panel.Button_temp.PerformClick()
+            Assert.Equal(New String() {"Are you sure, Do you want to clean the Temporary Files?"}, d.Texts.ToArray())
+        End Using
+        Assert.False(panel.bg_worker_temp.IsBusy)
+        Assert.True(panel.lst_privacy.Visible)
+    End Sub
+
 End Class
