@@ -195,12 +195,19 @@ Public Class Recent_Files
         End If
         Clean_recent()
         ' Shell does not wait, so explorer may start before tskill has finished.
-        Call Shell("tskill explorer")
-        Call Shell("explorer")
+        ' Where tskill or explorer is missing, Shell throws and the user is told (as
+        ' class_lock_hide_disks.restart_the_explorer does).
+        Try
+            Call Shell("tskill explorer")
+            Call Shell("explorer")
+        Catch ex As Exception
+            MsgBox("Failed to restart the explorer! " & ex.Message)
+        End Try
     End Sub
 
     Sub Clean_recent()
-        For Each item As ListViewItem In listViewrecentfiles.CheckedItems
+        ' Over a copy of the rows: Mono's own collection skips the next row after each removal.
+        For Each item As ListViewItem In listViewrecentfiles.CheckedItems.Cast(Of ListViewItem).ToList()
             Try
                 ' The shortcut path is rebuilt from the row text plus ".lnk", so a row listed from
                 ' a file with another extension fails here, the error is ignored and the row
