@@ -175,12 +175,12 @@ Public Class DustFileCleanerTests
     End Sub
 
     ' Many junk files, so the scan is still running when the timer answers on frm_progress.
-    Private Shared Function big_drive() As String
+    Private Shared Function big_drive(Optional ByVal per_folder As Integer = 60) As String
         Dim root As String = Path.Combine(Path.GetTempPath(), "h6-dust-" & Guid.NewGuid().ToString("N"))
         For f As Integer = 1 To 10
             Dim folder As String = Path.Combine(root, "top", "f" & f)
             Directory.CreateDirectory(folder)
-            For n As Integer = 1 To 60
+            For n As Integer = 1 To per_folder
                 File.WriteAllText(Path.Combine(folder, n & ".tmp"), "t")
             Next
         Next
@@ -205,7 +205,7 @@ Public Class DustFileCleanerTests
     Public Sub Cancel_on_the_progress_window_stops_the_scan_and_brings_MainForm_back()
         Dim main As MainForm = main_form()
         Dim progress As frm_progress = Rough_Work2.My.MyProject.Forms.frm_progress
-        Dim root As String = big_drive()
+        Dim root As String = big_drive(1000)
         Dim main_hidden As Boolean
         scan_and_meanwhile(main, root, Sub()
                                            main_hidden = Not main.Visible
@@ -214,7 +214,7 @@ Public Class DustFileCleanerTests
         Assert.True(main_hidden)
         Assert.True(main.Visible And main.Enabled)
         Assert.False(progress.Visible)
-        Assert.InRange(main.lst_dust_files.Items.Count, 0, 599)
+        Assert.InRange(main.lst_dust_files.Items.Count, 0, 9999)
         Assert.Equal("", main.TextBoxPath.Text)
         Directory.Delete(root, True)
     End Sub
