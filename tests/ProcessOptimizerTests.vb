@@ -10,6 +10,12 @@ Imports Windows_7_Expert
 ''' it stays open between tests).
 ''' </summary>
 Public Class ProcessOptimizerTests
+    Implements IDisposable
+
+    ' Hidden after each test, so that it takes no focus from the forms of the tests after it.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Windows_7_Expert.My.MyProject.Forms.MainForm.Hide()
+    End Sub
 
     Private Shared Function Loaded() As MainForm
         ' As in the program, the worker reports back on the form's thread.

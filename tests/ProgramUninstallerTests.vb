@@ -64,9 +64,11 @@ Public Class ProgramUninstallerTests
         Dim form As New form1()
         form.Show()
         ' Under Mono the first activation (ShowInTaskbar set) raises Load again, which may list once more.
-        Dim until As Date = Date.Now.AddSeconds(5)
+        Dim until As Date = Date.Now.AddSeconds(20)
         Do Until form.ShowInTaskbar OrElse Date.Now > until
+            form.Activate()
             Application.DoEvents()
+            Threading.Thread.Sleep(20)
         Loop
         WaitForList(form)
         Return form

@@ -17,12 +17,12 @@
  */
 #define _GNU_SOURCE
 #include <dirent.h>
+#include <spawn.h>
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
 #include <strings.h>
 #include <sys/stat.h>
-#include <sys/wait.h>
 #include <unistd.h>
 
 #define SE_SUCCESS 42
@@ -98,23 +98,22 @@ static char *on_path(const char *name)
     return NULL;
 }
 
-/* Starts argv detached (the child is not left for the caller to reap). */
+/* Starts argv in a session of its own. posix_spawn, not fork: a fork of the multithreaded Mono
+ * process can hang in the runtime's fork handlers. */
 static void start(char **argv, const char *dir)
 {
-    pid_t pid = fork();
-    if (pid == 0) {
-        if (fork() == 0) {
-            setsid();
-            if (dir && *dir && chdir(dir) != 0)
-                fprintf(stderr, "shell32 stand-in: cannot enter %s\n", dir);
-            execvp(argv[0], argv);
-            fprintf(stderr, "shell32 stand-in: cannot start %s\n", argv[0]);
-            _exit(127);
-        }
-        _exit(0);
-    }
-    if (pid > 0)
-        waitpid(pid, NULL, 0);
+    posix_spawnattr_t attr;
+    posix_spawn_file_actions_t actions;
+    pid_t pid;
+    posix_spawnattr_init(&attr);
+    posix_spawnattr_setflags(&attr, POSIX_SPAWN_SETSID);
+    posix_spawn_file_actions_init(&actions);
+    if (dir && *dir)
+        posix_spawn_file_actions_addchdir_np(&actions, dir);
+    if (posix_spawnp(&pid, argv[0], &actions, &attr, argv, environ) != 0)
+        fprintf(stderr, "shell32 stand-in: cannot start %s\n", argv[0]);
+    posix_spawn_file_actions_destroy(&actions);
+    posix_spawnattr_destroy(&attr);
     for (char **a = argv; *a; a++)
         free(*a);
     free(argv);
