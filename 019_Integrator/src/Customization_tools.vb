@@ -154,7 +154,7 @@ Public Class Customization_tools
         ' The program is looked up next to this application's executable; any failure to start it
         ' is reported as a missing file.
         Try
-            Shell(My.Application.Info.DirectoryPath.ToString & "\CustomizeSystem.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath.ToString, "CustomizeSystem.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -164,7 +164,7 @@ Public Class Customization_tools
 
     Private Sub ot2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ot2.Click
         Try
-            Shell(My.Application.Info.DirectoryPath.ToString & "\ContextMenuProducer.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath.ToString, "ContextMenuProducer.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -174,7 +174,7 @@ Public Class Customization_tools
 
     Private Sub ot3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ot3.Click
         Try
-            Shell(My.Application.Info.DirectoryPath.ToString & "\RunShortcutCreator.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath.ToString, "RunShortcutCreator.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -184,7 +184,7 @@ Public Class Customization_tools
 
     Private Sub ot4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ot4.Click
         Try
-            Shell(My.Application.Info.DirectoryPath.ToString & "\OneClickExplorer.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath.ToString, "OneClickExplorer.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try

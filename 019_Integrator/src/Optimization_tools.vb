@@ -172,7 +172,7 @@ Public Class Optimization_tools
         Try
             ' Shell throws when the program is missing. Every exception is reported as "File not
             ' found!".
-            Shell(My.Application.Info.DirectoryPath & "\FreeRamMemory.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "FreeRamMemory.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -182,7 +182,7 @@ Public Class Optimization_tools
     Private Sub ot2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ot2.Click
 
         Try
-            Shell(My.Application.Info.DirectoryPath & "\CompatibilityModeCleaner.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "CompatibilityModeCleaner.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -192,7 +192,7 @@ Public Class Optimization_tools
     Private Sub ot3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ot3.Click
 
         Try
-            Shell(My.Application.Info.DirectoryPath & "\StartupPlanner.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "StartupPlanner.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -202,7 +202,7 @@ Public Class Optimization_tools
     Private Sub ot4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ot4.Click
 
         Try
-            Shell(My.Application.Info.DirectoryPath & "\ProcessOptimizer.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "ProcessOptimizer.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -212,7 +212,7 @@ Public Class Optimization_tools
     Private Sub ot5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ot5.Click
 
         Try
-            Shell(My.Application.Info.DirectoryPath & "\ServiceOptimizer.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "ServiceOptimizer.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try

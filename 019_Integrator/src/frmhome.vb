@@ -358,7 +358,7 @@ Public Class frmhome
         Try
             ' Shell throws when the executable is missing from the application folder. That case
             ' is reported to the user instead of propagating.
-            Shell(My.Application.Info.DirectoryPath & "\ProcessOptimizer.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "ProcessOptimizer.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -367,7 +367,7 @@ Public Class frmhome
     Private Sub lbl_services_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lbl_services.LinkClicked
         Try
 
-            Shell(My.Application.Info.DirectoryPath & "\ServiceOptimizer.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "ServiceOptimizer.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -376,7 +376,7 @@ Public Class frmhome
     Private Sub lbl_compatibility_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lbl_compatibility.LinkClicked
         Try
 
-            Shell(My.Application.Info.DirectoryPath & "\CompatibilityModeCleaner.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "CompatibilityModeCleaner.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -385,7 +385,7 @@ Public Class frmhome
     Private Sub lbl_installed_programs_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lbl_installed_programs.LinkClicked
         Try
 
-            Shell(My.Application.Info.DirectoryPath & "\ProgramUninstaller.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "ProgramUninstaller.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -394,7 +394,7 @@ Public Class frmhome
     Private Sub lbl_startup_list_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lbl_startup_list.LinkClicked
         Try
 
-            Shell(My.Application.Info.DirectoryPath & "\StartupPlanner.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "StartupPlanner.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -403,7 +403,7 @@ Public Class frmhome
     Private Sub lbl_memory_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lbl_memory.LinkClicked
         Try
 
-            Shell(My.Application.Info.DirectoryPath & "\FreeRAMMemory.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "FreeRAMMemory.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -435,7 +435,7 @@ Public Class frmhome
 
         Try
 
-            Shell(My.Application.Info.DirectoryPath & "\Help.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "Help.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("Could not find the help!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -445,7 +445,7 @@ Public Class frmhome
     Private Sub PictureBox1_Click(sender As System.Object, e As System.EventArgs)
         Try
 
-            Shell(My.Application.Info.DirectoryPath & "\SystemInformation.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "SystemInformation.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -455,7 +455,7 @@ Public Class frmhome
     Private Sub PictureBox8_Click(sender As System.Object, e As System.EventArgs)
         Try
 
-            Shell(My.Application.Info.DirectoryPath & "\WindowsUtilities.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "WindowsUtilities.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -464,7 +464,7 @@ Public Class frmhome
     Private Sub LinkLabel2_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         Try
 
-            Shell(My.Application.Info.DirectoryPath & "\SystemInformation.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "SystemInformation.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try

@@ -44,7 +44,7 @@ Public Class main_page_classic
             ' DirectoryPath is the folder of the running assembly, not the working directory, so
             ' each tool must be installed beside the application. Shell returns without waiting
             ' for the tool to exit, so the panel stays usable.
-            Shell(My.Application.Info.DirectoryPath & "\FreeRAMMemory.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "FreeRAMMemory.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             ' Any exception from Shell ends up here, not only a missing file, but the message
             ' always says "File not found!".
@@ -54,7 +54,7 @@ Public Class main_page_classic
 
     Private Sub process_Click(sender As Object, e As EventArgs) Handles process.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\ProcessOptimizer.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "ProcessOptimizer.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -62,7 +62,7 @@ Public Class main_page_classic
 
     Private Sub services_Click(sender As Object, e As EventArgs) Handles services.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\ServiceOptimizer.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "ServiceOptimizer.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -70,7 +70,7 @@ Public Class main_page_classic
 
     Private Sub cmode_Click(sender As Object, e As EventArgs) Handles cmode.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\CompatibilityModeCleaner.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "CompatibilityModeCleaner.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -78,7 +78,7 @@ Public Class main_page_classic
 
     Private Sub uninstaller_Click(sender As Object, e As EventArgs) Handles uninstaller.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\ProgramUninstaller.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "ProgramUninstaller.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -86,7 +86,7 @@ Public Class main_page_classic
 
     Private Sub startup_Click(sender As Object, e As EventArgs) Handles startup.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\StartupPlanner.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "StartupPlanner.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -94,7 +94,7 @@ Public Class main_page_classic
 
     Private Sub dust_files_Click(sender As Object, e As EventArgs) Handles dust_files.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\DustFileCleaner.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "DustFileCleaner.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -102,7 +102,7 @@ Public Class main_page_classic
 
     Private Sub shredder_Click(sender As Object, e As EventArgs) Handles shredder.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\FileShredder.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "FileShredder.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -110,7 +110,7 @@ Public Class main_page_classic
 
     Private Sub file_splitter_Click(sender As Object, e As EventArgs) Handles file_splitter.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\FileSplitterandJoiner.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "FileSplitterandJoiner.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -118,7 +118,7 @@ Public Class main_page_classic
 
     Private Sub file_renamer_Click(sender As Object, e As EventArgs) Handles file_renamer.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\BatchFileRenamer.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "BatchFileRenamer.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -126,7 +126,7 @@ Public Class main_page_classic
 
     Private Sub system_security_Click(sender As Object, e As EventArgs) Handles system_security.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\SystemSecurity.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "SystemSecurity.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -134,7 +134,7 @@ Public Class main_page_classic
 
     Private Sub file_encryption_Click(sender As Object, e As EventArgs) Handles file_encryption.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\FileEncryption.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "FileEncryption.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -142,7 +142,7 @@ Public Class main_page_classic
 
     Private Sub one_click_explorer_Click(sender As Object, e As EventArgs) Handles one_click_explorer.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\OneClickExplorer.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "OneClickExplorer.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -150,7 +150,7 @@ Public Class main_page_classic
 
     Private Sub context_menu_Click(sender As Object, e As EventArgs) Handles context_menu.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\ContextMenuProducer.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "ContextMenuProducer.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -158,7 +158,7 @@ Public Class main_page_classic
 
     Private Sub run_shortcut_Click(sender As Object, e As EventArgs) Handles run_shortcut.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\RunShortcutCreator.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "RunShortcutCreator.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -166,7 +166,7 @@ Public Class main_page_classic
 
     Private Sub system_customize_Click(sender As Object, e As EventArgs) Handles system_customize.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\CustomizeSystem.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "CustomizeSystem.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -174,7 +174,7 @@ Public Class main_page_classic
 
     Private Sub system_info_Click(sender As Object, e As EventArgs) Handles system_info.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\SystemInformation.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "SystemInformation.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -182,7 +182,7 @@ Public Class main_page_classic
 
     Private Sub win_utilities_Click(sender As Object, e As EventArgs) Handles win_utilities.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\WindowsUtilities.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "WindowsUtilities.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -194,7 +194,7 @@ Public Class main_page_classic
     ''' </summary>
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\ShortcutsFixer.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "ShortcutsFixer.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -202,7 +202,7 @@ Public Class main_page_classic
 
     Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\PrivacyWasher.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "PrivacyWasher.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -214,7 +214,7 @@ Public Class main_page_classic
     ''' </summary>
     Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
         Try
-            Shell(My.Application.Info.DirectoryPath & "\TamilDictionary.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "TamilDictionary.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try

@@ -168,7 +168,7 @@ Public Class panel_clean
 
         ' Any failure from Shell, not only a missing file, shows the same message.
         Try
-            Shell(My.Application.Info.DirectoryPath & "\ProgramUninstaller.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "ProgramUninstaller.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", vbCritical, "Error")
         End Try
@@ -178,7 +178,7 @@ Public Class panel_clean
     Private Sub ot2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ot2.Click
 
         Try
-            Shell(My.Application.Info.DirectoryPath & "\PrivacyWasher.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "PrivacyWasher.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", vbCritical, "Error")
         End Try
@@ -188,7 +188,7 @@ Public Class panel_clean
     Private Sub ot3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ot3.Click
 
         Try
-            Shell(My.Application.Info.DirectoryPath & "\ShortcutsFixer.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "ShortcutsFixer.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", vbCritical, "Error")
         End Try
@@ -198,7 +198,7 @@ Public Class panel_clean
     Private Sub ot4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ot4.Click
 
         Try
-            Shell(My.Application.Info.DirectoryPath & "\DustFileCleaner.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "DustFileCleaner.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", vbCritical, "Error")
         End Try
@@ -208,7 +208,7 @@ Public Class panel_clean
     Private Sub ot5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ot5.Click
 
         Try
-            Shell(My.Application.Info.DirectoryPath & "\FileShredder.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "FileShredder.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", vbCritical, "Error")
         End Try

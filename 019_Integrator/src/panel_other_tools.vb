@@ -103,7 +103,7 @@ Partial Public Class panel_other_tools
     Private Sub OT1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OT1.Click
         Try
             ' Wait is False, so the call returns once the tool starts.
-            Shell(My.Application.Info.DirectoryPath + "\SystemInformation.exe", AppWinStyle.NormalFocus, False, -1)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "SystemInformation.exe"), AppWinStyle.NormalFocus, False, -1)
         Catch ex As Exception
             ' Any failure to start is reported as a missing file.
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
@@ -112,7 +112,7 @@ Partial Public Class panel_other_tools
 
     Private Sub ot2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ot2.Click
         Try
-            Shell(My.Application.Info.DirectoryPath + "\WindowsUtilities.exe", AppWinStyle.NormalFocus, False, -1)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "WindowsUtilities.exe"), AppWinStyle.NormalFocus, False, -1)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try
@@ -132,7 +132,7 @@ Partial Public Class panel_other_tools
 
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         Try
-            Shell(My.Application.Info.DirectoryPath + "\TamilDictionary.exe", AppWinStyle.NormalFocus, False, -1)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "TamilDictionary.exe"), AppWinStyle.NormalFocus, False, -1)
         Catch ex As Exception
             MsgBox("File not found!", MsgBoxStyle.Critical, "Error")
         End Try

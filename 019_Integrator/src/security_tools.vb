@@ -158,7 +158,7 @@ Public Class security_tools
     Private Sub OT1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OT1.Click
 
         Try
-            Shell(My.Application.Info.DirectoryPath & "\SystemSecurity.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "SystemSecurity.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             ' Any exception from Shell shows this same message, not only a missing executable.
             MsgBox("File not found!", vbCritical + vbOKOnly, "Error")
@@ -170,7 +170,7 @@ Public Class security_tools
     Private Sub ot4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ot4.Click
 
         Try
-            Shell(My.Application.Info.DirectoryPath & "\BatchFileRenamer.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "BatchFileRenamer.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", vbCritical + vbOKOnly, "Error")
         End Try
@@ -180,7 +180,7 @@ Public Class security_tools
     Private Sub ot2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ot2.Click
 
         Try
-            Shell(My.Application.Info.DirectoryPath & "\FileEncryption.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "FileEncryption.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", vbCritical + vbOKOnly, "Error")
         End Try
@@ -190,7 +190,7 @@ Public Class security_tools
     Private Sub ot3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ot3.Click
 
         Try
-            Shell(My.Application.Info.DirectoryPath & "\FileSplitterandJoiner.exe", AppWinStyle.NormalFocus)
+            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "FileSplitterandJoiner.exe"), AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox("File not found!", vbCritical + vbOKOnly, "Error")
         End Try
