@@ -106,7 +106,7 @@ Public Class IntegratorTests
             Wait(0.5)
             Assert.Empty(d.Texts)
         End Using
-        Dim started As String() = Commands().Except(before).Where(Function(c) c.Contains("Help.exe")).ToArray()
+        Dim started As String() = Commands().Except(before).Where(Function(c) c.Contains(HubFolder) AndAlso c.Contains("Help.exe")).ToArray()
         Assert.NotEmpty(started)
         For Each line As String In started
             Process.GetProcessById(CInt(line.Split(" "c)(0))).Kill()
@@ -252,6 +252,78 @@ Public Class IntegratorTests
         Assert.Matches("^[0-9]+ Programs installed$", hub.lbl_installed_programs.Text)
         Assert.Matches("Program\(s\)|No Startup Items found!", hub.lbl_startup_list.Text)
         Assert.Matches("^[0-9.,]+ [KMG]?B(ytes)? used in [0-9.,]+ GB$", hub.lbl_memory.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Lock_panel_refuses_a_blank_or_unmatched_new_password_and_goes_back()
+        Dim hub As frmhome = ShowHub()
+        Assert.Null(Registry.LocalMachine.OpenSubKey(LockKey)?.GetValue("Islocked"))
+        hub.ts_link_settings.PerformClick()
+        Dim pw As Password_tools = Password_tools.CreateInstance()
+        Assert.Same(pw, hub.Panel_pw.Controls(0))
+        Assert.True(pw.lbl_link_page1.Enabled)
+        Assert.False(pw.lbl_link_page2.Enabled)
+        Using d As New Dialogs(DialogResult.OK)
+            pw.ts_apply.PerformClick()
+            pw.txt_create_new_pw.Text = "h8secret12"
+            pw.txt_create_new_confirm_pw.Text = "h8secret13"
+            pw.ts_apply.PerformClick()
+            Assert.Equal({"Please Enter the Valid Password!", "Password does not match!"}, d.Texts.ToArray())
+        End Using
+        Assert.Null(Registry.LocalMachine.OpenSubKey(LockKey)?.GetValue("Islocked"))
+        ClickOn(pw.lbl_go_back)
+        Assert.False(hub.Panel_pw.Visible)
+        Assert.True(hub.ts_link_settings.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub A_set_password_is_asked_for_at_the_next_start_and_checked_by_change_and_remove()
+        Dim hub As frmhome = ShowHub()
+        Dim had_key As Boolean = Registry.LocalMachine.OpenSubKey("SYSTEM\Setup\Sys_Status") IsNot Nothing
+        Registry.LocalMachine.CreateSubKey(LockKey).SetValue("Islocked", Password_tools.SimpleEncrypt("h8secret12"))
+        Try
+            ' The next start: the panel reads the lock afresh and offers Change and Remove.
+            Dim pw As New Password_tools()
+            hub.Panel_pw.Controls.Clear()
+            hub.Panel_pw.Controls.Add(pw)
+            Application.DoEvents()
+            Assert.False(pw.lbl_link_page1.Enabled)
+            Assert.True(pw.lbl_link_page2.Enabled)
+            Using d As New Dialogs(DialogResult.No)
+                pw.txt_old_pw.Text = "h8secret13"
+                pw.txt_new_pw.Text = "h8other123"
+                pw.txt_confirm_pw.Text = "h8other123"
+                pw.ts_change_pw.PerformClick()
+                ClickOn(pw.lbl_page3)
+                pw.txt_remove_pw.Text = "wrong"
+                pw.ts_remove.PerformClick()
+                pw.txt_remove_pw.Text = "h8secret12"
+                pw.ts_remove.PerformClick()
+                Assert.Equal({"Password does not match with old password!", "Password does not match with old password!",
+                              "Are you sure! Do you want to remove the password?"}, d.Texts.ToArray())
+            End Using
+            Assert.Equal(Password_tools.SimpleEncrypt("h8secret12"), Registry.LocalMachine.OpenSubKey(LockKey).GetValue("Islocked"))
+
+            ' The gate: the hub hides behind frm_pw until the right password is typed.
+            Dim gate As frm_pw = Integrator.My.MyProject.Forms.frm_pw
+            Integrator.My.MyProject.Application.ApplicationContext.MainForm = hub
+            gate.txt_validate.Text = ""
+            Raise(hub, "OnActivated", EventArgs.Empty)
+            Application.DoEvents()
+            Assert.True(gate.Visible)
+            Assert.False(hub.Visible)
+            gate.txt_pw.Text = "h8secret12"
+            Application.DoEvents()
+            Assert.True(hub.Visible)
+            Assert.False(gate.Visible)
+            Assert.Equal("ok", gate.txt_validate.Text)
+        Finally
+            If had_key Then
+                Registry.LocalMachine.OpenSubKey(LockKey, True).DeleteValue("Islocked", False)
+            Else
+                Registry.LocalMachine.DeleteSubKeyTree("SYSTEM\Setup\Sys_Status")
+            End If
+        End Try
     End Sub
 
 End Class

@@ -261,9 +261,10 @@ Public Class frmhome
     Private Sub BackgroundWorker1_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             ' The worker waits 1.5 seconds before loading, and Panel_load stays visible until
-            ' RunWorkerCompleted swaps in Panel_info.
+            ' RunWorkerCompleted swaps in Panel_info. The load touches this form's controls, so it
+            ' runs on the form's thread (Mono's Windows Forms hangs on controls used from a worker).
             Threading.Thread.Sleep(1500)
-            load_content()
+            Me.Invoke(New MethodInvoker(AddressOf load_content))
 
         Catch ex As Exception
 
