@@ -326,4 +326,32 @@ Public Class IntegratorTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Data_sources_count_an_empty_startup_list_and_clean_a_compatibility_entry_without_a_Layers_key()
+        Dim startup As New Startup_programs()
+        startup.lst_programs.Items.Clear()
+        startup.count_programs()
+        Assert.Equal("No Startup Items found!", startup.lbl_total_count.Text)
+
+        Dim persisted As String = "Software\Microsoft\Windows NT\CurrentVersion\AppCompatFlags\Compatibility Assistant\Persisted"
+        Dim had_key As Boolean = Registry.CurrentUser.OpenSubKey(persisted) IsNot Nothing
+        Dim missing As String = "/nonexistent/h8-test-program.exe"
+        Registry.CurrentUser.CreateSubKey(persisted).SetValue(missing, 1)
+        Try
+            Dim compat As New Compatibility_count()
+            compat.get_keys()
+            Dim row As ListViewItem = compat.List.Items.Cast(Of ListViewItem).Single(Function(r) r.Text = missing)
+            Assert.True(row.Checked)
+            Assert.Matches("^[1-9][0-9]* Problem\(s\) were found in Program Compatibility$", compat.lblErrors.Text)
+            Using d As New Dialogs(DialogResult.Yes)
+                compat.btnclean.PerformClick()
+                Assert.Equal({"Delete the checked items?"}, d.Texts.ToArray())
+            End Using
+            Assert.Null(Registry.CurrentUser.OpenSubKey(persisted).GetValue(missing))
+        Finally
+            Registry.CurrentUser.OpenSubKey(persisted, True).DeleteValue(missing, False)
+            If Not had_key Then Registry.CurrentUser.DeleteSubKey(persisted, False)
+        End Try
+    End Sub
+
 End Class
