@@ -5,6 +5,7 @@ Imports Xunit
 Imports Integrator
 
 Public Class IntegratorTests
+    Implements IDisposable
 
     Private Const LockKey As String = "SYSTEM\Setup\Sys_Status\Config"
     Private Shared ReadOnly HubFolder As String = Path.GetDirectoryName(GetType(frmhome).Assembly.Location)
@@ -14,6 +15,8 @@ Public Class IntegratorTests
     ' The hub as the program joins it: its default instance, shown, once its saved view is loaded.
     Private Shared Function ShowHub() As frmhome
         Dim hub As frmhome = Integrator.My.MyProject.Forms.frmhome
+        hub.Timer_memory.Enabled = True
+        hub.Timer_auto_refresh.Enabled = True
         hub.Show()
         Dim until As Date = Now.AddSeconds(10)
         Do
@@ -21,6 +24,16 @@ Public Class IntegratorTests
         Loop While hub.Timer_tools_view.Enabled AndAlso Now < until
         Return hub
     End Function
+
+    ' The hub stays loaded between tests but is hidden and idle after each, so that it takes no
+    ' focus and runs no refresh while the tests of other programs run.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dim hub As frmhome = Integrator.My.MyProject.Forms.frmhome
+        hub.Timer_auto_refresh.Enabled = False
+        hub.Timer_memory.Enabled = False
+        hub.Timer1.Enabled = False
+        hub.Hide()
+    End Sub
 
     Private Shared Sub Wait(ByVal seconds As Double)
         Dim until As Date = Now.AddSeconds(seconds)
