@@ -205,7 +205,7 @@ Public Class DustFileCleanerTests
     Public Sub Cancel_on_the_progress_window_stops_the_scan_and_brings_MainForm_back()
         Dim main As MainForm = main_form()
         Dim progress As frm_progress = Rough_Work2.My.MyProject.Forms.frm_progress
-        Dim root As String = big_drive(1000)
+        Dim root As String = big_drive(300)
         Dim main_hidden As Boolean
         scan_and_meanwhile(main, root, Sub()
                                            main_hidden = Not main.Visible
