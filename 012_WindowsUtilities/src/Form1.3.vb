@@ -202,18 +202,25 @@ Partial Public Class Form1
         lbl_security.Font = New Font(lbl_cpanel.Font, FontStyle.Underline)
     End Sub
 
+    ''' <summary>
+    ''' Starts the console the cmd-based links type into. Where cmd is missing (no Windows here),
+    ''' Shell throws: the user is told, False is returned and nothing is typed.
+    ''' </summary>
+    Function start_cmd() As Boolean
+        Try
+            Shell("cmd", AppWinStyle.NormalFocus)
+            Return True
+        Catch ex As Exception
+            MsgBox("Failed to start cmd! " & ex.Message, MsgBoxStyle.Critical, "Error")
+            Return False
+        End Try
+    End Function
+
     Sub link_ping()
         ' Shell starts cmd and returns without waiting. The pause gives the console time to take
         ' focus, because SendKeys types into whatever window has focus. If cmd starts slowly, the
         ' keys can land in another window.
-        Dim retval As Integer
-        ' Where cmd is missing (no Windows here), Shell throws: the user is told and nothing is typed.
-        Try
-            retval = Shell("cmd", AppWinStyle.NormalFocus)
-        Catch ex As Exception
-            MsgBox("Failed to start cmd! " & ex.Message, MsgBoxStyle.Critical, "Error")
-            Exit Sub
-        End Try
+        If Not start_cmd() Then Exit Sub
         Threading.Thread.Sleep(200)
         ' With wait set to True, each call returns only after its keys are processed, so the
         ' letters arrive in order before Enter.
@@ -225,14 +232,7 @@ Partial Public Class Form1
     End Sub
 
     Sub link_route()
-        Dim retval As Integer
-        ' Where cmd is missing (no Windows here), Shell throws: the user is told and nothing is typed.
-        Try
-            retval = Shell("cmd", AppWinStyle.NormalFocus)
-        Catch ex As Exception
-            MsgBox("Failed to start cmd! " & ex.Message, MsgBoxStyle.Critical, "Error")
-            Exit Sub
-        End Try
+        If Not start_cmd() Then Exit Sub
         Threading.Thread.Sleep(200)
         ' The command is typed as a single string and then submitted with Enter. The console stays
         ' open afterwards for further commands.
@@ -240,27 +240,13 @@ Partial Public Class Form1
         My.Computer.Keyboard.SendKeys("{Enter}", True)
     End Sub
     Sub link_ipconfig()
-        Dim retval As Integer
-        ' Where cmd is missing (no Windows here), Shell throws: the user is told and nothing is typed.
-        Try
-            retval = Shell("cmd", AppWinStyle.NormalFocus)
-        Catch ex As Exception
-            MsgBox("Failed to start cmd! " & ex.Message, MsgBoxStyle.Critical, "Error")
-            Exit Sub
-        End Try
+        If Not start_cmd() Then Exit Sub
         Threading.Thread.Sleep(200)
         My.Computer.Keyboard.SendKeys("ipconfig", True)
         My.Computer.Keyboard.SendKeys("{Enter}", True)
     End Sub
     Sub link_netstat()
-        Dim retval As Integer
-        ' Where cmd is missing (no Windows here), Shell throws: the user is told and nothing is typed.
-        Try
-            retval = Shell("cmd", AppWinStyle.NormalFocus)
-        Catch ex As Exception
-            MsgBox("Failed to start cmd! " & ex.Message, MsgBoxStyle.Critical, "Error")
-            Exit Sub
-        End Try
+        If Not start_cmd() Then Exit Sub
         Threading.Thread.Sleep(200)
         My.Computer.Keyboard.SendKeys("netstat", True)
         My.Computer.Keyboard.SendKeys("{Enter}", True)
@@ -293,14 +279,7 @@ Partial Public Class Form1
     Private Sub LinkLabel6_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel6.LinkClicked
         ' sfc is typed into a plain console and is not started elevated, so whatever it needs
         ' beyond the user's rights depends on how this process was launched.
-        Dim retval As Integer
-        ' Where cmd is missing (no Windows here), Shell throws: the user is told and nothing is typed.
-        Try
-            retval = Shell("cmd", AppWinStyle.NormalFocus)
-        Catch ex As Exception
-            MsgBox("Failed to start cmd! " & ex.Message, MsgBoxStyle.Critical, "Error")
-            Exit Sub
-        End Try
+        If Not start_cmd() Then Exit Sub
         Threading.Thread.Sleep(200)
         My.Computer.Keyboard.SendKeys("sfc", True)
         My.Computer.Keyboard.SendKeys("{Enter}", True)
