@@ -4,6 +4,9 @@
 '     host this stands in for, so check_os lets the program run.
 ' (2) At the program's start, the registry keys every Windows 7 has and the code opens without a
 '     check are created, empty, where they are missing (no values, no data).
+' (3) At the program's start, off Windows, the Explorer "Shell Folders" values the suite reads are
+'     written where missing, each from this machine's own folder for it; a folder Mono gives as ""
+'     stays absent, so the code's own "Unavailable" shows. A value already present is kept.
 Namespace My
 
     Partial Friend Class MyComputer
@@ -46,6 +49,18 @@ Namespace My
             "HKEY_CLASSES_ROOT\Directory\Background\shell",
             "HKEY_CLASSES_ROOT\Drive\shell"}
 
+        Private Shared ReadOnly ShellFolders As New System.Collections.Generic.Dictionary(Of String, System.Environment.SpecialFolder) From {
+            {"Fonts", System.Environment.SpecialFolder.Fonts},
+            {"AppData", System.Environment.SpecialFolder.ApplicationData},
+            {"Local AppData", System.Environment.SpecialFolder.LocalApplicationData},
+            {"My Video", System.Environment.SpecialFolder.MyVideos},
+            {"Favorites", System.Environment.SpecialFolder.Favorites},
+            {"Recent", System.Environment.SpecialFolder.Recent},
+            {"Startup", System.Environment.SpecialFolder.Startup},
+            {"Cookies", System.Environment.SpecialFolder.Cookies},
+            {"History", System.Environment.SpecialFolder.History},
+            {"Cache", System.Environment.SpecialFolder.InternetCache}}
+
         Private Sub WindowsHost_Startup(ByVal sender As Object, ByVal e As Global.Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
             CreateWindowsKeys()
         End Sub
@@ -61,6 +76,13 @@ Namespace My
                     If key Is Nothing Then hive.CreateSubKey(sub_path).Close()
                 End Using
             Next
+            If System.Environment.OSVersion.Platform = System.PlatformID.Win32NT Then Return
+            Using key As Global.Microsoft.Win32.RegistryKey = Global.Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders")
+                For Each folder As System.Collections.Generic.KeyValuePair(Of String, System.Environment.SpecialFolder) In ShellFolders
+                    Dim folder_path As String = System.Environment.GetFolderPath(folder.Value)
+                    If folder_path <> "" AndAlso key.GetValue(folder.Key) Is Nothing Then key.SetValue(folder.Key, folder_path)
+                Next
+            End Using
         End Sub
 
     End Class

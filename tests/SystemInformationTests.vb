@@ -183,9 +183,15 @@ Public Class SystemInformationTests
 
     <Fact>
     Public Sub System_folders_and_power_status_pages()
+        ' The program's start writes the Shell Folders values that are missing.
+        Using key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders")
+            key.DeleteValue("My Video", False)
+        End Using
+        System_Information.My.MyApplication.CreateWindowsKeys()
         Dim form As Form1 = Shown()
         Raise(form.lbl_link_system_folders, "OnClick", EventArgs.Empty)
         Assert.True(form.group_system_folders.Visible)
+        Assert.Equal(Environment.GetFolderPath(Environment.SpecialFolder.MyVideos), form.ListView1.Items(12).SubItems(1).Text)
         Assert.Equal(Microsoft.VisualBasic.FileIO.SpecialDirectories.Temp, form.ListView1.Items(20).SubItems(1).Text)
         form.ListView1.Items(20).Selected = True
         Raise(form.ListView1, "OnDoubleClick", EventArgs.Empty)
@@ -203,20 +209,30 @@ Public Class SystemInformationTests
     End Sub
 
     <Fact>
-    Public Sub Gate_opens_without_Islocked_and_after_the_right_password()
+    Public Sub Gate_opens_without_Islocked_and_at_the_start_asks_for_the_set_password()
         Const config As String = "HKEY_LOCAL_MACHINE\SYSTEM\Setup\Sys_Status\Config"
-        Dim main As New Form1()
-        System_Information.My.MyProject.Application.ApplicationContext.MainForm = main
         Dim gate As frm_pw = System_Information.My.MyProject.Forms.frm_pw
+        Dim unlocked As New Form1()
         Assert.Null(Registry.GetValue(config, "Islocked", Nothing))
-        main.Show()
-        Raise(main, "OnActivated", EventArgs.Empty)
-        Assert.True(main.Visible)
+        unlocked.Show()
+        Raise(unlocked, "OnActivated", EventArgs.Empty)
+        Assert.True(unlocked.Visible)
         Assert.False(gate.Visible)
+        unlocked.Hide()
         Try
             Registry.SetValue(config, "Islocked", frm_pw.SimpleEncrypt("h2secret"))
-            Raise(main, "OnActivated", EventArgs.Empty)
-            Application.DoEvents()
+            ' The start as My.Application runs it: the splash shown with its timer ticking, and a
+            ' Form1 not loaded yet. Activated is left to the window manager.
+            System_Information.My.MyProject.Forms.Form1 = Nothing
+            Dim splash As frmsplash = System_Information.My.MyProject.Forms.frmsplash
+            splash.Timer1.Enabled = True
+            splash.Show()
+            Dim until As Date = Date.Now.AddSeconds(20)
+            Do Until gate.Visible OrElse Date.Now > until
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Dim main As Form1 = System_Information.My.MyProject.Forms.Form1
             Assert.True(gate.Visible)
             Assert.False(main.Visible)
             gate.txt_pw.Text = "h2secret"
@@ -224,11 +240,11 @@ Public Class SystemInformationTests
             Assert.True(main.Visible)
             Assert.False(gate.Visible)
             Assert.Equal("ok", gate.txt_validate.Text)
+            main.Hide()
         Finally
             Using key As RegistryKey = Registry.LocalMachine.OpenSubKey("SYSTEM\Setup\Sys_Status\Config", True)
                 key.DeleteValue("Islocked", False)
             End Using
-            main.Hide()
         End Try
     End Sub
 

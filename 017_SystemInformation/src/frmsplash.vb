@@ -6,6 +6,9 @@ Public Class frmsplash
         My.Application.ApplicationContext.MainForm = Form1
         Form1.Show()
         Me.Hide()
+        ' Windows makes the form shown here the active window, which runs Form1's lock check in its
+        ' Activated handler; Mono leaves it inactive until asked.
+        Form1.Activate()
     End Sub
 
 End Class
