@@ -83,11 +83,15 @@ Public Class DustFileCleanerTests
     Public Sub Scan_lists_the_junk_files_of_the_drive_with_description_and_size_and_totals_them()
         Dim main As MainForm = main_form()
         Dim root As String = new_drive()
+        ' A top-level folder that has a subfolder holds junk of its own.
+        File.WriteAllText(Path.Combine(root, "docs", "top.chk"), "c")
+        ' Mono raises Load again when the first activation recreates the window.
+        GetType(Form).GetMethod("OnLoad", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, {EventArgs.Empty})
         scan(main, root)
-        Assert.Equal({"Thumbs.db", "backup.old", "empty.txt", "rootjunk.chk"}, rows(main.lst_dust_files).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n, StringComparer.Ordinal).ToArray())
+        Assert.Equal({"Thumbs.db", "backup.old", "empty.txt", "rootjunk.chk", "top.chk"}, rows(main.lst_dust_files).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n, StringComparer.Ordinal).ToArray())
         Dim row As ListViewItem = main.lst_dust_files.Items.Cast(Of ListViewItem).First(Function(i) i.Text.EndsWith("backup.old"))
         Assert.Equal({Path.Combine(root, "work", "backup.old"), "Old backup file", "3.00 bytes", "3"}, row.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray())
-        Assert.Equal("Estimated Size : 10.00 bytes", main.ts_total_size.Text)
+        Assert.Equal("Estimated Size : 11.00 bytes", main.ts_total_size.Text)
         Assert.True(main.Visible)
         Assert.False(Rough_Work2.My.MyProject.Forms.frm_progress.Visible)
         Directory.Delete(root, True)

@@ -120,6 +120,10 @@ Public Class MainForm
         End If
     End Sub
     Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Under Mono, ShowInTaskbar set in Activated recreates the window and raises Load again.
+        Static loaded As Boolean
+        If loaded Then Exit Sub
+        loaded = True
 
         check_os()
         load_extension()
@@ -905,7 +909,7 @@ Public Class MainForm
 
             folder_array = thefolder.GetDirectories("*.*")
 
-            If folder_array.Length = 0 And Path.GetDirectoryName(folder) = _Drive And _ScanDrive Or _ScanFolder Then
+            If Path.GetDirectoryName(folder) = _Drive And _ScanDrive Or _ScanFolder Then
                 file_array = Directory.GetFiles(folder)
 
                 For Each strFile In file_array
