@@ -108,6 +108,34 @@ Public Class FileSplitterTests
     End Sub
 
     <Fact>
+    Public Sub Split_then_join_with_Delete_pieces_ticked_gives_the_original_and_removes_the_pieces()
+        Dim folder As String = NewFolder()
+        Dim original As String = MakeFile(folder, 1500000)
+        Dim pieces As String = Path.Combine(folder, "pieces")
+        Dim output As String = Path.Combine(folder, "out")
+        Dim form As MainForm = NewForm()
+        Drop(F(form, "TextBoxSplitFileName"), original)
+        form.NumericUpDownNumberOfParts.Value = 3
+        F(form, "TextBoxSplitFolder").Text = pieces
+        Using d As New Dialogs(DialogResult.Yes)
+            F(form, "ButtonSplitFile").PerformClick()
+            WaitIdle(form)
+            Raise(form.lbl_join, "OnClick", EventArgs.Empty)
+            Drop(F(form, "TextBoxJoinFileName"), Path.Combine(pieces, "data.bin.w7esj"))
+            F(form, "TextBoxJoinFolder").Text = output
+            F(form, "CheckBoxDeletePieces").Checked = True
+            F(form, "ButtonJoinFile").PerformClick()
+            WaitIdle(form)
+            Assert.Contains("Join succeeded!", d.Texts)
+            Assert.DoesNotContain(d.Texts, Function(t) t.StartsWith("Unable to delete"))
+        End Using
+        Assert.Equal(File.ReadAllBytes(original), File.ReadAllBytes(Path.Combine(output, "data.bin")))
+        Assert.Empty(Directory.GetFiles(pieces))
+        form.Dispose()
+        Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
     Public Sub Cancel_while_splitting_stops_it_and_closing_meanwhile_is_refused()
         Dim folder As String = NewFolder()
         Dim form As MainForm = NewForm()

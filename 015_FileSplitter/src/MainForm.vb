@@ -870,10 +870,12 @@ Public Class MainForm
 
             If (CheckBoxDeletePieces.Checked) Then
                 Try
+                    ' Mono's My.Computer.FileSystem proxy passes these options on to DeleteDirectory, so
+                    ' FileIO.FileSystem is called.
                     For j As Integer = 1 To m_NumberOfParts Step 1
-                        My.Computer.FileSystem.DeleteFile(m_JoinFolder & "\" & m_ToJoin(0) & "." & j.ToString, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
+                        FileIO.FileSystem.DeleteFile(m_JoinFolder & "\" & m_ToJoin(0) & "." & j.ToString, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
                     Next j
-                    My.Computer.FileSystem.DeleteFile(m_JoinFileName, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
+                    FileIO.FileSystem.DeleteFile(m_JoinFileName, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
 
                 Catch ex As System.Reflection.TargetInvocationException
 
