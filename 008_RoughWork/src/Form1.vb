@@ -677,12 +677,16 @@ L0:
     ''' Hides the list and shows the loading panel while the rows are rebuilt.
     ''' </summary>
     Private Sub bg_worker_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bg_worker.DoWork
+        ' Mono draws with libgdiplus, which breaks when two threads draw, so the list is rebuilt
+        ' on the form's own thread.
+        Me.Invoke(CType(Sub()
         System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
 
         lstPrograms.Visible = False
         Panel_load.Visible = True
 
         refresh_programs()
+                        End Sub, MethodInvoker))
 
     End Sub
 
