@@ -78,12 +78,6 @@ Namespace Global.System.Management
             Me.items = items
         End Sub
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return items.Count
-            End Get
-        End Property
-
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return items.GetEnumerator()
         End Function
@@ -122,12 +116,6 @@ Namespace Global.System.Management
             End Get
         End Property
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return list.Count
-            End Get
-        End Property
-
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return list.GetEnumerator()
         End Function
@@ -148,10 +136,6 @@ Namespace Global.System.Management
                 Return Properties(propertyName).Value
             End Get
         End Property
-
-        Public Function GetPropertyValue(ByVal propertyName As String) As Object
-            Return Properties(propertyName).Value
-        End Function
     End Class
 
     Public Class ManagementObject

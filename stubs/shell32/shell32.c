@@ -12,7 +12,7 @@
  * (SE_ERR_NOASSOC) when nothing here opens it. Windows paths are read as Mono's MONO_IOMAP=all
  * reads them: "\" is "/", a drive letter is dropped, names match without regard to case.
  *
- * ExtractIcon / ExtractIconA / ExtractIconW: returns no icon handle (0); callers then use
+ * ExtractIcon / ExtractIconA: returns no icon handle (0); callers then use
  * their own fallback.
  */
 #define _GNU_SOURCE
@@ -205,4 +205,3 @@ void *ExtractIcon(int hInst, const char *lpszExeFileName, int nIconIndex)
 }
 
 void *ExtractIconA(int hInst, const char *file, int index) { return ExtractIcon(hInst, file, index); }
-void *ExtractIconW(int hInst, const char *file, int index) { return ExtractIcon(hInst, file, index); }
