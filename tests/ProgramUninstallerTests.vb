@@ -198,6 +198,9 @@ Public Class ProgramUninstallerTests
             GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(field("txt_pw"), {New KeyEventArgs(Keys.Enter)})
             Assert.True(form.Visible)
             Assert.Equal("ok", field("txt_validate").Text)
+            ' The program goes on with the main form shown: its messages are handled before it is
+            ' disposed (otherwise Mono left the next test's form without its list window).
+            Application.DoEvents()
         Finally
             Using key As RegistryKey = Registry.LocalMachine.OpenSubKey("SYSTEM\Setup\Sys_Status\Config", True)
                 If key IsNot Nothing Then key.DeleteValue("Islocked", False)
