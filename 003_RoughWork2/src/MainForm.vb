@@ -1511,6 +1511,9 @@ Public Class MainForm
     ''' cannot be deleted. A file that still fails is skipped.
     ''' </summary>
     Private Sub bg_worker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bg_worker.DoWork
+        ' Mono draws with libgdiplus, which breaks when two threads draw, so the list work runs
+        ' on the form's own thread.
+        Me.Invoke(CType(Sub()
         Control.CheckForIllegalCrossThreadCalls = False
         Dim attr As FileAttributes
         For Each item As ListViewItem In New ArrayList(lst_dust_files.Items)
@@ -1524,6 +1527,7 @@ Public Class MainForm
             Catch ex As Exception
             End Try
         Next
+                        End Sub, MethodInvoker))
     End Sub
 
     ''' <summary>
@@ -1700,6 +1704,9 @@ Public Class MainForm
 #Region "Recycle Bin Background Worker"
 
     Private Sub bg_worker_recycle_bin_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bg_worker_recycle_bin.DoWork
+        ' Mono draws with libgdiplus, which breaks when two threads draw, so the list work runs
+        ' on the form's own thread.
+        Me.Invoke(CType(Sub()
         Control.CheckForIllegalCrossThreadCalls = False
         For Each item As ListViewItem In New ArrayList(lst_dust_files.Items)
             Try
@@ -1711,6 +1718,7 @@ Public Class MainForm
             Catch ex As Exception
             End Try
         Next
+                        End Sub, MethodInvoker))
     End Sub
 
     Private Sub bg_worker_recycle_bin_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bg_worker_recycle_bin.RunWorkerCompleted
@@ -1751,7 +1759,9 @@ Public Class MainForm
     End Sub
 
     Private Sub bg_worker_size_counter_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bg_worker_size_counter.DoWork
-        calculate_size()
+        ' Mono draws with libgdiplus, which breaks when two threads draw, so the list work runs
+        ' on the form's own thread.
+        Me.Invoke(New MethodInvoker(AddressOf calculate_size))
     End Sub
 
     Private Sub bg_worker_size_counter_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bg_worker_size_counter.RunWorkerCompleted
