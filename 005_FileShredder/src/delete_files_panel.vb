@@ -65,8 +65,9 @@ Public Class delete_files_panel
     End Sub
 
     Private Sub bg_worker_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bg_worker.DoWork
-        ' Turning this check off lets the worker thread read the list and set the main window's
-        ' status label without the cross-thread exception.
+        ' Mono draws with libgdiplus, which breaks when two threads draw, so the list and the
+        ' status label are worked on the form's own thread.
+        Me.Invoke(CType(Sub()
         Control.CheckForIllegalCrossThreadCalls = False
         Try
             ' Over a copy of the rows: Mono's own collection skips the next row after each removal.
@@ -82,6 +83,7 @@ Public Class delete_files_panel
         Catch ex As Exception
 
         End Try
+                        End Sub, MethodInvoker))
     End Sub
 
     Private Sub bg_worker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bg_worker.RunWorkerCompleted
