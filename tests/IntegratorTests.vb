@@ -173,6 +173,17 @@ Public Class IntegratorTests
         End Try
     End Sub
 
+    ' Clicks a home page tile, checks that its panel is shown, that the panel's icons start their
+    ' programs and that its back link shows the home page again.
+    Private Shared Sub AssertTile(ByVal hub As frmhome, ByVal tile As Object, ByVal panel As Control,
+                                  ByVal clicks As Object(), ByVal names As String(), ByVal back As Object)
+        ClickOn(tile)
+        Assert.Same(panel, hub.Panel_bg_original.Controls(0))
+        AssertStarts(clicks, names)
+        ClickOn(back)
+        Assert.Same(Main_Page.CreateInstance(), hub.Panel_bg_original.Controls(0))
+    End Sub
+
     <Fact>
     Public Sub Category_tiles_open_their_panels_whose_icons_start_their_programs_and_go_back()
         Dim hub As frmhome = ShowHub()
@@ -180,45 +191,21 @@ Public Class IntegratorTests
         hub.Panel_bg_original.Controls.Clear()
         hub.Panel_bg_original.Controls.Add(home)
 
-        ClickOn(home.link_optimize)
         Dim opt As Optimization_tools = Optimization_tools.CreateInstance()
-        Assert.Same(opt, hub.Panel_bg_original.Controls(0))
-        AssertStarts({opt.OT1, opt.ot2, opt.ot3, opt.ot4, opt.ot5},
-                     {"FreeRamMemory.exe", "CompatibilityModeCleaner.exe", "StartupPlanner.exe", "ProcessOptimizer.exe", "ServiceOptimizer.exe"})
-        ClickOn(opt.free_ram)
-        Assert.Same(home, hub.Panel_bg_original.Controls(0))
-
-        ClickOn(home.link_customize)
+        AssertTile(hub, home.link_optimize, opt, {opt.OT1, opt.ot2, opt.ot3, opt.ot4, opt.ot5},
+                   {"FreeRamMemory.exe", "CompatibilityModeCleaner.exe", "StartupPlanner.exe", "ProcessOptimizer.exe", "ServiceOptimizer.exe"}, opt.free_ram)
         Dim cust As Customization_tools = Customization_tools.CreateInstance()
-        Assert.Same(cust, hub.Panel_bg_original.Controls(0))
-        AssertStarts({cust.OT1, cust.ot2, cust.ot3, cust.ot4},
-                     {"CustomizeSystem.exe", "ContextMenuProducer.exe", "RunShortcutCreator.exe", "OneClickExplorer.exe"})
-        ClickOn(cust.free_ram)
-        Assert.Same(home, hub.Panel_bg_original.Controls(0))
-
-        ClickOn(home.link_security)
+        AssertTile(hub, home.link_customize, cust, {cust.OT1, cust.ot2, cust.ot3, cust.ot4},
+                   {"CustomizeSystem.exe", "ContextMenuProducer.exe", "RunShortcutCreator.exe", "OneClickExplorer.exe"}, cust.free_ram)
         Dim sec As security_tools = security_tools.CreateInstance()
-        Assert.Same(sec, hub.Panel_bg_original.Controls(0))
-        AssertStarts({sec.OT1, sec.ot2, sec.ot3, sec.ot4},
-                     {"SystemSecurity.exe", "FileEncryption.exe", "FileSplitterandJoiner.exe", "BatchFileRenamer.exe"})
-        ClickOn(sec.free_ram)
-        Assert.Same(home, hub.Panel_bg_original.Controls(0))
-
-        ClickOn(home.Panel2)
+        AssertTile(hub, home.link_security, sec, {sec.OT1, sec.ot2, sec.ot3, sec.ot4},
+                   {"SystemSecurity.exe", "FileEncryption.exe", "FileSplitterandJoiner.exe", "BatchFileRenamer.exe"}, sec.free_ram)
         Dim clean As panel_clean = panel_clean.CreateInstance()
-        Assert.Same(clean, hub.Panel_bg_original.Controls(0))
-        AssertStarts({clean.OT1, clean.ot2, clean.ot3, clean.ot4, clean.ot5},
-                     {"ProgramUninstaller.exe", "PrivacyWasher.exe", "ShortcutsFixer.exe", "DustFileCleaner.exe", "FileShredder.exe"})
-        ClickOn(clean.free_ram)
-        Assert.Same(home, hub.Panel_bg_original.Controls(0))
-
-        ClickOn(home.Panel1)
+        AssertTile(hub, home.Panel2, clean, {clean.OT1, clean.ot2, clean.ot3, clean.ot4, clean.ot5},
+                   {"ProgramUninstaller.exe", "PrivacyWasher.exe", "ShortcutsFixer.exe", "DustFileCleaner.exe", "FileShredder.exe"}, clean.free_ram)
         Dim other As panel_other_tools = panel_other_tools.CreateInstance()
-        Assert.Same(other, hub.Panel_bg_original.Controls(0))
-        AssertStarts({other.OT1, other.ot2, other.PictureBox1},
-                     {"SystemInformation.exe", "WindowsUtilities.exe", "TamilDictionary.exe"})
-        ClickOn(other.free_ram)
-        Assert.Same(home, hub.Panel_bg_original.Controls(0))
+        AssertTile(hub, home.Panel1, other, {other.OT1, other.ot2, other.PictureBox1},
+                   {"SystemInformation.exe", "WindowsUtilities.exe", "TamilDictionary.exe"}, other.free_ram)
     End Sub
 
     <Fact>
