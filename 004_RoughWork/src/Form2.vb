@@ -369,6 +369,9 @@ GetErrorInfo:
     End Sub
 
     Private Sub bgworkerencrypt_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgworkerencrypt.DoWork
+        ' Mono draws with libgdiplus, which breaks when two threads draw, so the progress bar and
+        ' the message box are worked on the form's own thread.
+        Me.Invoke(CType(Sub()
 
         'Declare variables for keys.
         Dim bytKey() As Byte = CreateKey(txtPassEncrypt.Text)
@@ -381,6 +384,7 @@ GetErrorInfo:
                              bytKey, _
                              bytIV, _
                              CryptoAction.ActionEncrypt)
+                        End Sub, MethodInvoker))
     End Sub
 
     Private Sub but_encrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_encrypt.Click
@@ -451,6 +455,9 @@ GetErrorInfo:
     End Sub
 
     Private Sub bgworkerdecrypt_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgworkerdecrypt.DoWork
+        ' Mono draws with libgdiplus, which breaks when two threads draw, so the progress bar and
+        ' the message box are worked on the form's own thread.
+        Me.Invoke(CType(Sub()
 
         'Declare variables for keys.
         Dim bytKey() As Byte = CreateKey(txtPassDecrypt.Text)
@@ -463,6 +470,7 @@ GetErrorInfo:
                              bytIV, _
                              CryptoAction.ActionDecrypt)
 
+                        End Sub, MethodInvoker))
     End Sub
 
     Private Sub bgworkerdecrypt_ProgressChanged(ByVal sender As System.Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bgworkerdecrypt.ProgressChanged
