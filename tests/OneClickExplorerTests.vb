@@ -76,12 +76,13 @@ Public Class OneClickExplorerTests
         Application.DoEvents()
         Assert.Equal(SystemInformation.WorkingArea.Width - (strip.Width + 3), strip.Left)
         Raise(strip.lbltip, "OnClick", EventArgs.Empty)
-        Wait(Function() Not strip.timer_open_ctrl.Enabled)
+        ' The window system answers each resize later, so a step's old size may still come in after the last.
+        Wait(Function() Not strip.timer_open_ctrl.Enabled AndAlso strip.Height >= 230 AndAlso strip.Top = SystemInformation.WorkingArea.Height - (strip.Height + 3))
         Assert.InRange(strip.Height, 230, 239)
         Assert.Equal(SystemInformation.WorkingArea.Height - (strip.Height + 3), strip.Top)
         Assert.True(strip.Visible)
         Raise(strip.pb_up_or_down, "OnClick", EventArgs.Empty)
-        Wait(Function() Not strip.Timer_close_ctrl.Enabled)
+        Wait(Function() Not strip.Timer_close_ctrl.Enabled AndAlso strip.Height < 30)
         Assert.InRange(strip.Height, 1, 29)
     End Sub
 
