@@ -99,11 +99,16 @@ Public Class IntegratorTests
             For Each line As String In Commands().Except(before)
                 If line.Contains(HubFolder) AndAlso Not line.Contains("testhost") Then
                     Try
-                        Process.GetProcessById(CInt(line.Split(" "c)(0))).Kill()
+                        Dim started As Process = Process.GetProcessById(CInt(line.Split(" "c)(0)))
+                        started.Kill()
+                        started.WaitForExit(5000)
                     Catch
                     End Try
                 End If
             Next
+            ' Lets the X server drop the ended programs' windows: Mono's pointer query (a tooltip
+            ' asks for it) loops for ever on a window that goes while it walks down to it.
+            Wait(0.3)
             For Each exe As String In placed
                 File.Delete(exe)
             Next
