@@ -120,6 +120,9 @@ Public Class ProgramUninstallerTests
             Dim texts = Function() form.lstPrograms.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToList()
             Dim click As MethodInfo = GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
             Assert.Contains("H5 Test Editor", texts())
+            ' Headers are clicked on the list's window. Shown outside Application.Run, Mono now and then
+            ' recreates the form (ShowInTaskbar) while the list is hidden and leaves the list without one.
+            Dim window As IntPtr = form.lstPrograms.Handle
             click.Invoke(form.lstPrograms, {New ColumnClickEventArgs(0)})
             Assert.Equal(texts().OrderByDescending(Function(t) t, StringComparer.CurrentCulture), texts())
             click.Invoke(form.lstPrograms, {New ColumnClickEventArgs(0)})
