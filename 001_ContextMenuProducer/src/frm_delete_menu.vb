@@ -45,14 +45,18 @@ Public Class frm_delete_menu
                 Try
                     ' The default value of each verb key is its display name. Any failure while
                     ' opening or reading it shows "Unknown" instead of dropping the entry.
-                    contextmenuname = CStr(Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(registryPath).OpenSubKey(tmpItem).GetValue(Nothing))
+                    Using subKey As RegistryKey = permissionKey.OpenSubKey(tmpItem)
+                        contextmenuname = CStr(subKey.GetValue(Nothing))
+                    End Using
                 Catch ex As Exception
                     contextmenuname = "Unknown"
                 End Try
                 Try
                     ' The command line is the default value of the verb's command subkey. A read
                     ' failure is recorded as "Unknown".
-                    contextmenucommand = CStr(Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(registryPath).OpenSubKey(tmpItem & LCase(Trim("\\command"))).GetValue(Nothing))
+                    Using cmdKey As RegistryKey = permissionKey.OpenSubKey(tmpItem & LCase(Trim("\\command")))
+                        contextmenucommand = CStr(cmdKey.GetValue(Nothing))
+                    End Using
                 Catch ex As Exception
                     contextmenucommand = "Unknown"
                 End Try
@@ -114,12 +118,16 @@ Public Class frm_delete_menu
             For Each tmpItem In permissionKey.GetSubKeyNames
 
                 Try
-                    contextmenuname = CStr(Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(registryPath).OpenSubKey(tmpItem).GetValue(Nothing))
+                    Using subKey As RegistryKey = permissionKey.OpenSubKey(tmpItem)
+                        contextmenuname = CStr(subKey.GetValue(Nothing))
+                    End Using
                 Catch ex As Exception
                     contextmenuname = "Unknown"
                 End Try
                 Try
-                    contextmenucommand = CStr(Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(registryPath).OpenSubKey(tmpItem & LCase(Trim("\\command"))).GetValue(Nothing))
+                    Using cmdKey As RegistryKey = permissionKey.OpenSubKey(tmpItem & LCase(Trim("\\command")))
+                        contextmenucommand = CStr(cmdKey.GetValue(Nothing))
+                    End Using
                 Catch ex As Exception
                     contextmenucommand = "Unknown"
                 End Try
@@ -173,12 +181,16 @@ Public Class frm_delete_menu
             For Each tmpItem In permissionKey.GetSubKeyNames
 
                 Try
-                    contextmenuname = CStr(Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(registryPath).OpenSubKey(tmpItem).GetValue(Nothing))
+                    Using subKey As RegistryKey = permissionKey.OpenSubKey(tmpItem)
+                        contextmenuname = CStr(subKey.GetValue(Nothing))
+                    End Using
                 Catch ex As Exception
                     contextmenuname = "Unknown"
                 End Try
                 Try
-                    contextmenucommand = CStr(Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(registryPath).OpenSubKey(tmpItem & LCase(Trim("\\command"))).GetValue(Nothing))
+                    Using cmdKey As RegistryKey = permissionKey.OpenSubKey(tmpItem & LCase(Trim("\\command")))
+                        contextmenucommand = CStr(cmdKey.GetValue(Nothing))
+                    End Using
                 Catch ex As Exception
                     contextmenucommand = "Unknown"
                 End Try
@@ -235,12 +247,16 @@ Public Class frm_delete_menu
             For Each tmpItem In permissionKey.GetSubKeyNames
 
                 Try
-                    contextmenuname = CStr(Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(registryPath).OpenSubKey(tmpItem).GetValue(Nothing))
+                    Using subKey As RegistryKey = permissionKey.OpenSubKey(tmpItem)
+                        contextmenuname = CStr(subKey.GetValue(Nothing))
+                    End Using
                 Catch ex As Exception
                     contextmenuname = "Unknown"
                 End Try
                 Try
-                    contextmenucommand = CStr(Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(registryPath).OpenSubKey(tmpItem & LCase(Trim("\\command"))).GetValue(Nothing))
+                    Using cmdKey As RegistryKey = permissionKey.OpenSubKey(tmpItem & LCase(Trim("\\command")))
+                        contextmenucommand = CStr(cmdKey.GetValue(Nothing))
+                    End Using
                 Catch ex As Exception
                     contextmenucommand = "Unknown"
                 End Try
@@ -694,15 +710,15 @@ Public Class frm_delete_menu
                 value = value.Replace(Chr(34), "")
             End If
             If value.Contains(Chr(45)) Then
-                index = value.IndexOf("-")
+                index = value.IndexOf(" -")
                 indexdot = value.IndexOf(".")
-                ' The cut happens only when the first "-" comes after the first ".".
-                ' C:\my-app\run.exe keeps its name, since "-" at 5 precedes "." at 13, while a.exe
+                ' The cut happens only when the first " -" comes after the first ".".
+                ' C:\my-app\run.exe keeps its name, since it has no " -", while a.exe
                 ' -x becomes a.exe.
                 If index > indexdot Then
-                    ' index - 1 also drops the character before "-", which is expected to be a
-                    ' space. A "-" at position 0 with no "." gives -1 and lands in the Catch.
-                    value = value.Substring(0, index - 1)
+                    ' The cut also drops the space before "-". A " -" at position 0 with no "."
+                    ' leaves an empty value.
+                    value = value.Substring(0, index)
                 End If
             End If
             If value.IndexOf(Chr(47)) > 0 Then
