@@ -206,6 +206,13 @@ Public Class CustomizeSystemTests
             Assert.Equal(2, Value(Registry.CurrentUser, hkcu_advanced, "Start_PowerButtonAction"))
             Assert.Null(Value(Registry.CurrentUser, hkcu_advanced, "Start_LargeMFUIcons"))
             Assert.Equal(1, Value(Registry.CurrentUser, hkcu_advanced, "Start_ShowMyDocs"))
+            ' The panel shows what Restore wrote, and an absent value shows as the shown default.
+            Assert.Equal({10D, 10D}, {again.noof_recent_docs.Value, again.noof_pinned.Value})
+            Assert.True(again.lst_pinned_items.Items(1).Checked)
+            Registry.CurrentUser.OpenSubKey(hkcu_advanced, True).DeleteValue("Start_ShowMyDocs")
+            Dim fresh As New customize_startmenu()
+            Host(fresh).Hide()
+            Assert.True(fresh.lst_pinned_items.Items(1).Checked)
         End Using
     End Sub
 

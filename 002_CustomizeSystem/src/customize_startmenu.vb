@@ -14,9 +14,9 @@ Public Class customize_startmenu
     Dim path As String = "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced"
     Dim paths As String = "Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced"
     ''' <summary>
-    ''' These fields are read once, when the instance is built. Because CreateInstance reuses one
+    ''' These fields are read when the instance is built, and again by Restore. Because CreateInstance reuses one
     ''' instance, later calls to get_added_items, get_pinned_items and get_pwr_action see these
-    ''' snapshots, not what Apply or Restore has since written. A DWORD comes back as an Integer and
+    ''' snapshots, not what Apply has since written. A DWORD comes back as an Integer and
     ''' is stored as its decimal text. A missing value gives Nothing.
     ''' </summary>
     Dim Start_ShowHelp As String = My.Computer.Registry.GetValue(path, "Start_ShowHelp", Nothing)
@@ -83,38 +83,39 @@ Public Class customize_startmenu
     Sub get_added_items()
         lst_pinned_items.Items.Add("Add UserName")
         ' This compares a String field with a number, so the text is converted to a number. An
-        ' absent value (Nothing) counts as 0, so the row shows unchecked and grey. Non-numeric
+        ' absent value (Nothing) counts as 0, so the row shows unchecked and grey, except for the
+        ' rows and search box that Restore sets to shown, which then show checked. Non-numeric
         ' text throws. The exception is swallowed by the Load handler, so the remaining rows are
         ' never added.
-        If Start_ShowUser = 0 Then
+        If Start_ShowUser IsNot Nothing AndAlso Start_ShowUser = 0 Then
             lst_pinned_items.Items.Item(0).Checked = False
             lst_pinned_items.Items.Item(0).ForeColor = System.Drawing.Color.Gray
         Else
             lst_pinned_items.Items.Item(0).Checked = True
         End If
         lst_pinned_items.Items.Add("Add Documents")
-        If Start_ShowMyDocs = 0 Then
+        If Start_ShowMyDocs IsNot Nothing AndAlso Start_ShowMyDocs = 0 Then
             lst_pinned_items.Items.Item(1).Checked = False
             lst_pinned_items.Items.Item(1).ForeColor = System.Drawing.Color.Gray
         Else
             lst_pinned_items.Items.Item(1).Checked = True
         End If
         lst_pinned_items.Items.Add("Add Pictures")
-        If Start_ShowMyPics = 0 Then
+        If Start_ShowMyPics IsNot Nothing AndAlso Start_ShowMyPics = 0 Then
             lst_pinned_items.Items.Item(2).Checked = False
             lst_pinned_items.Items.Item(2).ForeColor = System.Drawing.Color.Gray
         Else
             lst_pinned_items.Items.Item(2).Checked = True
         End If
         lst_pinned_items.Items.Add("Add Music")
-        If Start_ShowMyMusic = 0 Then
+        If Start_ShowMyMusic IsNot Nothing AndAlso Start_ShowMyMusic = 0 Then
             lst_pinned_items.Items.Item(3).Checked = False
             lst_pinned_items.Items.Item(3).ForeColor = System.Drawing.Color.Gray
         Else
             lst_pinned_items.Items.Item(3).Checked = True
         End If
         lst_pinned_items.Items.Add("Add Games")
-        If Start_ShowMyGames = 0 Then
+        If Start_ShowMyGames IsNot Nothing AndAlso Start_ShowMyGames = 0 Then
             lst_pinned_items.Items.Item(4).Checked = False
             lst_pinned_items.Items.Item(4).ForeColor = System.Drawing.Color.Gray
         Else
@@ -128,35 +129,35 @@ Public Class customize_startmenu
             lst_pinned_items.Items.Item(5).Checked = True
         End If
         lst_pinned_items.Items.Add("Add Recent Items")
-        If Start_ShowRecentDocs = 0 Then
+        If Start_ShowRecentDocs IsNot Nothing AndAlso Start_ShowRecentDocs = 0 Then
             lst_pinned_items.Items.Item(6).Checked = False
             lst_pinned_items.Items.Item(6).ForeColor = System.Drawing.Color.Gray
         Else
             lst_pinned_items.Items.Item(6).Checked = True
         End If
         lst_pinned_items.Items.Add("Add Computer")
-        If Start_ShowMyComputer = 0 Then
+        If Start_ShowMyComputer IsNot Nothing AndAlso Start_ShowMyComputer = 0 Then
             lst_pinned_items.Items.Item(7).Checked = False
             lst_pinned_items.Items.Item(7).ForeColor = System.Drawing.Color.Gray
         Else
             lst_pinned_items.Items.Item(7).Checked = True
         End If
         lst_pinned_items.Items.Add("Add Network")
-        If Start_ShowNetPlaces = 0 Then
+        If Start_ShowNetPlaces IsNot Nothing AndAlso Start_ShowNetPlaces = 0 Then
             lst_pinned_items.Items.Item(8).Checked = False
             lst_pinned_items.Items.Item(8).ForeColor = System.Drawing.Color.Gray
         Else
             lst_pinned_items.Items.Item(8).Checked = True
         End If
         lst_pinned_items.Items.Add("Add Connect To")
-        If Start_ShowNetConn = 0 Then
+        If Start_ShowNetConn IsNot Nothing AndAlso Start_ShowNetConn = 0 Then
             lst_pinned_items.Items.Item(9).Checked = False
             lst_pinned_items.Items.Item(9).ForeColor = System.Drawing.Color.Gray
         Else
             lst_pinned_items.Items.Item(9).Checked = True
         End If
         lst_pinned_items.Items.Add("Add Control Panel")
-        If Start_ShowControlPanel = 0 Then
+        If Start_ShowControlPanel IsNot Nothing AndAlso Start_ShowControlPanel = 0 Then
             lst_pinned_items.Items.Item(10).Checked = False
             lst_pinned_items.Items.Item(10).ForeColor = System.Drawing.Color.Gray
         Else
@@ -170,7 +171,7 @@ Public Class customize_startmenu
             lst_pinned_items.Items.Item(11).Checked = True
         End If
         lst_pinned_items.Items.Add("Add Default Programs")
-        If Start_ShowSetProgramAccessAndDefaults = 0 Then
+        If Start_ShowSetProgramAccessAndDefaults IsNot Nothing AndAlso Start_ShowSetProgramAccessAndDefaults = 0 Then
             lst_pinned_items.Items.Item(12).Checked = False
             lst_pinned_items.Items.Item(12).ForeColor = System.Drawing.Color.Gray
         Else
@@ -184,7 +185,7 @@ Public Class customize_startmenu
             lst_pinned_items.Items.Item(13).Checked = True
         End If
         lst_pinned_items.Items.Add("Add Help")
-        If Start_ShowHelp = 0 Then
+        If Start_ShowHelp IsNot Nothing AndAlso Start_ShowHelp = 0 Then
             lst_pinned_items.Items.Item(14).Checked = False
             lst_pinned_items.Items.Item(14).ForeColor = System.Drawing.Color.Gray
         Else
@@ -226,7 +227,7 @@ Public Class customize_startmenu
             lst_pinned_items.Items.Item(19).Checked = True
         End If
         ' Program search is not a list row. It drives chk_search from the same snapshot.
-        If Start_SearchPrograms = 0 Then
+        If Start_SearchPrograms IsNot Nothing AndAlso Start_SearchPrograms = 0 Then
             chk_search.Checked = False
         Else
             chk_search.Checked = True
@@ -552,8 +553,8 @@ Public Class customize_startmenu
 
     ''' <summary>
     ''' This button is labelled Restore. The UI reset runs first, then the registry writes, then the
-    ''' restart. The list is rebuilt from the field snapshot taken at construction, so its rows show
-    ''' the values read then, not the ones just written. The check boxes, by contrast, are read live
+    ''' restart. The fields are read again before the list is rebuilt, so its rows show the values
+    ''' just written. The check boxes are read live
     ''' in get_small_icons.
     ''' </summary>
     Private Sub ButtonSave_Click(sender As Object, e As EventArgs) Handles ButtonSave.Click
@@ -561,11 +562,39 @@ Public Class customize_startmenu
         set_startmenu_reset_items()
         other_reset_items()
         get_startmenu_values.restart_the_explorer()
+        reload_values()
         lst_pinned_items.Items.Clear()
         get_added_items()
         get_pinned_items()
         get_pwr_action()
         get_small_icons()
+    End Sub
+
+    Private Sub reload_values()
+        Start_ShowHelp = My.Computer.Registry.GetValue(path, "Start_ShowHelp", Nothing)
+        Start_ShowMyGames = My.Computer.Registry.GetValue(path, "Start_ShowMyGames", Nothing)
+        Start_ShowMyMusic = My.Computer.Registry.GetValue(path, "Start_ShowMyMusic", Nothing)
+        Start_ShowMyPics = My.Computer.Registry.GetValue(path, "Start_ShowMyPics", Nothing)
+        Start_ShowNetConn = My.Computer.Registry.GetValue(path, "Start_ShowNetConn", Nothing)
+        Start_ShowNetPlaces = My.Computer.Registry.GetValue(path, "Start_ShowNetPlaces", Nothing)
+        Start_ShowPrinters = My.Computer.Registry.GetValue(path, "Start_ShowPrinters", Nothing)
+        Start_ShowRecentDocs = My.Computer.Registry.GetValue(path, "Start_ShowRecentDocs", Nothing)
+        Start_ShowRun = My.Computer.Registry.GetValue(path, "Start_ShowRun", Nothing)
+        Start_ShowSetProgramAccessAndDefaults = My.Computer.Registry.GetValue(path, "Start_ShowSetProgramAccessAndDefaults", Nothing)
+        Start_ShowUser = My.Computer.Registry.GetValue(path, "Start_ShowUser", Nothing)
+        StartMenuFavorites = My.Computer.Registry.GetValue(path, "StartMenuFavorites", Nothing)
+        Start_AdminToolsRoot = My.Computer.Registry.GetValue(path, "Start_AdminToolsRoot", Nothing)
+        Start_JumpListItems = My.Computer.Registry.GetValue(path, "Start_JumpListItems", Nothing)
+        Start_MinMFU = My.Computer.Registry.GetValue(path, "Start_MinMFU", Nothing)
+        Start_PowerButtonAction = My.Computer.Registry.GetValue(path, "Start_PowerButtonAction", Nothing)
+        Start_SearchPrograms = My.Computer.Registry.GetValue(path, "Start_SearchPrograms", Nothing)
+        Start_ShowControlPanel = My.Computer.Registry.GetValue(path, "Start_ShowControlPanel", Nothing)
+        Start_ShowMyComputer = My.Computer.Registry.GetValue(path, "Start_ShowMyComputer", Nothing)
+        Start_ShowMyDocs = My.Computer.Registry.GetValue(path, "Start_ShowMyDocs", Nothing)
+        Start_ShowDownloads = My.Computer.Registry.GetValue(path, "Start_ShowDownloads", Nothing)
+        Start_ShowHomegroup = My.Computer.Registry.GetValue(path, "Start_ShowHomegroup", Nothing)
+        Start_ShowVideos = My.Computer.Registry.GetValue(path, "Start_ShowVideos", Nothing)
+        Start_ShowRecordedTV = My.Computer.Registry.GetValue(path, "Start_ShowRecordedTV", Nothing)
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs)
