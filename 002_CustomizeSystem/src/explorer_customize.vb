@@ -27,8 +27,9 @@ Public Class explorer_customize
 #Region "get"
     Sub get_numeric_items()
         ' NumericUpDown.Value throws when given a number outside Minimum..Maximum, so each read
-        ' sits in its own Try. A stored DoubleClickSpeed of 1000 (above 900) or a CaretWidth of 0
-        ' (below 1) lands in the Catch and shows the fallback instead.
+        ' sits in its own Try. A stored CaretWidth of 0 (below 1) lands in the Catch and shows the
+        ' fallback instead, while a DoubleClickSpeed above 900 raises that control's Maximum so the
+        ' stored value is shown and kept.
         Try
             num_caret_width.Value = get_and_set_taskbar_values.get_reg_value(Registry.CurrentUser, num_path, "CaretWidth")
         Catch ex As Exception
@@ -40,7 +41,9 @@ Public Class explorer_customize
             num_mouse_pop_delays.Value = 0
         End Try
         Try
-            num_douple_click_speed.Value = get_and_set_taskbar_values.get_reg_value(Registry.CurrentUser, mouse_path, "DoubleClickSpeed")
+            Dim stored_click_speed As Decimal = get_and_set_taskbar_values.get_reg_value(Registry.CurrentUser, mouse_path, "DoubleClickSpeed")
+            If stored_click_speed > num_douple_click_speed.Maximum Then num_douple_click_speed.Maximum = stored_click_speed
+            num_douple_click_speed.Value = stored_click_speed
         Catch ex As Exception
             num_douple_click_speed.Value = num_douple_click_speed.Minimum
         End Try
