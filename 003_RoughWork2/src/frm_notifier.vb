@@ -4,8 +4,8 @@ Public Class frm_notifier
     Private Sub frm_notifier_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Bottom-right corner above the taskbar, e.g. a 1920-pixel-wide screen puts this 308-pixel
         ' form at Left 1612.
-        Me.Left = SystemInformation.VirtualScreen.Width - Me.Width
-        Me.Top = SystemInformation.WorkingArea.Height - Me.Height
+        Me.Left = SystemInformation.WorkingArea.Right - Me.Width
+        Me.Top = SystemInformation.WorkingArea.Bottom - Me.Height
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
