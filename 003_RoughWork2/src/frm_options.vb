@@ -10,6 +10,7 @@ Public Class frm_options
 
         If File.Exists(txtFile) Then
             Dim sData() As String
+            Dim restore_needed As Boolean = False
             Using sRead As New IO.StreamReader(txtFile)
                 Do Until sRead.EndOfStream = True
                     sData = sRead.ReadLine.Split(";"c)
@@ -20,10 +21,13 @@ Public Class frm_options
                     If sData.Length = 2 Then
                         lv_files.Items.Add(New ListViewItem(sData))
                     Else
-                        restore_extenstion()
+                        restore_needed = True
                     End If
                 Loop
             End Using
+            If restore_needed Then
+                restore_extenstion()
+            End If
         Else
             ' A missing file is created from the default text in the hidden RichTextBox1, but the
             ' list stays empty until the next load.
@@ -41,7 +45,7 @@ Public Class frm_options
         Try
             RichTextBox1.SaveFile(txtFile, RichTextBoxStreamType.PlainText)
         Catch ex As Exception
-
+            MsgBox(ex.Message, vbExclamation, "Error")
         End Try
 
     End Sub
