@@ -101,8 +101,10 @@ Public Class OneClickExplorerTests
         Directory.CreateDirectory(Path.Combine(folder, "ocefiles"))
         File.WriteAllText(Path.Combine(folder, "ocefiles", "Script"), script)
         File.WriteAllText(Path.Combine(folder, "ocefiles", "Tools"), Path.Combine(folder, "tools"))
+        Directory.CreateDirectory(Path.Combine(folder, "ocefiles", "more"))
+        File.WriteAllText(Path.Combine(folder, "ocefiles", "more", "Deep"), folder)
         strip.Show()
-        Assert.Equal({"Script", "Tools"}, strip.names.Items.Cast(Of String)().OrderBy(Function(s) s).ToArray())
+        Assert.Equal({"Deep", "Script", "Tools"}, strip.names.Items.Cast(Of String)().OrderBy(Function(s) s).ToArray())
         strip.names.SelectedItem = "Script"
         Wait(Function() File.Exists(Path.Combine(folder, "ran")))
         Assert.True(File.Exists(Path.Combine(folder, "ran")))
@@ -112,6 +114,9 @@ Public Class OneClickExplorerTests
         strip.txtsearch.Text = folder
         Raise(strip.txtsearch, "OnKeyDown", New KeyEventArgs(Keys.Enter))
         Assert.Equal({Path.Combine(folder, "tools"), folder}, Opened_paths(2))
+        ' A favourite in a subfolder of ocefiles opens its own target.
+        strip.names.SelectedItem = "Deep"
+        Assert.Equal({Path.Combine(folder, "tools"), folder, folder}, Opened_paths(3))
     End Sub
 
     <Fact>

@@ -49,8 +49,8 @@ Public Class frm_new_oce
         Me.Width = 250
         ' Docks the strip at the lower right. Example: a 1920x1040 working area gives Left 1667
         ' and Top 1017.
-        Me.Left = (SystemInformation.WorkingArea.Width) - (Me.Width + 3)
-        Me.Top = (SystemInformation.WorkingArea.Height) - (Me.Height + 3)
+        Me.Left = (SystemInformation.WorkingArea.Right) - (Me.Width + 3)
+        Me.Top = (SystemInformation.WorkingArea.Bottom) - (Me.Height + 3)
         Me.Panel_bg.Width = 246
         Me.Panel_bg.Height = 181
         Me.Panel_bg.Left = 3
@@ -73,7 +73,7 @@ Public Class frm_new_oce
             timer_open_ctrl.Enabled = False
             ' Re-anchors the bottom edge 3 pixels above the working area, correcting any drift
             ' from the separate move timer.
-            Me.Top = (SystemInformation.WorkingArea.Height) - (Me.Height + 3)
+            Me.Top = (SystemInformation.WorkingArea.Bottom) - (Me.Height + 3)
         End If
     End Sub
 
@@ -86,7 +86,7 @@ Public Class frm_new_oce
         If Me.Height < 30 Then
             Timer_close.Enabled = False
             Timer_close_ctrl.Enabled = False
-            Me.Top = (SystemInformation.WorkingArea.Height) - (Me.Height + 3)
+            Me.Top = (SystemInformation.WorkingArea.Bottom) - (Me.Height + 3)
         End If
     End Sub
 
@@ -167,7 +167,7 @@ Public Class frm_new_oce
     Private Sub frm_new_oce_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Mono raises Load again when frm_pw sets ShowInTaskbar (the window is recreated at the
         ' default place): the strip only goes back to its corner.
-        If strip_loaded Then Me.Location = New Point(SystemInformation.WorkingArea.Width - (Me.Width + 3), SystemInformation.WorkingArea.Height - (Me.Height + 3)) : Exit Sub
+        If strip_loaded Then Me.Location = New Point(SystemInformation.WorkingArea.Right - (Me.Width + 3), SystemInformation.WorkingArea.Bottom - (Me.Height + 3)) : Exit Sub
         strip_loaded = True
         Call allign_ctrls()
         Call refresh_contents()
@@ -232,9 +232,12 @@ Public Class frm_new_oce
 
     Private Sub names_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles names.SelectedIndexChanged
         Dim ocefiles As String
-        ' Only the file name is used, lowercased; Windows file names ignore case, so the file
-        ' still resolves.
+        ' The file name is looked up in ocefiles and its subfolders; Windows file names ignore
+        ' case, so the file still resolves.
         ocefiles = My.Computer.FileSystem.CurrentDirectory & "\ocefiles\" & Trim(LCase(names.SelectedItem))
+        Dim found As System.Collections.ObjectModel.ReadOnlyCollection(Of String)
+        found = My.Computer.FileSystem.GetFiles(My.Computer.FileSystem.CurrentDirectory & "\ocefiles", FileIO.SearchOption.SearchAllSubDirectories, Trim(names.SelectedItem))
+        If found.Count > 0 Then ocefiles = found(0)
         Dim str As String
         str = My.Computer.FileSystem.ReadAllText(ocefiles)
         ShellExecute(Me.Handle.ToInt32, "open", str, "", "", 1)
