@@ -197,7 +197,7 @@ Class frmpreferences
             MsgBox("Please enter the URL", MsgBoxStyle.Information)
             Exit Sub
         End If
-        If Trim(LCase(fav_url.Text)).StartsWith("http://") Or Trim(LCase(fav_url.Text)).StartsWith("http://www.") Then
+        If Trim(LCase(fav_url.Text)).StartsWith("http://") Or Trim(LCase(fav_url.Text)).StartsWith("https://") Or Trim(LCase(fav_url.Text)).StartsWith("www.") Then
             MsgBox("Invalid URL! Enter the valid URL without http://www." & vbCrLf & "Example : mysite.example", MsgBoxStyle.Information)
             Exit Sub
         End If
@@ -518,10 +518,10 @@ Class frmpreferences
     End Sub
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        ' get_recent_files reads and changes this form's controls directly, and it runs on this
-        ' worker thread.
+        ' get_recent_files reads and changes this form's controls directly, so it is run on the
+        ' form's own thread.
         Control.CheckForIllegalCrossThreadCalls = False
-        get_recent_files()
+        Me.Invoke(New MethodInvoker(AddressOf get_recent_files))
     End Sub
 
     ''' <summary>
