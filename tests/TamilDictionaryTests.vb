@@ -125,7 +125,7 @@ Public Class TamilDictionaryTests
     End Sub
 
     <Fact>
-    Public Sub Export_writes_the_history_and_Import_reads_it_back_one_word_per_entry()
+    Public Sub Export_writes_the_history_and_Import_reads_it_back_one_line_per_entry()
         Dim form As Form1 = open_dictionary()
         search(form, "school")
         search(form, "friend")
@@ -134,7 +134,7 @@ Public Class TamilDictionaryTests
         Assert.Equal({"school", "friend"}, File.ReadAllLines(file_name))
         File.WriteAllText(file_name, "good morning" & vbCrLf & "book" & vbCrLf)
         answer_file_dialog(form.Open_import, file_name, Sub() form.btn_import.PerformClick())
-        Assert.Equal({"good", "morning", "book"}, form.ListView_history.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+        Assert.Equal({"good morning", "book"}, form.ListView_history.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
         File.Delete(file_name)
         form.Close()
     End Sub

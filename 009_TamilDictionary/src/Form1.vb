@@ -13,9 +13,8 @@ Public Class Form1
     'Page Load Event - Connect to Database
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            ' The database path is resolved against the current working directory, while txtFile
-            ' uses the executable's folder.
-            con.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Environment.CurrentDirectory & "\ddb.sen"
+            ' The database path is resolved against the executable's folder, as txtFile is.
+            con.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Application.Info.DirectoryPath & "\ddb.sen"
             ' Opening and closing at once only checks that the database can be reached. On failure
             ' the program ends before history is restored.
             con.Open()
@@ -123,9 +122,9 @@ Public Class Form1
             ' Import replaces the current history rather than merging with it.
             ListView_history.Items.Clear()
             Using MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser(Open_import.FileName)
-                MyReader.TextFieldType = FileIO.FieldType.Delimited
-                ' Fields are split on spaces, so "good morning" becomes two entries.
-                MyReader.SetDelimiters(" ")
+                MyReader.TextFieldType = FileIO.FieldType.FixedWidth
+                ' Each line is read whole as one field, so "good morning" stays one entry.
+                MyReader.SetFieldWidths(-1)
                 While Not MyReader.EndOfData
                     Try
                         currentRow = MyReader.ReadFields()
