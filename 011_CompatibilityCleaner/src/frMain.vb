@@ -80,6 +80,13 @@ ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
 
         End Try
 
+        If rkCompat_layers IsNot Nothing Then
+            rkCompat_layers.Close()
+        End If
+        If rkCompat_persisted IsNot Nothing Then
+            rkCompat_persisted.Close()
+        End If
+
         For Each lvi As ListViewItem In List.Items
             ' Column 3 holds "1" for a missing file and "0" otherwise, so this sum is the number
             ' of missing programs. For example, 3 missing and 5 present entries give 3.
@@ -159,6 +166,9 @@ ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
         Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows NT\CurrentVersion\AppCompatFlags\Layers", True)
         ' With nothing checked, no confirmation is shown.
         If List.CheckedItems.Count <= 0 Then
+            If regKey IsNot Nothing Then
+                regKey.Close()
+            End If
             Exit Sub
         End If
         Try
@@ -176,6 +186,7 @@ ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
                             ' Passing False means an already-removed value is ignored instead of
                             ' throwing.
                             rkCompat_layer.DeleteValue(itm.Text, False)
+                            rkCompat_layer.Close()
 
                         End If
                     ElseIf itm.SubItems(2).Text = "Persisted" Then
@@ -183,6 +194,7 @@ ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
                             Dim rkCompat_persisted1 As Microsoft.Win32.RegistryKey = _
                             Microsoft.Win32.Registry.CurrentUser.OpenSubKey(compatibility_persisted, True)
                             rkCompat_persisted1.DeleteValue(itm.Text, False)
+                            rkCompat_persisted1.Close()
                         End If
                     End If
 
