@@ -63,6 +63,9 @@ Public Class Clean_privacy
 
     Sub before_check()
         For Each lv_item As ListViewItem In lst_privacy.Items
+            Do While lv_item.SubItems.Count > 1
+                lv_item.SubItems.RemoveAt(1)
+            Loop
             If lv_item.Checked = True Then
                 lv_item.SubItems.Add(" ")
             Else
@@ -292,9 +295,8 @@ Public Class Clean_privacy
     End Sub
 
     Private Sub bg_worker_recent_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bg_worker_recent.DoWork
-        ' The worker thread reads lst_privacy.CheckedItems and adds subitems through
-        ' clean_without_bgworker. This Shared flag turns off the cross-thread check for every
-        ' control in the process, not only this panel.
+        ' This Shared flag turns off the cross-thread check for every control in the process, not
+        ' only this panel.
         Control.CheckForIllegalCrossThreadCalls = False
         temp_clean.clean_recent_files()
     End Sub
@@ -324,14 +326,18 @@ Public Class Clean_privacy
 
     Private Sub bg_worker_cleaner_normal_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bg_worker_cleaner_normal.DoWork
         Control.CheckForIllegalCrossThreadCalls = False
-        ' An exception from any cleaner ends this loop at that item. BackgroundWorker passes it to
-        ' RunWorkerCompleted as e.Error, so the completed handler still runs.
-        clean_without_bgworker()
+        ' The list is read and its status column written on the form's own thread. An exception
+        ' from any cleaner ends the loop at that item. BackgroundWorker passes it to
+        ' RunWorkerCompleted as e.Error, which shows it.
+        Me.Invoke(New MethodInvoker(AddressOf clean_without_bgworker))
     End Sub
 
     Private Sub bg_worker_cleaner_normal_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bg_worker_cleaner_normal.RunWorkerCompleted
         ' The wait panel stays up for one Timer_load interval (1000 ms) after the work finishes.
         ' The Tick handler then restores the controls and stops the timer, so it fires only once.
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.GetBaseException().Message, MsgBoxStyle.Critical, "Error")
+        End If
         Timer_load.Enabled = True
     End Sub
 
