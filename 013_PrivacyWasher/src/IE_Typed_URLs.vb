@@ -30,9 +30,9 @@ Public Class IE_Typed_URLs
             Dim rgRC As RegistryKey = Nothing
             Dim rgRCPath As String = "Software\Microsoft\Internet Explorer\TypedURLs"
             Using rg = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(rgRCPath)
-                rgRC = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(rgRCPath)
+                rgRC = rg
                 Dim x As String
-                Dim sKeyValue As String() = rgRC.GetValueNames()
+                Dim sKeyValue As String() = If(rgRC Is Nothing, New String() {}, rgRC.GetValueNames())
                 For Each x In sKeyValue
                     Dim lvi As New ListViewItem
                     ' Value names that are blank or only whitespace are skipped.
@@ -117,6 +117,7 @@ Public Class IE_Typed_URLs
             Dim rgRegistry As RegistryKey = Nothing
             Try
                 Dim key As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer\TypedURLs", True)
+                rgRegistry = key
                 ' Passing False means no exception is thrown when the value is already gone.
                 key.DeleteValue(lx.Text, False)
             Catch ex As Exception
