@@ -36,13 +36,13 @@ Partial Public Class Form1
 #Region "Mainboard"
 
     Sub mainboard_info()
-        Dim select_query As New SelectQuery("Win32_computersystem")
+        Dim select_query As New SelectQuery("Win32_baseboard")
         Dim find_me As New ManagementObjectSearcher(select_query)
         For Each d As ManagementObject In find_me.Get()
             ' Rows 6 and 7 hold the mainboard values and share the list with the BIOS rows.
-            ' Win32_ComputerSystem gives the system maker and model here.
+            ' Win32_BaseBoard gives the board maker and product here.
             lst_general_bios_mb.Items(6).SubItems.Add(d.Item("manufacturer").ToString)
-            lst_general_bios_mb.Items(7).SubItems.Add(d.Item("model").ToString)
+            lst_general_bios_mb.Items(7).SubItems.Add(d.Item("product").ToString)
         Next
     End Sub
 

@@ -16,7 +16,7 @@ Namespace Global.System.Management
             Select Case className.ToLowerInvariant()
                 Case "win32_processor" : Return Processors()
                 Case "win32_operatingsystem" : Return OperatingSystems()
-                Case "win32_computersystem" : Return ComputerSystems()
+                Case "win32_baseboard" : Return BaseBoards()
                 Case "win32_bios" : Return Bioses()
                 Case "win32_diskdrive" : Return DiskDrives()
                 Case "win32_cdromdrive" : Return CdRomDrives()
@@ -257,11 +257,10 @@ Namespace Global.System.Management
                 "Primary", True)}
         End Function
 
-        Private Shared Function ComputerSystems() As List(Of ManagementObject)
-            Return New List(Of ManagementObject) From {New ManagementObject("Win32_ComputerSystem",
-                "Name", Environment.MachineName,
-                "Manufacturer", Read("/sys/class/dmi/id/sys_vendor"),
-                "Model", Read("/sys/class/dmi/id/product_name"))}
+        Private Shared Function BaseBoards() As List(Of ManagementObject)
+            Return New List(Of ManagementObject) From {New ManagementObject("Win32_BaseBoard",
+                "Manufacturer", Read("/sys/class/dmi/id/board_vendor"),
+                "Product", Read("/sys/class/dmi/id/board_name"))}
         End Function
 
         Private Shared Function Bioses() As List(Of ManagementObject)
