@@ -51,17 +51,17 @@ Partial Public Class Form1
             lst_about_disks.Items(1).SubItems.Add(queryObj("manufacturer").ToString) 'manufacturer
             lst_about_disks.Items(2).SubItems.Add(queryObj("index").ToString) 'index
             lst_about_disks.Items(3).SubItems.Add(queryObj("mediatype").ToString) 'mediatype
-            lst_about_disks.Items(4).SubItems.Add(queryObj("serialnumber").ToString) 'serialnumber
-            lst_about_disks.Items(5).SubItems.Add(queryObj("signature").ToString) 'signature
-            lst_about_disks.Items(6).SubItems.Add(queryObj("partitions").ToString) 'partitions
+            lst_about_disks.Items(4).SubItems.Add(Convert.ToString(queryObj("serialnumber"))) 'serialnumber
+            lst_about_disks.Items(5).SubItems.Add(Convert.ToString(queryObj("signature"))) 'signature
+            lst_about_disks.Items(6).SubItems.Add(Convert.ToString(queryObj("partitions"))) 'partitions
             lst_about_disks.Items(7).SubItems.Add(Size.ToString) 'size
-            lst_about_disks.Items(8).SubItems.Add(queryObj("totalheads").ToString) 'total heads
-            lst_about_disks.Items(9).SubItems.Add(queryObj("totaltracks").ToString) 'total tracks
-            lst_about_disks.Items(10).SubItems.Add(queryObj("totalsectors").ToString) 'total sectors
-            lst_about_disks.Items(11).SubItems.Add(queryObj("totalcylinders").ToString) 'total clinders
-            lst_about_disks.Items(12).SubItems.Add(queryObj("bytespersector").ToString) 'bytes per sector
-            lst_about_disks.Items(13).SubItems.Add(queryObj("sectorspertrack").ToString) ' secotors pertrack
-            lst_about_disks.Items(14).SubItems.Add(queryObj("trackspercylinder").ToString) 'tracks per cylinder
+            lst_about_disks.Items(8).SubItems.Add(Convert.ToString(queryObj("totalheads"))) 'total heads
+            lst_about_disks.Items(9).SubItems.Add(Convert.ToString(queryObj("totaltracks"))) 'total tracks
+            lst_about_disks.Items(10).SubItems.Add(Convert.ToString(queryObj("totalsectors"))) 'total sectors
+            lst_about_disks.Items(11).SubItems.Add(Convert.ToString(queryObj("totalcylinders"))) 'total clinders
+            lst_about_disks.Items(12).SubItems.Add(Convert.ToString(queryObj("bytespersector"))) 'bytes per sector
+            lst_about_disks.Items(13).SubItems.Add(Convert.ToString(queryObj("sectorspertrack"))) ' secotors pertrack
+            lst_about_disks.Items(14).SubItems.Add(Convert.ToString(queryObj("trackspercylinder"))) 'tracks per cylinder
         Next
     End Sub
 
