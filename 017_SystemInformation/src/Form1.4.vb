@@ -101,7 +101,7 @@ theerror:
         System.Management.SelectQuery("Win32_SoundDevice"))
         For Each queryObj As Management.ManagementObject In searcher.Get()
             lbl_audio_id.Text = queryObj("DeviceID").ToString()
-            lbl_audio_manufacturer.Text = queryObj("Manufacturer").ToString()
+            lbl_audio_manufacturer.Text = Convert.ToString(queryObj("Manufacturer"))
             lbl_audio_name.Text = queryObj("Name").ToString()
             lbl_audio_status.Text = queryObj("Status").ToString()
         Next
@@ -157,7 +157,7 @@ theerror:
 
             lst_about_video.Items(14).SubItems.Add(queryObj("Name").ToString())
             lst_about_video.Items(15).SubItems.Add(queryObj("MonitorManufacturer").ToString())
-            lst_about_video.Items(16).SubItems.Add(queryObj("PNPDeviceID").ToString())
+            lst_about_video.Items(16).SubItems.Add(Convert.ToString(queryObj("PNPDeviceID")))
 
         Next
 
