@@ -171,6 +171,7 @@ Public Class SystemInformationTests
         Assert.True(monitors > 0)
         ' Row 16 holds the monitors' PNP ids only, not the video card's.
         Assert.Equal(monitors, Values(form.lst_about_video.Items(16)).Length)
+        Assert.Equal({"Video Card", "Monitor Info"}, {form.lst_about_video.Items(0).Group.Header, form.lst_about_video.Items(14).Group.Header})
 
         Raise(form.lbl_link_user_info, "OnClick", EventArgs.Empty)
         Assert.True(form.group_user_info.Visible)

@@ -1452,6 +1452,25 @@ Partial Class Form1
         ListViewGroup11.Header = "Monitor Info"
         ListViewGroup11.Name = "Monitor"
         Me.lst_about_video.Groups.AddRange(New System.Windows.Forms.ListViewGroup() {ListViewGroup10, ListViewGroup11})
+        ListViewItem76.Group = ListViewGroup10
+        ListViewItem77.Group = ListViewGroup10
+        ListViewItem78.Group = ListViewGroup10
+        ListViewItem79.Group = ListViewGroup10
+        ListViewItem80.Group = ListViewGroup10
+        ListViewItem81.Group = ListViewGroup10
+        ListViewItem82.Group = ListViewGroup10
+        ListViewItem83.Group = ListViewGroup10
+        ListViewItem84.Group = ListViewGroup10
+        ListViewItem85.Group = ListViewGroup10
+        ListViewItem86.Group = ListViewGroup10
+        ListViewItem87.Group = ListViewGroup10
+        ListViewItem88.Group = ListViewGroup10
+        ListViewItem89.Group = ListViewGroup10
+        ListViewItem90.Group = ListViewGroup11
+        ListViewItem91.Group = ListViewGroup11
+        ListViewItem92.Group = ListViewGroup11
+        ListViewItem93.Group = ListViewGroup11
+        ListViewItem94.Group = ListViewGroup11
         Me.lst_about_video.Items.AddRange(New System.Windows.Forms.ListViewItem() {ListViewItem76, ListViewItem77, ListViewItem78, ListViewItem79, ListViewItem80, ListViewItem81, ListViewItem82, ListViewItem83, ListViewItem84, ListViewItem85, ListViewItem86, ListViewItem87, ListViewItem88, ListViewItem89, ListViewItem90, ListViewItem91, ListViewItem92, ListViewItem93, ListViewItem94})
         Me.lst_about_video.Location = New System.Drawing.Point(3, 4)
         Me.lst_about_video.MultiSelect = False
