@@ -122,8 +122,8 @@ Public Class ComputerInformation
     ''' </summary>
     Private Sub GetServiceInfo()
         Dim serviceQuery As New SelectQuery("Win32_Service")
-        Dim serviceSearcher As New ManagementObjectSearcher(serviceQuery)
-        For Each info In serviceSearcher.Get
+        Using serviceSearcher As New ManagementObjectSearcher(serviceQuery), serviceResults As ManagementObjectCollection = serviceSearcher.Get
+        For Each info In serviceResults
             If Not info Is Nothing Then
                 ' Each value has its own Try because a missing property makes ToString throw.
                 ' Adding "Unknown" instead of skipping keeps every list the same length and the
@@ -163,13 +163,14 @@ Public Class ComputerInformation
         If Not serviceSearcher Is Nothing Then
             serviceSearcher.Dispose()
         End If
+        End Using
 
     End Sub
 
     ''' <summary>
-    ''' Counts weeks from the day of the year, shifted by how many days the first of the month lies
-    ''' before the next Sunday. For example, day 10 in a month starting on Monday gives 10 - 6 = 4,
-    ''' which rounds up to week 1. Day 14 in a month starting on Sunday gives 14 / 7 = week 2.
+    ''' Counts weeks from the day of the year, shifted by how many days the first of the year lies
+    ''' before the next Sunday. For example, day 10 in a year starting on Monday gives 10 - 6 = 4,
+    ''' which rounds up to week 1. Day 14 in a year starting on Sunday gives 14 / 7 = week 2.
     ''' </summary>
     Public Shared Function GetWeekNumber(ByVal inDate As DateTime) As Integer
         Dim rn As Integer = 0
@@ -178,7 +179,7 @@ Public Class ComputerInformation
         Dim fdy As Date
         Try
             days = inDate.DayOfYear
-            fdy = New Date(inDate.Year, inDate.Month, 1)
+            fdy = New Date(inDate.Year, 1, 1)
             Select Case fdy.DayOfWeek
                 Case DayOfWeek.Sunday
                     rn = 0
