@@ -22,18 +22,18 @@ Public Class Installed_programs
                 Dim UninstallSubKeyName As String = UninstallSubKeyNames(Index)
                 ' GetValue returns Nothing when a value is missing, so any of these strings may be
                 ' Nothing rather than empty.
-                Dim displayname As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("DisplayName")))
-                Dim displayversion As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("DisplayVersion")))
-                Dim publisher As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("Publisher")))
-                Dim installdate As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("InstallDate")))
-                Dim displayicon As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("DisplayIcon")))
-                Dim uninstallstring As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("UninstallString")))
-                Dim helplink As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("HelpLink")))
-                Dim helptelephone As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("HelpTelephone")))
-                Dim urlinfoabout As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("URLInfoAbout")))
-                Dim urlupdateinfo As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("URLUpdateInfo")))
+                Dim displayname As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayName")))
+                Dim displayversion As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayVersion")))
+                Dim publisher As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "Publisher")))
+                Dim installdate As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "InstallDate")))
+                Dim displayicon As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayIcon")))
+                Dim uninstallstring As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "UninstallString")))
+                Dim helplink As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "HelpLink")))
+                Dim helptelephone As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "HelpTelephone")))
+                Dim urlinfoabout As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "URLInfoAbout")))
+                Dim urlupdateinfo As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "URLUpdateInfo")))
                 ' CStr turns a numeric registry value into text so Val can read it back below.
-                Dim estimatedsize As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("EstimatedSize")))
+                Dim estimatedsize As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "EstimatedSize")))
 
 
                 ' VB string comparison treats Nothing as "", so subkeys without a DisplayName are
@@ -63,7 +63,7 @@ Public Class Installed_programs
                         listItem.SubItems.Add("")
 
                     Else
-                        listItem.SubItems.Add(FormatBytes(EstSizeDouble))
+                        listItem.SubItems.Add(FormatBytes(EstSizeDouble * 1024))
 
                     End If
                     ' Column order is fixed: 5 icon, 6 uninstall string, 7 help link, 8 phone, 9
@@ -101,17 +101,17 @@ Public Class Installed_programs
             For Index As Integer = 0 To UninstallSubKeyNames.Length - 1
 
                 Dim UninstallSubKeyName As String = UninstallSubKeyNames(Index)
-                Dim displayname As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("DisplayName")))
-                Dim displayversion As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("DisplayVersion")))
-                Dim publisher As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("Publisher")))
-                Dim installdate As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("InstallDate")))
-                Dim displayicon As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("DisplayIcon")))
-                Dim uninstallstring As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("UninstallString")))
-                Dim helplink As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("HelpLink")))
-                Dim helptelephone As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("HelpTelephone")))
-                Dim urlinfoabout As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("URLInfoAbout")))
-                Dim urlupdateinfo As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("URLUpdateInfo")))
-                Dim estimatedsize As String = CStr(CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(UninstallInfoKey).OpenSubKey(UninstallSubKeyName).GetValue("EstimatedSize")))
+                Dim displayname As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayName")))
+                Dim displayversion As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayVersion")))
+                Dim publisher As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "Publisher")))
+                Dim installdate As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "InstallDate")))
+                Dim displayicon As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayIcon")))
+                Dim uninstallstring As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "UninstallString")))
+                Dim helplink As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "HelpLink")))
+                Dim helptelephone As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "HelpTelephone")))
+                Dim urlinfoabout As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "URLInfoAbout")))
+                Dim urlupdateinfo As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "URLUpdateInfo")))
+                Dim estimatedsize As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "EstimatedSize")))
 
 
                 ' Takes the first nine characters of the publisher, case-insensitively. For
@@ -137,7 +137,7 @@ Public Class Installed_programs
                         listItem.SubItems.Add("")
 
                     Else
-                        listItem.SubItems.Add(FormatBytes(EstSizeDouble))
+                        listItem.SubItems.Add(FormatBytes(EstSizeDouble * 1024))
 
                     End If
                     listItem.SubItems.Add(displayicon)
@@ -254,18 +254,38 @@ Public Class Installed_programs
     Public Sub icon_set()
         On Error GoTo 1
         If LCase(Trim(lbl_icon.Text)) <> "" Then
-            Dim fileIcon As Icon = Icon.ExtractAssociatedIcon(lbl_icon.Text)
-            PictureBox1.Image = fileIcon.ToBitmap
+            Dim fileIcon As Icon = Icon.ExtractAssociatedIcon(IconFilePath(lbl_icon.Text))
+            SetPictureIcon(fileIcon)
         Else
 
             Dim fileIcon As Icon = Icon.ExtractAssociatedIcon(Environment.SystemDirectory & "\msiexec.exe")
-            PictureBox1.Image = fileIcon.ToBitmap
+            SetPictureIcon(fileIcon)
         End If
         Exit Sub
 1:
         Dim icon1 As Icon = Icon.ExtractAssociatedIcon(Environment.SystemDirectory & "\msiexec.exe")
-        PictureBox1.Image = icon1.ToBitmap
+        SetPictureIcon(icon1)
     End Sub
+
+    Private Sub SetPictureIcon(ByVal fileIcon As Icon)
+        Dim oldImage As Image = PictureBox1.Image
+        PictureBox1.Image = fileIcon.ToBitmap
+        fileIcon.Dispose()
+        If oldImage IsNot Nothing AndAlso oldImage IsNot PictureBox2.Image Then oldImage.Dispose()
+    End Sub
+
+    Private Shared Function IconFilePath(ByVal iconText As String) As String
+        Dim iconPath As String = Trim(iconText)
+        Dim comma As Integer = iconPath.LastIndexOf(","c)
+        If comma > 0 AndAlso IsNumeric(iconPath.Substring(comma + 1)) Then iconPath = iconPath.Substring(0, comma)
+        Return Trim(iconPath).Trim(""""c)
+    End Function
+
+    Private Shared Function ReadUninstallValue(ByVal UninstallKey As Microsoft.Win32.RegistryKey, ByVal subKeyName As String, ByVal valueName As String) As Object
+        Using SubKey As Microsoft.Win32.RegistryKey = UninstallKey.OpenSubKey(subKeyName)
+            Return SubKey.GetValue(valueName)
+        End Using
+    End Function
 
 
     ''' <summary>
@@ -324,15 +344,15 @@ Public Class Installed_programs
     ''' text is "Unknown", this click does not fire.
     ''' </summary>
     Private Sub lbl_update_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbl_update.Click
-        ShellExecute(Me.Handle.ToInt32, "open", Trim(LCase(lbl_update.Text)), "", "", 1)
+        ShellExecute(Me.Handle.ToInt32, "open", Trim(lbl_update.Text), "", "", 1)
     End Sub
 
     Private Sub lbl_help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbl_help.Click
-        ShellExecute(Me.Handle.ToInt32, "open", Trim(LCase(lbl_help.Text)), "", "", 1)
+        ShellExecute(Me.Handle.ToInt32, "open", Trim(lbl_help.Text), "", "", 1)
     End Sub
 
     Private Sub lbl_about_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbl_about.Click
-        ShellExecute(Me.Handle.ToInt32, "open", Trim(LCase(lbl_about.Text)), "", "", 1)
+        ShellExecute(Me.Handle.ToInt32, "open", Trim(lbl_about.Text), "", "", 1)
     End Sub
 
     Private Sub lstfilter_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstfilter.DoubleClick
@@ -399,7 +419,7 @@ Public Class Installed_programs
                         lbl_update.Enabled = False
                     End If
                     If lvi1.SubItems(4).Text <> LCase(Trim("")) Then
-                        lbl_size.Text = CStr(Trim(lvi1.SubItems(4).Text) & " " & "MB")
+                        lbl_size.Text = CStr(Trim(lvi1.SubItems(4).Text))
                     Else
 
                         lbl_size.Text = "Unknown"
