@@ -699,7 +699,7 @@ Partial Class Process_count
         Me.lbl_pro_info.Name = "lbl_pro_info"
         Me.lbl_pro_info.Size = New System.Drawing.Size(14, 14)
         Me.lbl_pro_info.TabIndex = 46
-        Me.lbl_pro_info.Text = "1"
+        Me.lbl_pro_info.Text = "0"
         Me.lbl_pro_info.Visible = False
         '
         'txterr

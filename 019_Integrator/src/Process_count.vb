@@ -49,7 +49,24 @@ Public Class Process_count
         ' Order matters: get_process_info_a_z refills lvModules, whose first row gives the path
         ' that the next four steps read from lbl_filename.
         get_process_details()
+        lvModules.Items.Clear()
         get_process_info_a_z()
+        If lvModules.Items.Count = 0 Then
+            lbl_startedon.Text = ""
+            lbl_mod_count.Text = ""
+            lbl_priroty.Text = ""
+            lbl_thread_count.Text = ""
+            lbl_window_title.Text = ""
+            lbl_filename.Text = ""
+            lbl_prog_name.Text = ""
+            lbl_publisher.Text = ""
+            lbl_version.Text = ""
+            lbl_descritpion.Text = ""
+            lbl_copyright.Text = ""
+            lbl_product_name.Text = ""
+            PictureBox1.Visible = False
+            Exit Sub
+        End If
         lbl_filename.Text = lvModules.Items(0).SubItems(1).Text()
         lbl_prog_name.Text = My.Computer.FileSystem.GetFileInfo(lbl_filename.Text).Name
         icon_set()
@@ -303,13 +320,13 @@ Err:    icon1 = System.Drawing.Icon.ExtractAssociatedIcon(Environment.SystemDire
     Private Shared Function FormatBytes(ByVal bytes As Double) As String
         Dim value As Double
 
-        ' From 1024 to 1 GiB - 1 the size is shown in KB. Example: 5,242,880 bytes gives "5,120
-        ' KB". Zero gives "0 bytes". 1 to 1023 bytes and 1 GiB or more give an empty string.
-        If bytes >= 1024 And bytes <= (1024 * 1024 * 1024 - 1) Then
+        ' From 1024 bytes up the size is shown in KB. Example: 5,242,880 bytes gives "5,120
+        ' KB". 0 to 1023 bytes are shown in bytes, e.g. zero gives "0 bytes".
+        If bytes >= 1024 Then
             value = bytes / 1024
 
             Return String.Format("{0:N0}", value) & " KB"
-        ElseIf bytes = 0 And bytes <= 1023 Then
+        ElseIf bytes >= 0 And bytes <= 1023 Then
 
             value = bytes
             Return String.Format("{0:N0}", bytes) & " bytes"
@@ -421,9 +438,9 @@ Err:    icon1 = System.Drawing.Icon.ExtractAssociatedIcon(Environment.SystemDire
         Dim MemUsed As ULong
         Dim MemTotal As ULong = My.Computer.Info.TotalPhysicalMemory
         Dim MemAvailable As ULong = My.Computer.Info.AvailablePhysicalMemory
-        ' This is the share of physical memory still available. Example: 4 GB free of 16 GB gives
-        ' 25.
-        Dim MemPercentage As Long = MemAvailable / MemTotal * 100
+        ' This is the share of physical memory in use. Example: 4 GB free of 16 GB gives
+        ' 75.
+        Dim MemPercentage As Long = (MemTotal - MemAvailable) / MemTotal * 100
         ToolStripProgressBarCpu.Value = Fix(PerformanceCounter1.NextValue())
         processorTime = Me.ToolStripProgressBarCpu.Value
         StatusLabelComputerStatus.Text = " CPU Usage: " & processorTime.ToString("00") & "%, " & "  Memory Usage: " & MemPercentage.ToString("00") & "%,"
@@ -446,8 +463,8 @@ Err:    icon1 = System.Drawing.Icon.ExtractAssociatedIcon(Environment.SystemDire
             End Try
 
 
-            ' ParentProcess is set only after the access check passes. On denial the earlier
-            ' module list stays.
+            ' ParentProcess is set only after the access check passes. On denial the module
+            ' list is not refilled.
             ParentProcess = currentProcess
             RefreshModules()
         Catch ex As Exception
@@ -524,7 +541,12 @@ Err:    icon1 = System.Drawing.Icon.ExtractAssociatedIcon(Environment.SystemDire
         Panel1.Left = Me.Width - Panel1.Width
         Group_info.Height = lvProcesses.Height
         Group_info.Top = lvProcesses.Top
-        allign_pro_info()
+        If lbl_pro_info.Text = "1" Then
+            Group_info.Left = Me.Width - Group_info.Width
+        ElseIf lbl_pro_info.Text = "0" Then
+            Group_info.Left = Me.Width - (Group_info.Width - 235)
+        End If
+        lvProcesses.Width = Group_info.Left - 13
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -532,8 +554,8 @@ Err:    icon1 = System.Drawing.Icon.ExtractAssociatedIcon(Environment.SystemDire
     End Sub
 
     Private Sub allign_pro_info()
-        ' lbl_pro_info holds the panel state as "0" or "1" and starts at "1". Every call flips it,
-        ' including the call from each resize. "1" shows the file-info panel. "0" hides it and
+        ' lbl_pro_info holds the panel state as "0" or "1" and starts at "0". Every call flips it.
+        ' "1" shows the file-info panel. "0" hides it and
         ' moves Group_info 235 pixels less to the left.
         If lbl_pro_info.Text = "0" Then
             lbl_pro_info.Text = "1"
