@@ -18,7 +18,7 @@ Public Class Startup_programs
 
             Try
                 Dim rk As RegistryKey
-                rk = Registry.LocalMachine.OpenSubKey(reg_key_path)
+                rk = key
                 ' If the key does not exist, OpenSubKey returns Nothing and GetValueNames throws.
                 ' The catch then leaves this source out, and the other sources still load.
                 Dim app_names As String() = rk.GetValueNames
@@ -63,7 +63,7 @@ Public Class Startup_programs
 
             Using key As RegistryKey = Registry.LocalMachine.OpenSubKey(reg_key_path) 'open the main key of the  registry
                 Dim rk As RegistryKey
-                rk = Registry.LocalMachine.OpenSubKey(reg_key_path)
+                rk = key
                 Dim app_names As String() = rk.GetValueNames
                 For Each sk_name As String In app_names
                     Dim entry As New ListViewItem
@@ -94,7 +94,7 @@ Public Class Startup_programs
 
             Using key As RegistryKey = Registry.LocalMachine.OpenSubKey(reg_key_path) 'open the main key of the  registry
                 Dim rk As RegistryKey
-                rk = Registry.LocalMachine.OpenSubKey(reg_key_path)
+                rk = key
                 Dim app_names As String() = rk.GetValueNames
                 For Each sk_name As String In app_names
                     Dim entry As New ListViewItem
@@ -123,7 +123,7 @@ Public Class Startup_programs
 
             Using key As RegistryKey = Registry.LocalMachine.OpenSubKey(reg_key_path) 'open the main key of the  registry
                 Dim rk As RegistryKey
-                rk = Registry.LocalMachine.OpenSubKey(reg_key_path)
+                rk = key
                 Dim app_names As String() = rk.GetValueNames
                 For Each sk_name As String In app_names
                     Dim entry As New ListViewItem
@@ -153,7 +153,7 @@ Public Class Startup_programs
 
             Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(reg_key_path) 'open the main key of the  registry
                 Dim rk As RegistryKey
-                rk = Registry.CurrentUser.OpenSubKey(reg_key_path)
+                rk = key
                 Dim app_names As String() = rk.GetValueNames
                 For Each sk_name As String In app_names
                     Dim entry As New ListViewItem
@@ -180,7 +180,7 @@ Public Class Startup_programs
 
             Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(reg_key_path) 'open the main key of the  registry
                 Dim rk As RegistryKey
-                rk = Registry.CurrentUser.OpenSubKey(reg_key_path)
+                rk = key
                 Dim app_names As String() = rk.GetValueNames
                 For Each sk_name As String In app_names
                     Dim entry As New ListViewItem
@@ -207,7 +207,7 @@ Public Class Startup_programs
 
             Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(reg_key_path) 'open the main key of the  registry
                 Dim rk As RegistryKey
-                rk = Registry.CurrentUser.OpenSubKey(reg_key_path)
+                rk = key
                 Dim app_names As String() = rk.GetValueNames
                 For Each sk_name As String In app_names
                     Dim entry As New ListViewItem
@@ -234,7 +234,7 @@ Public Class Startup_programs
 
             Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(reg_key_path) 'open the main key of the  registry
                 Dim rk As RegistryKey
-                rk = Registry.CurrentUser.OpenSubKey(reg_key_path)
+                rk = key
                 Dim app_names As String() = rk.GetValueNames
                 For Each sk_name As String In app_names
                     Dim entry As New ListViewItem
@@ -383,7 +383,7 @@ Public Class Startup_programs
                 regi.create_startup_allusers_run(item.Text, item.SubItems(1).Text)
             ElseIf path_name = "All Users\RunOnce" Then
                 regi.delete_all_user_run_once(item.Text)
-                regi.create_startup_allusers_run_once_disabled(item.Text, item.SubItems(1).Text)
+                regi.create_startup_allusers_run_once(item.Text, item.SubItems(1).Text)
             ElseIf path_name = "All Users\Run Disabled" Then
                 ' The enabled copy is written before the disabled one is removed. If the delete
                 ' fails, the entry exists in both keys rather than in neither.
@@ -393,10 +393,10 @@ Public Class Startup_programs
                 regi.create_startup_allusers_run_once(item.Text, item.SubItems(1).Text)
                 regi.delete_all_user_run_once_disabled(item.Text)
             ElseIf path_name = "Current User\Run" Then
-                regi.create_startup_current_user_run_disabled(item.Text, item.SubItems(1).Text)
+                regi.delete_current_user_run(item.Text)
                 regi.create_startup_current_user_run(item.Text, item.SubItems(1).Text)
             ElseIf path_name = "Current User\RunOnce" Then
-                regi.create_startup_current_user_run_once_disabled(item.Text, item.SubItems(1).Text)
+                regi.delete_current_user_run_once(item.Text)
                 regi.create_startup_current_user_run_once(item.Text, item.SubItems(1).Text)
             ElseIf path_name = "Current User\Run Disabled" Then
                 regi.create_startup_current_user_run(item.Text, item.SubItems(1).Text)
@@ -422,7 +422,7 @@ Public Class Startup_programs
                 regi.create_startup_allusers_run_disabled(item.Text, item.SubItems(1).Text)
             ElseIf path_name = "All Users\RunOnce Disabled" Then
                 regi.delete_all_user_run_once_disabled(item.Text)
-                regi.create_startup_current_user_run_once(item.Text, item.SubItems(1).Text)
+                regi.create_startup_allusers_run_once_disabled(item.Text, item.SubItems(1).Text)
             ElseIf path_name = "Current User\Run" Then
                 regi.delete_current_user_run(item.Text)
                 regi.create_startup_current_user_run_disabled(item.Text, item.SubItems(1).Text)
@@ -430,11 +430,11 @@ Public Class Startup_programs
                 regi.delete_current_user_run_once(item.Text)
                 regi.create_startup_current_user_run_once_disabled(item.Text, item.SubItems(1).Text)
             ElseIf path_name = "Current User\Run Disabled" Then
-                regi.delete_current_user_run(item.Text)
+                regi.delete_current_user_run_disabled(item.Text)
                 regi.create_startup_current_user_run_disabled(item.Text, item.SubItems(1).Text)
             ElseIf path_name = "Current User\RunOnce Disabled" Then
-                regi.delete_current_user_run_once(item.Text)
-                regi.create_startup_current_user_run_once(item.Text, item.SubItems(1).Text)
+                regi.delete_current_user_run_once_disabled(item.Text)
+                regi.create_startup_current_user_run_once_disabled(item.Text, item.SubItems(1).Text)
             End If
         Next
         refresh_form()
