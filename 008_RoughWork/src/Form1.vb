@@ -718,11 +718,11 @@ L0:
 
             If value.Contains("-") Then
                 Dim len1, len2 As Integer
-                len1 = value.IndexOf("-")
+                len1 = value.IndexOf(" -")
                 len2 = value.IndexOf(".")
 
                 If len1 > len2 Then
-                    value = value.Substring(0, len1 - 1)
+                    value = value.Substring(0, len1)
                 End If
 
 

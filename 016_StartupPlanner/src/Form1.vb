@@ -653,15 +653,15 @@ Public Class Form1
         If value.Contains("""") Then
             value = value.Replace("""", "")
         End If
-        ' A dash only counts as an argument when it comes after the first dot, so a dash in a
-        ' folder name such as C:\my-tools\run.exe is kept. With no dot at all, IndexOf gives -1
-        ' and any dash cuts. Example: C:\Tools\run.exe -quiet is cut at the dash, and the extra -1
-        ' drops the space before it.
+        ' A dash only counts as an argument when a space comes before it and it comes after the
+        ' first dot, so a dash in a name such as C:\my.tools\run-x.exe is kept. With no dot at
+        ' all, IndexOf gives -1 and any " -" cuts. Example: C:\Tools\run.exe -quiet is cut at the
+        ' space before the dash.
         If value.Contains("-") Then
-            position = value.IndexOf("-")
+            position = value.IndexOf(" -")
             Dim position2 As Integer = value.IndexOf(".")
             If position > position2 And position > 0 Then
-                value = value.Substring(0, position - 1)
+                value = value.Substring(0, position)
             End If
         End If
         If value.IndexOf("/") > 0 Then
