@@ -1623,6 +1623,7 @@ Public Class MainForm
         lv_files2.Items.Clear()
         Dim parts() As String
         If File.Exists(txtFile) Then
+            Dim restore_needed As Boolean = False
             Using reader As New StreamReader(txtFile)
                 Do While Not reader.EndOfStream
                     Dim line As String = reader.ReadLine()
@@ -1631,11 +1632,14 @@ Public Class MainForm
                         lv_files2.Items.Add(New ListViewItem(parts))
                     Else
                         ' A line without exactly one ";" rewrites ftype.dll from the
-                        ' RichTextBox1 defaults, and reading of the current stream carries on.
-                        restore_extenstion()
+                        ' RichTextBox1 defaults once the file is closed; reading carries on.
+                        restore_needed = True
                     End If
                 Loop
             End Using
+            If restore_needed Then
+                restore_extenstion()
+            End If
         Else
             RichTextBox1.SaveFile(txtFile)
         End If
@@ -1659,12 +1663,13 @@ Public Class MainForm
 
     ''' <summary>
     ''' Saved as plain text so the lines keep the "extension;description" form. A failed write
-    ''' is ignored.
+    ''' is shown.
     ''' </summary>
     Public Sub restore_extenstion()
         Try
             RichTextBox1.SaveFile(txtFile, RichTextBoxStreamType.PlainText)
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation, "Error")
         End Try
     End Sub
 
