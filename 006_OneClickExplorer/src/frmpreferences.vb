@@ -230,9 +230,9 @@ Class frmpreferences
             Else
                 Dim msgconfirm As Object = MsgBox("Are you sure you want to delete this shortcut! : " & lst.Text, vbInformation + vbYesNo, "Confirm")
                 If msgconfirm = vbYes Then
-                    ' The file name is the list text, which get_explorer_itms took from the file
-                    ' itself.
-                    My.Computer.FileSystem.DeleteFile((My.Computer.FileSystem.CurrentDirectory & "\ocefiles\" & lst.Text))
+                    ' The file is the one get_explorer_itms listed, kept in the row's Tag, also
+                    ' where it lies in a subfolder of ocefiles.
+                    My.Computer.FileSystem.DeleteFile(lst.Tag)
                     refresh_form()
                 End If
 
@@ -307,7 +307,8 @@ Class frmpreferences
         For Each listitm As String In My.Computer.FileSystem.GetFiles(DirectoryPath, Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, "*.*")
             list = New System.Windows.Forms.ListViewItem
             list.Text = My.Computer.FileSystem.GetFileInfo(listitm).Name
-            FilePath = My.Computer.FileSystem.CurrentDirectory & "\ocefiles\" & Trim(LCase(list.Text))
+            list.Tag = listitm
+            FilePath = listitm
             Dim read = My.Computer.FileSystem.ReadAllText(FilePath)
             list.SubItems.Add(read.ToString)
             Try
