@@ -104,7 +104,7 @@ Public Class frm_pw
             For i = 1 To toEncrypt.Length
                 If (Convert.ToInt32(toEncrypt(i - 1)) < 128) Then
                     encryptString = Convert.ToString(Convert.ToInt32(toEncrypt(i - 1)) + 100)
-                ElseIf (Convert.ToInt32(toEncrypt(i - 1)) > 128) Then
+                ElseIf (Convert.ToInt32(toEncrypt(i - 1)) >= 128) Then
                     encryptString = Convert.ToString(Convert.ToInt32(toEncrypt(i - 1)) - 100)
                 End If
                 toEncrypt = toEncrypt.Remove(i - 1, 1).Insert(i - 1, ChrW(encryptString).ToString)

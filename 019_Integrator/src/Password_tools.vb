@@ -240,7 +240,7 @@ Public Class Password_tools
         For ctr = 1 To toEncrypt.Length
             If Convert.ToInt32(toEncrypt.Chars(ctr - 1)) < 128 Then
                 original_pass = Convert.ToString(Convert.ToInt32(toEncrypt.Chars(ctr - 1)) + 100)
-            ElseIf Convert.ToInt32(toEncrypt.Chars(ctr - 1)) > 128 Then
+            ElseIf Convert.ToInt32(toEncrypt.Chars(ctr - 1)) >= 128 Then
                 original_pass = Convert.ToString(Convert.ToInt32(toEncrypt.Chars(ctr - 1)) - 100)
 
             End If
