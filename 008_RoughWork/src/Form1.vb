@@ -49,17 +49,19 @@ Partial Public Class form1
                 ' Name of the sub-key
                 Dim sub_key_temp As String = keynames(i)
                 ' get the information of the program 
-                Dim prg As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("DisplayName"))
-                Dim version As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("DisplayVersion"))
-                Dim publisher As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("Publisher"))
-                Dim installed As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("InstallDate"))
-                Dim icon_file As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("DisplayIcon"))
-                Dim uninstall_path As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("UninstallString"))
-                Dim helpLink As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("HelpLink"))
-                Dim helpTelephone As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("HelpTelephone"))
-                Dim helpAbout As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("URLInfoAbout"))
-                Dim helpUpdates As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("URLUpdateInfo"))
-                Dim est_size As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("EstimatedSize"))
+                Dim sub_key As RegistryKey = key.OpenSubKey(sub_key_temp)
+                Dim prg As String = CStr(sub_key.GetValue("DisplayName"))
+                Dim version As String = CStr(sub_key.GetValue("DisplayVersion"))
+                Dim publisher As String = CStr(sub_key.GetValue("Publisher"))
+                Dim installed As String = CStr(sub_key.GetValue("InstallDate"))
+                Dim icon_file As String = CStr(sub_key.GetValue("DisplayIcon"))
+                Dim uninstall_path As String = CStr(sub_key.GetValue("UninstallString"))
+                Dim helpLink As String = CStr(sub_key.GetValue("HelpLink"))
+                Dim helpTelephone As String = CStr(sub_key.GetValue("HelpTelephone"))
+                Dim helpAbout As String = CStr(sub_key.GetValue("URLInfoAbout"))
+                Dim helpUpdates As String = CStr(sub_key.GetValue("URLUpdateInfo"))
+                Dim est_size As String = CStr(sub_key.GetValue("EstimatedSize"))
+                sub_key.Close()
 
                 ' A missing DisplayName comes back as Nothing, and VB string comparison treats
                 ' that as equal to "", so entries without a name are skipped.
@@ -148,17 +150,19 @@ Partial Public Class form1
                 ' Name of the sub-key
                 Dim sub_key_temp As String = keynames(i)
                 ' get the information of the program 
-                Dim prg As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("DisplayName"))
-                Dim version As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("DisplayVersion"))
-                Dim publisher As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("Publisher"))
-                Dim installed As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("InstallDate"))
-                Dim icon_file As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("DisplayIcon"))
-                Dim uninstall_path As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("UninstallString"))
-                Dim helpLink As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("HelpLink"))
-                Dim helpTelephone As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("HelpTelephone"))
-                Dim helpAbout As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("URLInfoAbout"))
-                Dim helpUpdates As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("URLUpdateInfo"))
-                Dim est_size As String = CStr(Registry.LocalMachine.OpenSubKey(keyHandle).OpenSubKey(sub_key_temp).GetValue("EstimatedSize"))
+                Dim sub_key As RegistryKey = key.OpenSubKey(sub_key_temp)
+                Dim prg As String = CStr(sub_key.GetValue("DisplayName"))
+                Dim version As String = CStr(sub_key.GetValue("DisplayVersion"))
+                Dim publisher As String = CStr(sub_key.GetValue("Publisher"))
+                Dim installed As String = CStr(sub_key.GetValue("InstallDate"))
+                Dim icon_file As String = CStr(sub_key.GetValue("DisplayIcon"))
+                Dim uninstall_path As String = CStr(sub_key.GetValue("UninstallString"))
+                Dim helpLink As String = CStr(sub_key.GetValue("HelpLink"))
+                Dim helpTelephone As String = CStr(sub_key.GetValue("HelpTelephone"))
+                Dim helpAbout As String = CStr(sub_key.GetValue("URLInfoAbout"))
+                Dim helpUpdates As String = CStr(sub_key.GetValue("URLUpdateInfo"))
+                Dim est_size As String = CStr(sub_key.GetValue("EstimatedSize"))
+                sub_key.Close()
 
                 ' Hides entries whose publisher starts with "microsoft" in any case, so "Microsoft
                 ' Corporation" is filtered out.
