@@ -773,7 +773,7 @@ Partial Class MainForm
         Me.lbl_pro_info.Name = "lbl_pro_info"
         Me.lbl_pro_info.Size = New System.Drawing.Size(13, 15)
         Me.lbl_pro_info.TabIndex = 46
-        Me.lbl_pro_info.Text = "1"
+        Me.lbl_pro_info.Text = "0"
         Me.lbl_pro_info.Visible = False
         '
         'txterr

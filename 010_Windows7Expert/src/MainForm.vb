@@ -113,7 +113,26 @@ Public Class MainForm
     Private Sub lvProcesses_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvProcesses.SelectedIndexChanged
         Try
             get_process_details()           'Calling Process Details
+            lvModules.Items.Clear()
             get_process_info_a_z()          'Selecting Name based
+            If lvModules.Items.Count = 0 Then
+                ' The modules could not be read: no earlier process's details stay on show.
+                lbl_startedon.Text = ""
+                lbl_mod_count.Text = ""
+                lbl_priroty.Text = ""
+                lbl_thread_count.Text = ""
+                lbl_window_title.Text = ""
+                lbl_filename.Text = ""
+                lbl_prog_name.Text = ""
+                lbl_publisher.Text = ""
+                lbl_version.Text = ""
+                lbl_descritpion.Text = ""
+                lbl_copyright.Text = ""
+                lbl_product_name.Text = ""
+                lbl_trademarks.Text = ""
+                PictureBox1.Visible = False
+                Exit Sub
+            End If
             lbl_filename.Text = lvModules.Items(0).SubItems(1).Text ' Display the Process FileLocation
             lbl_prog_name.Text = My.Computer.FileSystem.GetFileInfo(lbl_filename.Text).Name 'Getting the File Infomation
             icon_set()                      'Calling the Icon Set Function
@@ -694,7 +713,12 @@ icon_errorHandler: 'Incase of Error
         Panel1.Left = (Me.Width - Panel1.Width)
         Group_info.Height = lvProcesses.Height
         Group_info.Top = lvProcesses.Top
-        allign_pro_info()
+        If lbl_pro_info.Text = "1" Then
+            Group_info.Left = Me.Width - Group_info.Width
+        ElseIf lbl_pro_info.Text = "0" Then
+            Group_info.Left = Me.Width - (Group_info.Width - 235)
+        End If
+        lvProcesses.Width = Group_info.Left - 13
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -703,7 +727,7 @@ icon_errorHandler: 'Incase of Error
     ''' <summary>
     ''' The hidden lbl_pro_info holds the panel state as "1" or "0", and each call flips it. When
     ''' hidden, Group_info.Left is Width minus 42 (277 - 235), leaving only the Details strip on
-    ''' screen. Resize also calls this, so every resize flips the state.
+    ''' screen.
     ''' </summary>
     Private Sub allign_pro_info()
         If lbl_pro_info.Text = "0" Then
