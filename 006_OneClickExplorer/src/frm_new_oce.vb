@@ -265,7 +265,7 @@ Public Class frm_new_oce
                 str = My.Computer.FileSystem.ReadAllText(ocefiles)
                 ShellExecute(Me.Handle.ToInt32, "open", str, "", "", 1)
             Catch ex As Exception
-                ShellExecute(Me.Handle.ToInt32, "open", Trim(LCase(txtsearch.Text)), "", "", 1)
+                ShellExecute(Me.Handle.ToInt32, "open", Trim(txtsearch.Text), "", "", 1)
             End Try
         End If
     End Sub

@@ -481,16 +481,16 @@ L0:
     End Sub
 
     Private Sub lbl_update_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl_update.Click
-        ' Opens the lowercased link text through the shell's default handler for it.
-        ShellExecute(Me.Handle.ToInt32, "open", Trim(LCase(lbl_update.Text)), "", "", 1)
+        ' Opens the link text through the shell's default handler for it.
+        ShellExecute(Me.Handle.ToInt32, "open", Trim(lbl_update.Text), "", "", 1)
     End Sub
 
     Private Sub lbl_help_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl_help.Click
-        ShellExecute(Me.Handle.ToInt32, "open", Trim(LCase(lbl_help.Text)), "", "", 1)
+        ShellExecute(Me.Handle.ToInt32, "open", Trim(lbl_help.Text), "", "", 1)
     End Sub
 
     Private Sub lbl_about_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl_about.Click
-        ShellExecute(Me.Handle.ToInt32, "open", Trim(LCase(lbl_about.Text)), "", "", 1)
+        ShellExecute(Me.Handle.ToInt32, "open", Trim(lbl_about.Text), "", "", 1)
     End Sub
 
     ''' <summary>
