@@ -22,18 +22,18 @@ Public Class Installed_programs
                 Dim UninstallSubKeyName As String = UninstallSubKeyNames(Index)
                 ' GetValue returns Nothing when a value is missing, so any of these strings may be
                 ' Nothing rather than empty.
-                Dim displayname As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayName")))
-                Dim displayversion As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayVersion")))
-                Dim publisher As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "Publisher")))
-                Dim installdate As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "InstallDate")))
-                Dim displayicon As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayIcon")))
-                Dim uninstallstring As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "UninstallString")))
-                Dim helplink As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "HelpLink")))
-                Dim helptelephone As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "HelpTelephone")))
-                Dim urlinfoabout As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "URLInfoAbout")))
-                Dim urlupdateinfo As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "URLUpdateInfo")))
+                Dim displayname As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayName"))
+                Dim displayversion As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayVersion"))
+                Dim publisher As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "Publisher"))
+                Dim installdate As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "InstallDate"))
+                Dim displayicon As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayIcon"))
+                Dim uninstallstring As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "UninstallString"))
+                Dim helplink As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "HelpLink"))
+                Dim helptelephone As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "HelpTelephone"))
+                Dim urlinfoabout As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "URLInfoAbout"))
+                Dim urlupdateinfo As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "URLUpdateInfo"))
                 ' CStr turns a numeric registry value into text so Val can read it back below.
-                Dim estimatedsize As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "EstimatedSize")))
+                Dim estimatedsize As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "EstimatedSize"))
 
 
                 ' VB string comparison treats Nothing as "", so subkeys without a DisplayName are
@@ -101,17 +101,17 @@ Public Class Installed_programs
             For Index As Integer = 0 To UninstallSubKeyNames.Length - 1
 
                 Dim UninstallSubKeyName As String = UninstallSubKeyNames(Index)
-                Dim displayname As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayName")))
-                Dim displayversion As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayVersion")))
-                Dim publisher As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "Publisher")))
-                Dim installdate As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "InstallDate")))
-                Dim displayicon As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayIcon")))
-                Dim uninstallstring As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "UninstallString")))
-                Dim helplink As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "HelpLink")))
-                Dim helptelephone As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "HelpTelephone")))
-                Dim urlinfoabout As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "URLInfoAbout")))
-                Dim urlupdateinfo As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "URLUpdateInfo")))
-                Dim estimatedsize As String = CStr(CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "EstimatedSize")))
+                Dim displayname As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayName"))
+                Dim displayversion As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayVersion"))
+                Dim publisher As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "Publisher"))
+                Dim installdate As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "InstallDate"))
+                Dim displayicon As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "DisplayIcon"))
+                Dim uninstallstring As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "UninstallString"))
+                Dim helplink As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "HelpLink"))
+                Dim helptelephone As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "HelpTelephone"))
+                Dim urlinfoabout As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "URLInfoAbout"))
+                Dim urlupdateinfo As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "URLUpdateInfo"))
+                Dim estimatedsize As String = CStr(ReadUninstallValue(UninstallKey, UninstallSubKeyName, "EstimatedSize"))
 
 
                 ' Takes the first nine characters of the publisher, case-insensitively. For
