@@ -17,11 +17,9 @@ Public Class Startup_programs
         Using key As RegistryKey = Registry.LocalMachine.OpenSubKey(reg_key_path) 'open the main key of the  registry
 
             Try
-                Dim rk As RegistryKey
-                rk = key
                 ' If the key does not exist, OpenSubKey returns Nothing and GetValueNames throws.
                 ' The catch then leaves this source out, and the other sources still load.
-                Dim app_names As String() = rk.GetValueNames
+                Dim app_names As String() = key.GetValueNames
                 For Each sk_name As String In app_names
                     Dim entry As New ListViewItem
 
@@ -32,7 +30,7 @@ Public Class Startup_programs
                         ' The Target column holds the value's string data. Enable and disable
                         ' write this column back as the command, so the text shown is the text
                         ' that gets stored.
-                        entry.SubItems.Add(rk.GetValue(sk_name).ToString)
+                        entry.SubItems.Add(key.GetValue(sk_name).ToString)
                         ' This Location text is the key that delete_startup_values,
                         ' enable_contents and disable_contents match on. A different spelling here
                         ' means those actions do nothing for the row.
@@ -62,15 +60,13 @@ Public Class Startup_programs
         Try
 
             Using key As RegistryKey = Registry.LocalMachine.OpenSubKey(reg_key_path) 'open the main key of the  registry
-                Dim rk As RegistryKey
-                rk = key
-                Dim app_names As String() = rk.GetValueNames
+                Dim app_names As String() = key.GetValueNames
                 For Each sk_name As String In app_names
                     Dim entry As New ListViewItem
 
                     If LCase(Trim(sk_name)) <> "" Then
                         entry.Text = sk_name.ToString
-                        entry.SubItems.Add(rk.GetValue(sk_name).ToString)
+                        entry.SubItems.Add(key.GetValue(sk_name).ToString)
                         entry.SubItems.Add("All Users\RunOnce")
                         entry.Checked = True
                         lst_programs.Items.Add(entry)
@@ -93,15 +89,13 @@ Public Class Startup_programs
             reg_key_path = "SOFTWARE\Microsoft\Windows\CurrentVersion\Run-"
 
             Using key As RegistryKey = Registry.LocalMachine.OpenSubKey(reg_key_path) 'open the main key of the  registry
-                Dim rk As RegistryKey
-                rk = key
-                Dim app_names As String() = rk.GetValueNames
+                Dim app_names As String() = key.GetValueNames
                 For Each sk_name As String In app_names
                     Dim entry As New ListViewItem
 
                     If LCase(Trim(sk_name)) <> "" Then
                         entry.Text = sk_name.ToString
-                        entry.SubItems.Add(rk.GetValue(sk_name).ToString)
+                        entry.SubItems.Add(key.GetValue(sk_name).ToString)
                         entry.SubItems.Add("All Users\Run Disabled")
                         entry.Checked = False
                         lst_programs.Items.Add(entry)
@@ -122,15 +116,13 @@ Public Class Startup_programs
             reg_key_path = "SOFTWARE\Microsoft\Windows\CurrentVersion\RunOnce-"
 
             Using key As RegistryKey = Registry.LocalMachine.OpenSubKey(reg_key_path) 'open the main key of the  registry
-                Dim rk As RegistryKey
-                rk = key
-                Dim app_names As String() = rk.GetValueNames
+                Dim app_names As String() = key.GetValueNames
                 For Each sk_name As String In app_names
                     Dim entry As New ListViewItem
 
                     If LCase(Trim(sk_name)) <> "" Then
                         entry.Text = sk_name.ToString
-                        entry.SubItems.Add(rk.GetValue(sk_name).ToString)
+                        entry.SubItems.Add(key.GetValue(sk_name).ToString)
                         entry.SubItems.Add("All Users\RunOnce Disabled")
                         entry.Checked = False
                         lst_programs.Items.Add(entry)
@@ -152,14 +144,12 @@ Public Class Startup_programs
             reg_key_path = "SOFTWARE\Microsoft\Windows\CurrentVersion\Run"
 
             Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(reg_key_path) 'open the main key of the  registry
-                Dim rk As RegistryKey
-                rk = key
-                Dim app_names As String() = rk.GetValueNames
+                Dim app_names As String() = key.GetValueNames
                 For Each sk_name As String In app_names
                     Dim entry As New ListViewItem
                     If LCase(Trim(sk_name)) <> "" Then
                         entry.Text = sk_name.ToString
-                        entry.SubItems.Add(rk.GetValue(sk_name).ToString)
+                        entry.SubItems.Add(key.GetValue(sk_name).ToString)
                         entry.SubItems.Add("Current User\Run")
                         entry.Checked = True
                         lst_programs.Items.Add(entry)
@@ -179,14 +169,12 @@ Public Class Startup_programs
             reg_key_path = "SOFTWARE\Microsoft\Windows\CurrentVersion\RunOnce"
 
             Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(reg_key_path) 'open the main key of the  registry
-                Dim rk As RegistryKey
-                rk = key
-                Dim app_names As String() = rk.GetValueNames
+                Dim app_names As String() = key.GetValueNames
                 For Each sk_name As String In app_names
                     Dim entry As New ListViewItem
                     If LCase(Trim(sk_name)) <> "" Then
                         entry.Text = sk_name.ToString
-                        entry.SubItems.Add(rk.GetValue(sk_name).ToString)
+                        entry.SubItems.Add(key.GetValue(sk_name).ToString)
                         entry.SubItems.Add("Current User\RunOnce")
                         entry.Checked = True
                         lst_programs.Items.Add(entry)
@@ -206,14 +194,12 @@ Public Class Startup_programs
             reg_key_path = "SOFTWARE\Microsoft\Windows\CurrentVersion\Run-"
 
             Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(reg_key_path) 'open the main key of the  registry
-                Dim rk As RegistryKey
-                rk = key
-                Dim app_names As String() = rk.GetValueNames
+                Dim app_names As String() = key.GetValueNames
                 For Each sk_name As String In app_names
                     Dim entry As New ListViewItem
                     If LCase(Trim(sk_name)) <> "" Then
                         entry.Text = sk_name.ToString
-                        entry.SubItems.Add(rk.GetValue(sk_name).ToString)
+                        entry.SubItems.Add(key.GetValue(sk_name).ToString)
                         entry.SubItems.Add("Current User\Run Disabled")
                         entry.Checked = False
                         lst_programs.Items.Add(entry)
@@ -233,14 +219,12 @@ Public Class Startup_programs
             reg_key_path = "SOFTWARE\Microsoft\Windows\CurrentVersion\RunOnce-"
 
             Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(reg_key_path) 'open the main key of the  registry
-                Dim rk As RegistryKey
-                rk = key
-                Dim app_names As String() = rk.GetValueNames
+                Dim app_names As String() = key.GetValueNames
                 For Each sk_name As String In app_names
                     Dim entry As New ListViewItem
                     If LCase(Trim(sk_name)) <> "" Then
                         entry.Text = sk_name.ToString
-                        entry.SubItems.Add(rk.GetValue(sk_name).ToString)
+                        entry.SubItems.Add(key.GetValue(sk_name).ToString)
                         entry.SubItems.Add("Current User\RunOnce Disabled")
                         entry.Checked = False
                         lst_programs.Items.Add(entry)
