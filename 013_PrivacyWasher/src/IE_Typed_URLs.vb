@@ -27,18 +27,16 @@ Public Class IE_Typed_URLs
     Public Sub load_urls()
         Try
             lst_typed_urls.Items.Clear()
-            Dim rgRC As RegistryKey = Nothing
             Dim rgRCPath As String = "Software\Microsoft\Internet Explorer\TypedURLs"
             Using rg = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(rgRCPath)
-                rgRC = rg
                 Dim x As String
-                Dim sKeyValue As String() = If(rgRC Is Nothing, New String() {}, rgRC.GetValueNames())
+                Dim sKeyValue As String() = If(rg Is Nothing, New String() {}, rg.GetValueNames())
                 For Each x In sKeyValue
                     Dim lvi As New ListViewItem
                     ' Value names that are blank or only whitespace are skipped.
                     If Not LCase(Trim(x)) = "" Then
                         lvi.Text = x.ToString()
-                        lvi.SubItems.Add(rgRC.GetValue(x).ToString)
+                        lvi.SubItems.Add(rg.GetValue(x).ToString)
                         lvi.Checked = False
                         lst_typed_urls.Items.Add(lvi)
                     End If
