@@ -191,11 +191,12 @@ Public Class DustFileCleanerTests
         Return root
     End Function
 
-    ' Runs the action once, from a timer, while the scan shows frm_progress.
+    ' Runs the action once, from a timer, while the scan shows frm_progress and has listed a file
+    ' (a cancel during the scan's first clearing is undone by that clearing).
     Private Shared Sub scan_and_meanwhile(ByVal main As MainForm, ByVal root As String, ByVal action As Action)
         Dim timer As New Timer() With {.Interval = 1}
         AddHandler timer.Tick, Sub()
-                                   If Rough_Work2.My.MyProject.Forms.frm_progress.Visible Then
+                                   If Rough_Work2.My.MyProject.Forms.frm_progress.Visible AndAlso main.lst_dust_files.Items.Count > 0 Then
                                        timer.Stop()
                                        action()
                                    End If
