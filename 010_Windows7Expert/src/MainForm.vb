@@ -117,20 +117,7 @@ Public Class MainForm
             get_process_info_a_z()          'Selecting Name based
             If lvModules.Items.Count = 0 Then
                 ' The modules could not be read: no earlier process's details stay on show.
-                lbl_startedon.Text = ""
-                lbl_mod_count.Text = ""
-                lbl_priroty.Text = ""
-                lbl_thread_count.Text = ""
-                lbl_window_title.Text = ""
-                lbl_filename.Text = ""
-                lbl_prog_name.Text = ""
-                lbl_publisher.Text = ""
-                lbl_version.Text = ""
-                lbl_descritpion.Text = ""
-                lbl_copyright.Text = ""
-                lbl_product_name.Text = ""
-                lbl_trademarks.Text = ""
-                PictureBox1.Visible = False
+                clear_details()
                 Exit Sub
             End If
             lbl_filename.Text = lvModules.Items(0).SubItems(1).Text ' Display the Process FileLocation
@@ -197,6 +184,14 @@ icon_errorHandler: 'Incase of Error
         lvProcesses.Items.Clear()
         Panel_Load()
         lbl_process_count.Text = lvProcesses.Items.Count.ToString + " Processes are running"
+        clear_details()
+        ts_options.Enabled = False
+        count_selected_process()
+    End Sub
+    ''' <summary>
+    ''' Blanks the selected process's details and hides its icon.
+    ''' </summary>
+    Sub clear_details()
         lbl_publisher.Text = ""
         lbl_filename.Text = ""
         lbl_mod_count.Text = ""
@@ -212,8 +207,6 @@ icon_errorHandler: 'Incase of Error
         lbl_version.Text = ""
         lbl_trademarks.Text = ""
         PictureBox1.Visible = False
-        ts_options.Enabled = False
-        count_selected_process()
     End Sub
     ''' <summary>
     ''' Keyed by PID as text, matching column 1 of lvProcesses.

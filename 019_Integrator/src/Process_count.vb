@@ -52,19 +52,7 @@ Public Class Process_count
         lvModules.Items.Clear()
         get_process_info_a_z()
         If lvModules.Items.Count = 0 Then
-            lbl_startedon.Text = ""
-            lbl_mod_count.Text = ""
-            lbl_priroty.Text = ""
-            lbl_thread_count.Text = ""
-            lbl_window_title.Text = ""
-            lbl_filename.Text = ""
-            lbl_prog_name.Text = ""
-            lbl_publisher.Text = ""
-            lbl_version.Text = ""
-            lbl_descritpion.Text = ""
-            lbl_copyright.Text = ""
-            lbl_product_name.Text = ""
-            PictureBox1.Visible = False
+            clear_details()
             Exit Sub
         End If
         lbl_filename.Text = lvModules.Items(0).SubItems(1).Text()
@@ -109,6 +97,13 @@ Err:    icon1 = System.Drawing.Icon.ExtractAssociatedIcon(Environment.SystemDire
         lvProcesses.Items.Clear()
         Panel_Load()
         lbl_process_count.Text = lvProcesses.Items.Count.ToString & " Processes are running"
+        clear_details()
+    End Sub
+
+    ''' <summary>
+    ''' Blanks the selected process's details and hides its icon.
+    ''' </summary>
+    Sub clear_details()
         lbl_publisher.Text = ""
         lbl_filename.Text = ""
         lbl_mod_count.Text = ""
