@@ -224,12 +224,14 @@ Public Class SystemInformationTests
             Registry.SetValue(config, "Islocked", frm_pw.SimpleEncrypt("h2secret"))
             ' The start as My.Application runs it: the splash shown with its timer ticking, and a
             ' Form1 not loaded yet. Activated is left to the window manager.
+            ' The wait is for the splash's own tick: an older Form1 that the window manager
+            ' activates can show the gate first.
             System_Information.My.MyProject.Forms.Form1 = Nothing
             Dim splash As frmsplash = System_Information.My.MyProject.Forms.frmsplash
             splash.Timer1.Enabled = True
             splash.Show()
             Dim until As Date = Date.Now.AddSeconds(20)
-            Do Until gate.Visible OrElse Date.Now > until
+            Do Until (gate.Visible AndAlso Not splash.Visible) OrElse Date.Now > until
                 Application.DoEvents()
                 Threading.Thread.Sleep(20)
             Loop
