@@ -62,6 +62,9 @@ Public Class SystemInformationTests
         Assert.Equal(Math.Round(Info.TotalPhysicalMemory / 1073741824.0) & " GB", form.lst_general.Items(1).SubItems(1).Text)
         Assert.Equal(Environment.MachineName, form.lst_general.Items(11).SubItems(1).Text)
         Assert.NotEqual("", form.lst_general.Items(10).SubItems(1).Text)
+        ' The General link again shows each value once, not in a second column.
+        Raise(form.lbl_link_general, "OnClick", EventArgs.Empty)
+        Assert.Equal(2, form.lst_general.Items(11).SubItems.Count)
         form.Hide()
     End Sub
 

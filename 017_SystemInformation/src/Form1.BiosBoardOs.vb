@@ -10,6 +10,7 @@ Partial Public Class Form1
 #Region "BIOS"
 
     Sub bios_info()
+        clear_values(lst_general_bios_mb)
         Dim select_query As New SelectQuery("Win32_bios")
         Dim find_me As New ManagementObjectSearcher(select_query)
         For Each d As ManagementObject In find_me.Get()
@@ -21,8 +22,7 @@ Partial Public Class Form1
             ' day/month/year order.
             date_y = Mid(date_x, 7, 2) & "/" & Mid(date_x, 5, 2) & "/" & Mid(date_x, 1, 4)
             ' Rows 0 to 5 must already exist in lst_general_bios_mb. Each pass adds one more
-            ' subitem, so a second call or a second BIOS instance adds extra columns instead of
-            ' replacing the values.
+            ' subitem, so a second BIOS instance adds extra columns; a second call starts afresh.
             lst_general_bios_mb.Items(0).SubItems.Add(d.Item("name").ToString)
             lst_general_bios_mb.Items(1).SubItems.Add(d.Item("manufacturer").ToString)
             lst_general_bios_mb.Items(2).SubItems.Add(d.Item("smbiosbiosversion").ToString)

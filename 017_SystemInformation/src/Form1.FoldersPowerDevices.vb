@@ -3,10 +3,11 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Fills the second column of rows 0 to 21 of ListView1, so the list must already hold at least
-    ''' 22 rows. Each call adds one more subitem per row. A value name missing from the Shell
+    ''' 22 rows. Each call replaces the subitems of the call before. A value name missing from the Shell
     ''' Folders key shows as "Unavailable".
     ''' </summary>
     Private Sub system_folders()
+        clear_values(ListView1)
         TextBox1.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Fonts", "Unavailable")
         ListView1.Items(0).SubItems.Add(My.Computer.FileSystem.SpecialDirectories.Desktop)
         ListView1.Items(1).SubItems.Add(My.Computer.FileSystem.SpecialDirectories.ProgramFiles)
@@ -62,7 +63,7 @@ theerror:
     ''' With several keyboards, each row gets one subitem per device in WMI order.
     ''' </summary>
     Public Sub keyboard_info()
-
+        clear_values(lst_about_keyboard_mouse)
         Dim searcher As System.Management.ManagementObjectSearcher = New System.Management.ManagementObjectSearcher(New _
         System.Management.SelectQuery("Win32_Keyboard"))
         For Each queryObj As Management.ManagementObject In searcher.Get()
@@ -112,6 +113,7 @@ theerror:
     ''' rest once per video controller, and rows 14 to 16 by monitor_info.
     ''' </summary>
     Public Sub video_info()
+        clear_values(lst_about_video)
 
         ' VirtualScreen spans all monitors together: two 1920x1080 screens side by side give "3840
         ' X 1080".

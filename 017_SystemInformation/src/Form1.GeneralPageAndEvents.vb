@@ -23,8 +23,8 @@ Partial Public Class Form1
         mobjManagementObjectCollection = mobjObjectSearcher.Get()
 
         For Each mobjManagementObject In mobjManagementObjectCollection
-            ' SubItems.Add appends and nothing is cleared first, so each call adds another column
-            ' for every keyboard found. A keyboard with no description would throw on ToString.
+            ' SubItems.Add appends, so each keyboard found adds another column (general_form_load
+            ' clears the old ones first). A keyboard with no description would throw on ToString.
             lst_general.Items(6).SubItems.Add(mobjManagementObject("description").ToString)
         Next
 
@@ -393,6 +393,7 @@ theerror:
         ' Every menu page is placed at the same spot, 185,60, so only one group shows at a time.
         group_general.Left = 185
         group_general.Top = 60
+        clear_values(lst_general)
         general_bios_info()
         general_disk_drive_info()
         general_keyboard_info()
@@ -401,6 +402,18 @@ theerror:
         general_video_info()
         general_processor_info()
         general_user_info()
+    End Sub
+
+    ''' <summary>
+    ''' Takes back the values that a page's loaders added to each row, so a page opened again
+    ''' shows each value once instead of in another column.
+    ''' </summary>
+    Sub clear_values(ByVal list As ListView)
+        For Each row As ListViewItem In list.Items
+            While row.SubItems.Count > 1
+                row.SubItems.RemoveAt(1)
+            End While
+        Next
     End Sub
 
     Private Sub os_elapsed_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles os_elapsed.TextChanged

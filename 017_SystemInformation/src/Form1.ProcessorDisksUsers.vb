@@ -4,10 +4,9 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Sub processor_info()
-
+        clear_values(lst_about_processor)
         ' Rows 0 to 14 must already exist in the list. Each processor found appends one more
-        ' column to every row, and running this again adds further columns because nothing is
-        ' cleared.
+        ' column to every row; running this again first clears the old columns.
         Dim searcher1 As New ManagementObjectSearcher(New SelectQuery("Win32_processor"))
         For Each queryObj As ManagementObject In searcher1.Get
             lst_about_processor.Items(0).SubItems.Add(queryObj("name")).ToString 'processor name
@@ -40,6 +39,7 @@ Partial Public Class Form1
         Next
     End Sub
     Sub disk_drive_info()
+        clear_values(lst_about_disks)
         Dim Size As String
         Dim searcher3 As New ManagementObjectSearcher(New SelectQuery("Win32_diskdrive"))
         ' Each disk found appends one more column to rows 0 to 14, as in the processor list.
