@@ -92,6 +92,9 @@ Public Class FileSplitterTests
             Assert.Contains("Join succeeded!", d.Texts)
         End Using
         Assert.Equal(data, File.ReadAllBytes(Path.Combine(output, "data.bin")))
+        ' No piece is left open by this process.
+        Dim fds As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("sh", "-c ""readlink /proc/" & Diagnostics.Process.GetCurrentProcess().Id & "/fd/*""") With {.RedirectStandardOutput = True, .UseShellExecute = False})
+        Assert.DoesNotContain("data.bin.1", fds.StandardOutput.ReadToEnd())
         ' Joining again over the existing file: "No" keeps a .sav copy, then joins.
         File.WriteAllText(Path.Combine(output, "data.bin"), "older")
         Drop(form.GroupBox2, Path.Combine(folder, "data.bin.w7esj"))
@@ -178,6 +181,17 @@ Public Class FileSplitterTests
         Assert.Equal("Idle", F(form, "ToolStripStatusLabelStatus").Text)
         Drop(F(form, "TextBoxJoinFileName"), Path.Combine(folder, "data.bin"))
         Assert.Equal("Not a splitted file", form.ToolStripStatusLabelMessage.Text)
+        ' A join file whose count of pieces is not a number fails the join, and says so.
+        File.WriteAllLines(Path.Combine(folder, "data.bin.w7esj"), New String() {"data.bin", "three"})
+        Raise(form.lbl_join, "OnClick", EventArgs.Empty)
+        Drop(F(form, "TextBoxJoinFileName"), Path.Combine(folder, "data.bin.w7esj"))
+        F(form, "TextBoxJoinFolder").Text = Path.Combine(folder, "out")
+        Using d As New Dialogs(DialogResult.Yes)
+            F(form, "ButtonJoinFile").PerformClick()
+            WaitIdle(form)
+            Assert.Contains(d.Texts, Function(t) t.StartsWith("Join failed: "))
+            Assert.DoesNotContain("Join succeeded!", d.Texts)
+        End Using
         form.Dispose()
         Directory.Delete(folder, True)
     End Sub

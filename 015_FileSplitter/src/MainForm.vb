@@ -100,6 +100,7 @@ Public Class MainForm
             While (m_Part <= m_NumberOfParts And BackgroundWorkerJoin.CancellationPending = False)
 
                 If (m_IPart = 1) Then
+                    If m_StreamReader IsNot Nothing Then m_StreamReader.Close()
                     m_StreamReader = New StreamReader(m_JoinFolder & "\" & m_ToJoin(0) & "." & m_Part.ToString)
                     m_PieceSize = m_StreamReader.BaseStream.Length
                     m_SmallParts = ReturnNumberOfParts(m_PieceSize, m_IPiece)
@@ -178,6 +179,7 @@ Public Class MainForm
 
     Private Sub BackgroundWorkerJoin_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerJoin.RunWorkerCompleted
 
+        If e.Error IsNot Nothing Then m_ErrorMessage = e.Error.Message
         JoinComplete()
 
     End Sub
@@ -290,6 +292,7 @@ Public Class MainForm
 
     Private Sub BackgroundWorkerSplit_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerSplit.RunWorkerCompleted
 
+        If e.Error IsNot Nothing Then m_ErrorMessage = e.Error.Message
         SplitComplete()
 
     End Sub
