@@ -6,14 +6,15 @@ Imports Xunit
 Imports One_Click_Explorer
 
 ''' <summary>
-''' 006 One Click Explorer: the strip and its Preferences, with the favourites folder under a
-''' current directory of the test's own and an xdg-open of its own on PATH that records what the
-''' shell32 stand-in hands it.
+''' 006 One Click Explorer: the strip and its Preferences, with the favourites folder beside the
+''' program while the current directory is another, and an xdg-open of its own on PATH that
+''' records what the shell32 stand-in hands it.
 ''' </summary>
 Public Class OneClickExplorerTests
     Implements IDisposable
 
     Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), "h7oce" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly oce As String = Path.Combine(One_Click_Explorer.My.MyProject.Application.Info.DirectoryPath, "ocefiles")
     Private ReadOnly opened As String = Path.Combine(folder, "opened")
     Private ReadOnly script As String = Path.Combine(folder, "tools", "favscript")
     Private ReadOnly old_dir As String = Environment.CurrentDirectory
@@ -39,6 +40,7 @@ Public Class OneClickExplorerTests
         Environment.CurrentDirectory = old_dir
         Environment.SetEnvironmentVariable("PATH", old_path)
         Directory.Delete(folder, True)
+        If Directory.Exists(oce) Then Directory.Delete(oce, True)
     End Sub
 
     Private Shared Sub Raise(ByVal target As Object, ByVal name As String, ByVal e As EventArgs)
@@ -60,7 +62,7 @@ Public Class OneClickExplorerTests
     End Function
 
     Private Function Favourite(ByVal name As String) As String
-        Return File.ReadAllText(Path.Combine(folder, "ocefiles", name))
+        Return File.ReadAllText(Path.Combine(oce, name))
     End Function
 
     Private Function Preferences() As frmpreferences
@@ -98,11 +100,11 @@ Public Class OneClickExplorerTests
 
     <Fact>
     Public Sub Favourites_open_from_the_list_and_by_typed_name_or_target()
-        Directory.CreateDirectory(Path.Combine(folder, "ocefiles"))
-        File.WriteAllText(Path.Combine(folder, "ocefiles", "Script"), script)
-        File.WriteAllText(Path.Combine(folder, "ocefiles", "Tools"), Path.Combine(folder, "tools"))
-        Directory.CreateDirectory(Path.Combine(folder, "ocefiles", "more"))
-        File.WriteAllText(Path.Combine(folder, "ocefiles", "more", "Deep"), folder)
+        Directory.CreateDirectory(oce)
+        File.WriteAllText(Path.Combine(oce, "Script"), script)
+        File.WriteAllText(Path.Combine(oce, "Tools"), Path.Combine(folder, "tools"))
+        Directory.CreateDirectory(Path.Combine(oce, "more"))
+        File.WriteAllText(Path.Combine(oce, "more", "Deep"), folder)
         strip.Show()
         Assert.Equal({"Deep", "Script", "Tools"}, strip.names.Items.Cast(Of String)().OrderBy(Function(s) s).ToArray())
         strip.names.SelectedItem = "Script"
@@ -141,7 +143,7 @@ Public Class OneClickExplorerTests
         Assert.Equal(Path.Combine(folder, "tools"), Favourite("Tools"))
         Assert.Equal("http://www.mysite.example", Favourite("Site"))
         ' A favourite whose target is gone still gets a row and an icon.
-        File.WriteAllText(Path.Combine(folder, "ocefiles", "Gone"), Path.Combine(folder, "gone.exe"))
+        File.WriteAllText(Path.Combine(oce, "Gone"), Path.Combine(folder, "gone.exe"))
         Raise(prefs.lbl_view, "OnClick", EventArgs.Empty)
         Dim rows = prefs.ListView1.Items.Cast(Of ListViewItem)().OrderBy(Function(r) r.Text).ToArray()
         Assert.Equal({"Gone", "Script", "Site", "Tools"}, rows.Select(Function(r) r.Text).ToArray())
@@ -175,27 +177,27 @@ Public Class OneClickExplorerTests
             Assert.Equal("Please select folder", d.Texts(2))
             Assert.StartsWith("Invalid URL!", d.Texts(3))
         End Using
-        Assert.Empty(Directory.GetFiles(Path.Combine(folder, "ocefiles")))
+        Assert.Empty(Directory.GetFiles(oce))
         prefs.Button6.PerformClick()
         Assert.True(strip.Enabled)
     End Sub
 
     <Fact>
     Public Sub View_All_Delete_asks_and_removes_only_after_Yes()
-        Directory.CreateDirectory(Path.Combine(folder, "ocefiles"))
-        File.WriteAllText(Path.Combine(folder, "ocefiles", "Script"), script)
+        Directory.CreateDirectory(oce)
+        File.WriteAllText(Path.Combine(oce, "Script"), script)
         Dim prefs As frmpreferences = Preferences()
         prefs.ListView1.Items(0).Selected = True
         Using d As New Dialogs(DialogResult.No)
             prefs.Button1.PerformClick()
             Assert.Contains("Script", d.Texts(0))
         End Using
-        Assert.True(File.Exists(Path.Combine(folder, "ocefiles", "Script")))
+        Assert.True(File.Exists(Path.Combine(oce, "Script")))
         prefs.ListView1.Items(0).Selected = True
         Using d As New Dialogs(DialogResult.Yes)
             prefs.Button1.PerformClick()
         End Using
-        Assert.False(File.Exists(Path.Combine(folder, "ocefiles", "Script")))
+        Assert.False(File.Exists(Path.Combine(oce, "Script")))
         Assert.Equal(0, prefs.ListView1.Items.Count)
     End Sub
 

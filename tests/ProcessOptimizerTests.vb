@@ -152,7 +152,7 @@ Public Class ProcessOptimizerTests
         Dim f As MainForm = Loaded()
         Dim me_pid As Integer = Process.GetCurrentProcess().Id
         Dim exe As String = Process.GetCurrentProcess().MainModule.FileName
-        Dim oce_file As String = Path.Combine(Environment.CurrentDirectory, "ocefiles", "h7_test_oce")
+        Dim oce_file As String = Path.Combine(Windows_7_Expert.My.MyProject.Application.Info.DirectoryPath, "ocefiles", "h7_test_oce")
         Try
             SelectOnly(f, me_pid)
             f.ts_startup.PerformClick()

@@ -114,9 +114,9 @@ Public Class frm_new_oce
         names.Items.Clear()
 
         Dim folderName As String
-        ' Saved shortcuts live in an ocefiles folder under the current directory; each file's text
+        ' Saved shortcuts live in an ocefiles folder in the program folder; each file's text
         ' is the target to open.
-        folderName = My.Computer.FileSystem.CurrentDirectory & "\ocefiles"
+        folderName = My.Application.Info.DirectoryPath & "\ocefiles"
         My.Computer.FileSystem.CreateDirectory(folderName) ' Missing until Preferences has run once
 
         ' Add each saved shortcut file to the list and the search suggestions.
@@ -234,9 +234,9 @@ Public Class frm_new_oce
         Dim ocefiles As String
         ' The file name is looked up in ocefiles and its subfolders; Windows file names ignore
         ' case, so the file still resolves.
-        ocefiles = My.Computer.FileSystem.CurrentDirectory & "\ocefiles\" & Trim(LCase(names.SelectedItem))
+        ocefiles = My.Application.Info.DirectoryPath & "\ocefiles\" & Trim(LCase(names.SelectedItem))
         Dim found As System.Collections.ObjectModel.ReadOnlyCollection(Of String)
-        found = My.Computer.FileSystem.GetFiles(My.Computer.FileSystem.CurrentDirectory & "\ocefiles", FileIO.SearchOption.SearchAllSubDirectories, Trim(names.SelectedItem))
+        found = My.Computer.FileSystem.GetFiles(My.Application.Info.DirectoryPath & "\ocefiles", FileIO.SearchOption.SearchAllSubDirectories, Trim(names.SelectedItem))
         If found.Count > 0 Then ocefiles = found(0)
         Dim str As String
         str = My.Computer.FileSystem.ReadAllText(ocefiles)
@@ -260,7 +260,7 @@ Public Class frm_new_oce
         If e.KeyCode = Keys.Enter Then
             Try
                 Dim ocefiles As String
-                ocefiles = My.Computer.FileSystem.CurrentDirectory & "\ocefiles\" & Trim(LCase(txtsearch.Text))
+                ocefiles = My.Application.Info.DirectoryPath & "\ocefiles\" & Trim(LCase(txtsearch.Text))
                 Dim str As String
                 str = My.Computer.FileSystem.ReadAllText(ocefiles)
                 ShellExecute(Me.Handle.ToInt32, "open", str, "", "", 1)

@@ -92,9 +92,9 @@ Class frmpreferences
         lbl_view.ForeColor = Color.Fuchsia
         lbl_link_recent.ForeColor = Color.Black
         grp_recent.Visible = False
-        ' ocefiles lives under the process current directory, not the program folder. Every later
-        ' path to it is rebuilt from CurrentDirectory at the time of the call.
-        My.Computer.FileSystem.CreateDirectory((My.Computer.FileSystem.CurrentDirectory & "\ocefiles"))
+        ' ocefiles lives in the program folder, whatever the current directory is (a browse
+        ' dialog or a start from the Run key changes it).
+        My.Computer.FileSystem.CreateDirectory((My.Application.Info.DirectoryPath & "\ocefiles"))
         refresh_form()
         get_the_startup_value()
     End Sub
@@ -206,7 +206,7 @@ Class frmpreferences
     Sub opt_add()
         ' The trimmed shortcut name is used as the file name. WriteAllText throws for names with
         ' characters not allowed in file names. An existing name is overwritten.
-        Dim s = My.Computer.FileSystem.CurrentDirectory & "\ocefiles\" & Trim(fav_name.Text)
+        Dim s = My.Application.Info.DirectoryPath & "\ocefiles\" & Trim(fav_name.Text)
         If opt_fav_file.Checked = True Then
             My.Computer.FileSystem.WriteAllText(s, Trim(fav_file.Text), False)
             refresh_form()
@@ -303,7 +303,7 @@ Class frmpreferences
         Dim list As System.Windows.Forms.ListViewItem
         Dim FilePath As String
         ListView1.Items.Clear()
-        Dim DirectoryPath As String = My.Computer.FileSystem.CurrentDirectory & "\ocefiles"
+        Dim DirectoryPath As String = My.Application.Info.DirectoryPath & "\ocefiles"
         For Each listitm As String In My.Computer.FileSystem.GetFiles(DirectoryPath, Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, "*.*")
             list = New System.Windows.Forms.ListViewItem
             list.Text = My.Computer.FileSystem.GetFileInfo(listitm).Name
@@ -500,7 +500,7 @@ Class frmpreferences
     ''' overwritten.
     ''' </summary>
     Private Sub Button_recent_add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_recent_add.Click
-        Dim FilePath = My.Computer.FileSystem.CurrentDirectory & "\ocefiles\" & Trim(fav_recent_name.Text)
+        Dim FilePath = My.Application.Info.DirectoryPath & "\ocefiles\" & Trim(fav_recent_name.Text)
         If Trim(fav_recent_name.Text) = "" Then
             MsgBox("Please enter the name!", MsgBoxStyle.Information)
             Exit Sub

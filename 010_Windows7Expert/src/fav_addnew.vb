@@ -68,7 +68,7 @@ End Class
 
 ''' <summary>
 ''' Add to One Click Explorer: a favourite as 006 writes it, a file named after the favourite in the
-''' ocefiles folder under the current directory, holding the target.
+''' ocefiles folder beside the program, holding the target.
 ''' </summary>
 Public Class oce_addnew
     Inherits fav_addnew
@@ -78,8 +78,8 @@ Public Class oce_addnew
     End Sub
 
     Protected Overrides Sub add_item(ByVal name As String, ByVal file As String)
-        My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.CurrentDirectory & "\ocefiles")
-        My.Computer.FileSystem.WriteAllText(My.Computer.FileSystem.CurrentDirectory & "\ocefiles\" & name, file, False)
+        My.Computer.FileSystem.CreateDirectory(My.Application.Info.DirectoryPath & "\ocefiles")
+        My.Computer.FileSystem.WriteAllText(My.Application.Info.DirectoryPath & "\ocefiles\" & name, file, False)
     End Sub
 
 End Class
