@@ -48,8 +48,9 @@ Public Class file_type_icons
 
             If Not (String.IsNullOrEmpty(iconIdxStr)) Then
                 iconIdx = Integer.Parse(iconIdxStr)
-                ' Negative indexes are clamped to 0, so the first icon in the module is shown.
-                If iconIdx < 0 Then
+                ' -1 would ask ExtractIcon for the icon count, so it shows the first icon. Any other
+                ' negative index is a resource ID, which ExtractIcon takes as it is.
+                If iconIdx = -1 Then
                     iconIdx = 0
                 End If
             End If

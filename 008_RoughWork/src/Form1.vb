@@ -656,7 +656,7 @@ L0:
 
             If Not String.IsNullOrEmpty(indexString) Then
                 iconIndex = Integer.Parse(indexString)
-                If iconIndex < 0 Then
+                If iconIndex = -1 Then
                     iconIndex = 0
                 End If
             End If
