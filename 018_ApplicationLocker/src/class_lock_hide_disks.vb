@@ -26,12 +26,12 @@ Public Class class_lock_hide_disks
         Try
 
             ' Writing under LocalMachine needs administrator rights; without them the value stays
-            ' unchanged.
+            ' unchanged and the user is told.
             RegKeyOne = Registry.LocalMachine.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", _
              RegistryKeyPermissionCheck.ReadWriteSubTree)
             RegKeyOne.SetValue("NoViewOnDrive", disk_number, RegistryValueKind.DWord)
         Catch ex As Exception
-            Dim str = "af"
+            MsgBox("Failed to lock the disk!" & ex.Message)
         Finally
             If Not RegKeyOne Is Nothing Then
                 RegKeyOne.Close()
@@ -107,7 +107,7 @@ Public Class class_lock_hide_disks
             key_search = reg_main_key.CreateSubKey(reg_source, RegistryKeyPermissionCheck.ReadWriteSubTree)
             key_search.SetValue(data_name, data_val, reg_val_char)
         Catch ex As Exception
-            Dim str = "af"
+            MsgBox("Failed to save the settings!" & ex.Message)
         Finally
             If Not key_search Is Nothing Then
                 key_search.Close()
