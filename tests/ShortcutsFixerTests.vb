@@ -90,6 +90,34 @@ Public Class ShortcutsFixerTests
     End Sub
 
     <Fact>
+    Public Sub Stop_answered_No_keeps_the_scan_and_its_caption_running()
+        For i As Integer = 1 To 1500
+            Link("gone" & i, Path.Combine(folder, "gone" & i & ".exe"))
+        Next
+        form.ButtonScan.PerformClick()
+        Using d As New Dialogs(DialogResult.No)
+            form.ButtonScan.PerformClick()
+        End Using
+        Assert.Equal("&Stop  ", form.ButtonScan.Text)
+        WaitFor(form.BackgroundWorker1)
+        Assert.Equal(1500, Mine().Count)
+    End Sub
+
+    <Fact>
+    Public Sub Scan_passes_over_an_unreadable_shortcut_and_goes_on_showing_each_on_the_forms_thread()
+        File.WriteAllText(Path.Combine(folder, "unreadable.lnk"), "not a shell link")
+        ' A subfolder's shortcuts are read after the folder's own.
+        Directory.CreateDirectory(Path.Combine(folder, "sub"))
+        Dim gone As String = Link(Path.Combine("sub", "gone"), Path.Combine(folder, "gone.exe"))
+        Dim ui As Integer = Threading.Thread.CurrentThread.ManagedThreadId
+        Dim others As New List(Of Integer)
+        AddHandler form.lbl_info.TextChanged, Sub() others.Add(Threading.Thread.CurrentThread.ManagedThreadId)
+        Scan()
+        Assert.All(others, Sub(t) Assert.Equal(ui, t))
+        Assert.Equal({gone}, Mine().Select(Function(i) i.SubItems(3).Text))
+    End Sub
+
+    <Fact>
     Public Sub Selecting_a_row_shows_its_icon_name_target_and_location()
         Dim gone As String = Link("gone", Path.Combine(folder, "gone.exe"))
         Scan()

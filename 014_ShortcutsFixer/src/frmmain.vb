@@ -37,7 +37,7 @@ Err_GetTarget:
     End Function
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
-        ' This turns off the cross-thread check so the worker can write to form controls directly.
+        ' This turns off the cross-thread check; the worker still writes form controls through Invoke.
         Control.CheckForIllegalCrossThreadCalls = False
 
 
@@ -45,14 +45,20 @@ Err_GetTarget:
         Dim q As New SelectQuery("Win32_ShortcutFile")
         Dim s As New ManagementObjectSearcher(q)
 
-        ' Any exception ends the whole scan quietly, and items already listed stay in the list.
+        ' An unreadable shortcut is passed over (below); any other exception ends the whole scan
+        ' quietly, and items already listed stay in the list.
         Try
 
             For Each shortcut As ManagementObject In s.Get()
                 If BackgroundWorker1.CancellationPending Then Exit For
-                lbl_info.Text = shortcut("Name").ToString
-                Dim target As String = get_target_of_the_shortuct(shortcut("Name")).ToString
-                ' Shortcuts with an empty target are never listed.
+                Invoke(Sub() lbl_info.Text = shortcut("Name").ToString)
+                Dim target As String = ""
+                Try
+                    target = get_target_of_the_shortuct(shortcut("Name")).ToString
+                Catch ex As Exception
+
+                End Try
+                ' Shortcuts with an empty or unreadable target are never listed.
                 If target = "" Then
                 Else
 
@@ -103,10 +109,10 @@ Err_GetTarget:
 
             End Try
         ElseIf ButtonScan.Text = "&Stop  " Then
-            ButtonScan.Text = "&Scan  "
             Dim a As String
             a = MsgBox("Are you sure! Do you want to stop the scan!", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Shortcuts Fixer")
             If a <> vbNo Then
+                ButtonScan.Text = "&Scan  "
                 ButtonScan.Image = My.Resources.search_start
                 Try
                     If lst_shortcuts.Items.Count > 0 Then
