@@ -125,26 +125,45 @@ Public Class ProcessOptimizerTests
 
     <Fact>
     Public Sub Modules_dialog_lists_the_selected_process_modules()
+        Dim other_exe As String = Path.Combine(Path.GetTempPath(), "h7modules")
+        File.Copy("/bin/sleep", other_exe, True)
+        Dim other As Process = Process.Start(other_exe, "120")
         Dim f As MainForm = Loaded()
+        f.tool_refresh.PerformClick()
+        f = Loaded()
         SelectOnly(f, Process.GetCurrentProcess().Id)
         Dim rows As Integer = -1
         Dim first_path As String = ""
+        Dim other_rows As Integer = -1
         Dim closer As New Timer With {.Interval = 200}
         AddHandler closer.Tick, Sub()
                                     For Each form As Form In Application.OpenForms
                                         Dim m As Modules = TryCast(form, Modules)
                                         If m IsNot Nothing AndAlso m.Visible Then
+                                            closer.Stop()
                                             rows = m.lvModules.Items.Count
                                             first_path = m.lvModules.Items(0).SubItems(1).Text
+                                            ' The dialog's own process box lists another process's modules (after a box with its PID).
+                                            Using d As New Dialogs(DialogResult.OK)
+                                                m.combo_process.SelectedItem = "h7modules"
+                                            End Using
+                                            other_rows = m.lvModules.Items.Count
                                             m.Button1.PerformClick()
+                                            Exit For
                                         End If
                                     Next
                                 End Sub
-        closer.Start()
-        f.ToolStripButton1.PerformClick()
-        closer.Stop()
-        Assert.Equal(Process.GetCurrentProcess().Modules.Count, rows)
-        Assert.Equal(Process.GetCurrentProcess().Modules(0).FileName, first_path)
+        Try
+            closer.Start()
+            f.ToolStripButton1.PerformClick()
+            closer.Stop()
+            Assert.Equal(Process.GetCurrentProcess().Modules.Count, rows)
+            Assert.Equal(Process.GetCurrentProcess().Modules(0).FileName, first_path)
+            Assert.Equal(other.Modules.Count, other_rows)
+        Finally
+            other.Kill()
+            File.Delete(other_exe)
+        End Try
     End Sub
 
     <Fact>

@@ -77,8 +77,10 @@ Partial Public Class Modules
             Dim item As ListViewItem
             combo_process.Items.Clear()
             proces = Process.GetProcesses()
+            processes = New SortedList(Of String, Process) ' Keyed by PID as text, as the main window's rows
             For Each proc As Process In proces
                 item = New ListViewItem
+                processes(proc.Id.ToString()) = proc
                 combo_process.Items.Add(proc.ProcessName)
             Next
         Catch ex As Exception
