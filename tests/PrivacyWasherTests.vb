@@ -166,6 +166,9 @@ Public Class PrivacyWasherTests
         Next
         Dim form As frmmain = MainForm()
         Dim panel As Recent_Files = Recent_Files.CreateInstance()
+        ' The rows are rebuilt on the panel's own thread, never on the worker's.
+        Dim off_thread As Boolean = False
+        AddHandler panel.listViewrecentfiles.VisibleChanged, Sub() off_thread = off_thread OrElse panel.InvokeRequired
         ' Mono answers "" for the Recent folder: the panel reads this one instead.
         GetType(Recent_Files).GetField("RecentFolderPath", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(panel, recent)
         Click(form.link_recent)
@@ -184,6 +187,7 @@ Public Class PrivacyWasherTests
         WaitUntil(Function() Not panel.bg_get_files.IsBusy AndAlso panel.listViewrecentfiles.Visible)
         Assert.False(File.Exists(Path.Combine(recent, "notes.lnk")))
         Assert.Equal(New String() {"gone"}, panel.listViewrecentfiles.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+        Assert.False(off_thread)
         Directory.Delete(recent, True)
     End Sub
 

@@ -224,7 +224,7 @@ Public Class Recent_Files
 
     Private Sub bg_get_files_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bg_get_files.DoWork
         Control.CheckForIllegalCrossThreadCalls = False
-        get_recent_files()
+        Me.Invoke(New MethodInvoker(AddressOf get_recent_files))
     End Sub
 
     ''' <summary>
