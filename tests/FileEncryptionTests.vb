@@ -74,6 +74,14 @@ Public Class FileEncryptionTests
         Loop
     End Sub
 
+    Private Shared Sub WaitDone(ByVal form As Form2)
+        Dim until As Date = Date.Now.AddSeconds(30)
+        Do Until form.GroupBox2.Enabled OrElse Date.Now > until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
     Private Shared Sub Encrypt(ByVal form As Form2, ByVal fileName As String, ByVal password As String)
         Using New FileDialogAnswer(form.OpenFileDialog1, fileName)
             form.Button1.PerformClick()
@@ -150,8 +158,19 @@ Public Class FileEncryptionTests
             form.but_decrypt.PerformClick()
             form.txtPassDecrypt.Text = "wrong"
             form.but_decrypt.PerformClick()
-            WaitFor(d, "Process Completed!")
-            Assert.Equal(New String() {"Please enter the password", "Invalid Password!, File may be decrypted wrongly!", "Process Completed!"}, d.Texts.ToArray())
+            WaitDone(form)
+            ' An error that is no wrong password (a folder that does not exist) is told as it is.
+            Using New FileDialogAnswer(form.OpenFileDialog1, Path.Combine(Path.GetDirectoryName(original), "report_pdf.wsefile"))
+                form.but_browse.PerformClick()
+            End Using
+            form.txtDestinationDecrypt.Text = Path.Combine(Path.GetDirectoryName(original), "gone", "report.pdf")
+            form.txtPassDecrypt.Text = "right"
+            form.but_decrypt.PerformClick()
+            WaitDone(form)
+            ' Neither failure is followed by "Process Completed!".
+            Assert.Equal(New String() {"Please enter the password", "Invalid Password!, File may be decrypted wrongly!"}, d.Texts.Take(2).ToArray())
+            Assert.StartsWith("Process Failed! ", d.Texts(2))
+            Assert.Equal(3, d.Texts.Count)
         End Using
         form.Dispose()
         Directory.Delete(Path.GetDirectoryName(original), True)

@@ -15,6 +15,7 @@ Public Class Form2
     Private strOutputDecrypt As String
     Private fsInput As FileStream
     Private fsOutput As FileStream
+    Private failed As Boolean
 
     ' Enum Options
     Private Enum CryptoAction : ActionEncrypt = 1 : ActionDecrypt = 2 : End Enum
@@ -109,6 +110,7 @@ Public Class Form2
         'Purpose:    Encrypting or Decrypting a File
 
         On Error GoTo GetErrorInfo
+        failed = False
 
         'Setup file streams to handle input and output.
         fsInput = New FileStream(strInputFile, FileMode.Open, FileAccess.Read)
@@ -167,7 +169,9 @@ GetErrorInfo:
         If fsInput IsNot Nothing Then fsInput.Close()
         If fsOutput IsNot Nothing Then fsOutput.Close()
 
-        MsgBox("Invalid Password!, File may be decrypted wrongly!", MsgBoxStyle.Information)
+        'A wrong password fails on the padding; any other error is told as it is.
+        failed = True
+        MsgBox(If(TypeOf Err.GetException() Is CryptographicException, "Invalid Password!, File may be decrypted wrongly!", "Process Failed! " & Err.Description), MsgBoxStyle.Information)
 
         Exit Sub
 
@@ -362,7 +366,7 @@ GetErrorInfo:
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgworkerencrypt.RunWorkerCompleted
-        MsgBox("Process Completed!", MsgBoxStyle.Information)
+        If Not failed Then MsgBox("Process Completed!", MsgBoxStyle.Information)
         Me.GroupBox1.Enabled = True
         pbstatus.Visible = False
         lbl_info.Text = "Ready"
@@ -478,7 +482,7 @@ GetErrorInfo:
     End Sub
 
     Private Sub bgworkerdecrypt_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgworkerdecrypt.RunWorkerCompleted
-        MsgBox("Process Completed!", MsgBoxStyle.Information)
+        If Not failed Then MsgBox("Process Completed!", MsgBoxStyle.Information)
         Me.GroupBox2.Enabled = True
         pbstatus.Visible = False
         txtDestinationDecrypt.Text = ""
