@@ -109,6 +109,27 @@ Public Class FileShredderTests
         Click(form.link_folder)
         Dim panel As delete_folder = delete_folder.CreateInstance()
         Assert.Same(form.panels, panel.Parent)
+        ' Stop ends the file pass, and the folder pass does not start after it.
+        Dim stopped As String = NewFolder()
+        Directory.CreateDirectory(Path.Combine(stopped, "sub"))
+        For n As Integer = 1 To 200
+            File.WriteAllText(Path.Combine(stopped, "sub", n & ".txt"), "x")
+        Next
+        Using New FolderDialogAnswer(panel.FolderBrowserDialog1, stopped)
+            panel.but_add_folder.PerformClick()
+        End Using
+        Using d As New Dialogs(DialogResult.Yes)
+            panel.Button_start.PerformClick()
+            panel.Button2.PerformClick()
+            Dim until As Date = Date.Now.AddSeconds(30)
+            Do Until form.ts_label.Text = "Idle!" AndAlso Not panel.bg_woker_stopper.IsBusy OrElse Date.Now > until
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+        End Using
+        Assert.NotEmpty(Directory.GetFiles(Path.Combine(stopped, "sub")))
+        Assert.True(panel.Button_start.Enabled)
+        Directory.Delete(stopped, True)
         Using New FolderDialogAnswer(panel.FolderBrowserDialog1, folder)
             panel.but_add_folder.PerformClick()
         End Using

@@ -145,6 +145,7 @@ Partial Class delete_folder
         '
         'bg_worker_files
         '
+        Me.bg_worker_files.WorkerSupportsCancellation = True
         '
         'bg_worker_folder
         '

@@ -100,13 +100,12 @@ Public Class delete_folder
 
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bg_worker_files.DoWork
-        ' Turns off the cross-thread check so this worker thread can write the status labels
-        ' directly instead of marshalling to the UI thread.
         CheckForIllegalCrossThreadCalls = False
         ' Any failing statement is skipped and the loop goes on, so a locked or inaccessible file
         ' is passed over and no error reaches RunWorkerCompleted.
         On Error Resume Next
         For Each file As String In My.Computer.FileSystem.GetFiles(directory, FileIO.SearchOption.SearchAllSubDirectories, "*.*")
+            If bg_worker_files.CancellationPending Then e.Cancel = True : Exit For
             '' restore file attributes
             Dim attribs As System.IO.FileAttributes
             ' Normal clears ReadOnly, Hidden and System so DeleteFile is not refused on read-only
@@ -114,11 +113,15 @@ Public Class delete_folder
             attribs = System.IO.FileAttributes.Normal
             System.IO.File.SetAttributes(file, attribs)
 
-            lbl_file.Text = file
-            lbl_files_count.Text = Val((lbl_files_count.Text)) + 1
+            ' Mono draws with libgdiplus, which breaks when two threads draw, so the status labels
+            ' are written on the form's own thread (On Error bars a lambda here from using Me).
+            Me.Invoke(New Action(Of delete_folder, String)(Sub(panel, f)
+            panel.lbl_file.Text = f
+            panel.lbl_files_count.Text = Val((panel.lbl_files_count.Text)) + 1
             'calculate file size
-            lbl_size_est.Text = Val((lbl_size_est.Text)) + Val(FileLen(file))
-            lbl_size.Text = FormatBytes(lbl_size_est.Text)
+            panel.lbl_size_est.Text = Val((panel.lbl_size_est.Text)) + Val(FileLen(f))
+            panel.lbl_size.Text = FormatBytes(panel.lbl_size_est.Text)
+                                            End Sub), Me, file)
             '' delete files
             My.Computer.FileSystem.DeleteFile(file)
         Next
@@ -128,9 +131,10 @@ Public Class delete_folder
 
     ''' <summary>
     ''' The folder pass starts only after the file pass has returned, so folders are emptied file by
-    ''' file before any directory is removed.
+    ''' file before any directory is removed; after a Stop it does not start.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bg_worker_files.RunWorkerCompleted
+        If e.Cancelled Then Timer_elapsed.Enabled = False : Form1.ts_label.Text = "Idle!" : Exit Sub
         'delete folders 
         bg_worker_folder.RunWorkerAsync()
     End Sub
@@ -196,14 +200,16 @@ Public Class delete_folder
             Dim attribs As System.IO.FileAttributes
             attribs = System.IO.FileAttributes.Normal
             System.IO.File.SetAttributes(file, attribs)
-            lbl_file.Text = file
+            Me.Invoke(New Action(Of delete_folder, String)(Sub(panel, f) panel.lbl_file.Text = f), Me, file)
             '' delete folders 
             My.Computer.FileSystem.DeleteDirectory(file, DeleteDirectoryOption.DeleteAllContents)
-            lbl_folders_count.Text = Val((lbl_folders_count.Text)) + 1
+            Me.Invoke(New Action(Of delete_folder)(Sub(panel)
+            panel.lbl_folders_count.Text = Val((panel.lbl_folders_count.Text)) + 1
             ' Both buttons stay disabled while folders are being removed, so this pass cannot be
             ' stopped from the panel.
-            Button_start.Enabled = False
-            Button2.Enabled = False
+            panel.Button_start.Enabled = False
+            panel.Button2.Enabled = False
+                                        End Sub), Me)
         Next
 
     End Sub
@@ -230,7 +236,7 @@ Public Class delete_folder
 
     Private Sub bg_woker_stopper_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bg_woker_stopper.DoWork
         Try
-            lbl_file.Text = "Please wait for cancellation!"
+            Invoke(Sub() lbl_file.Text = "Please wait for cancellation!")
             bg_worker_files.CancelAsync()
             bg_worker_folder.CancelAsync()
         Catch ex As Exception
