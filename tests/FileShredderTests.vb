@@ -95,6 +95,27 @@ Public Class FileShredderTests
         Assert.Equal(0, panel.lst_fileNames.Items.Count)
         Assert.Equal("Idle!", form.ts_label.Text)
         Assert.True(panel.Button1.Enabled)
+        ' A file gone before its turn is reported as an error, not as success; its row and the
+        ' later rows stay, and Start is enabled again.
+        For Each name As String In New String() {"gone.txt", "kept.txt"}
+            File.WriteAllText(Path.Combine(folder, name), name)
+            Using New FileDialogAnswer(panel.OpenFileDialog1, Path.Combine(folder, name))
+                panel.but_add_files.PerformClick()
+            End Using
+        Next
+        File.Delete(Path.Combine(folder, "gone.txt"))
+        Using d As New Dialogs(DialogResult.Yes)
+            panel.Button1.PerformClick()
+            Dim until As Date = Date.Now.AddSeconds(30)
+            Do Until d.Texts.Count = 2 OrElse Date.Now > until
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Assert.Contains("gone.txt", d.Texts(1))
+        End Using
+        Assert.True(File.Exists(Path.Combine(folder, "kept.txt")))
+        Assert.Equal(2, panel.lst_fileNames.Items.Count)
+        Assert.True(panel.Button1.Enabled)
         Directory.Delete(folder, True)
     End Sub
 

@@ -81,15 +81,15 @@ Public Class delete_files_panel
             Next
 
         Catch ex As Exception
-
+            e.Result = ex
         End Try
                         End Sub, MethodInvoker))
     End Sub
 
     Private Sub bg_worker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bg_worker.RunWorkerCompleted
         Try
-            MsgBox("Files Deleted Successfully!", MsgBoxStyle.Information, "Information")
-            lst_fileNames.Items.Clear()
+            If e.Result IsNot Nothing Then MsgBox(e.Result.Message, MsgBoxStyle.Critical, "Error") Else MsgBox("Files Deleted Successfully!", MsgBoxStyle.Information, "Information")
+            If e.Result Is Nothing Then lst_fileNames.Items.Clear()
             txt_src_file.Text = ""
             Form1.ts_label.Text = "Idle!"
             Button1.Enabled = True
