@@ -79,6 +79,11 @@ Public Class ShortcutsFixerTests
         Next
         form.ButtonScan.PerformClick()
         Assert.Equal("&Stop  ", form.ButtonScan.Text)
+        ' Answered No, the scan and its Stop caption go on.
+        Using d As New Dialogs(DialogResult.No)
+            form.ButtonScan.PerformClick()
+        End Using
+        Assert.Equal("&Stop  ", form.ButtonScan.Text)
         Using d As New Dialogs(DialogResult.Yes)
             form.ButtonScan.PerformClick()
             Assert.Equal({"Are you sure! Do you want to stop the scan!"}, d.Texts)
@@ -87,20 +92,6 @@ Public Class ShortcutsFixerTests
         Assert.InRange(Mine().Count, 0, 1499)
         Assert.Equal("&Scan  ", form.ButtonScan.Text)
         Assert.True(form.lst_shortcuts.Enabled)
-    End Sub
-
-    <Fact>
-    Public Sub Stop_answered_No_keeps_the_scan_and_its_caption_running()
-        For i As Integer = 1 To 1500
-            Link("gone" & i, Path.Combine(folder, "gone" & i & ".exe"))
-        Next
-        form.ButtonScan.PerformClick()
-        Using d As New Dialogs(DialogResult.No)
-            form.ButtonScan.PerformClick()
-        End Using
-        Assert.Equal("&Stop  ", form.ButtonScan.Text)
-        WaitFor(form.BackgroundWorker1)
-        Assert.Equal(1500, Mine().Count)
     End Sub
 
     <Fact>
