@@ -88,8 +88,12 @@ Public Class delete_files_panel
 
     Private Sub bg_worker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bg_worker.RunWorkerCompleted
         Try
-            If e.Result IsNot Nothing Then MsgBox(e.Result.Message, MsgBoxStyle.Critical, "Error") Else MsgBox("Files Deleted Successfully!", MsgBoxStyle.Information, "Information")
-            If e.Result Is Nothing Then lst_fileNames.Items.Clear()
+            If e.Result IsNot Nothing Then
+                MsgBox(e.Result.Message, MsgBoxStyle.Critical, "Error")
+            Else
+                MsgBox("Files Deleted Successfully!", MsgBoxStyle.Information, "Information")
+                lst_fileNames.Items.Clear()
+            End If
             txt_src_file.Text = ""
             Form1.ts_label.Text = "Idle!"
             Button1.Enabled = True
