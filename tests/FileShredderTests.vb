@@ -58,8 +58,12 @@ Public Class FileShredderTests
     End Sub
 
     Private Shared Sub WaitFor(ByVal d As Dialogs, ByVal text As String)
+        WaitUntil(Function() d.Texts.Contains(text))
+    End Sub
+
+    Private Shared Sub WaitUntil(ByVal done As Func(Of Boolean))
         Dim until As Date = Date.Now.AddSeconds(30)
-        Do Until d.Texts.Contains(text) OrElse Date.Now > until
+        Do Until done() OrElse Date.Now > until
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
@@ -106,11 +110,7 @@ Public Class FileShredderTests
         File.Delete(Path.Combine(folder, "gone.txt"))
         Using d As New Dialogs(DialogResult.Yes)
             panel.Button1.PerformClick()
-            Dim until As Date = Date.Now.AddSeconds(30)
-            Do Until d.Texts.Count = 2 OrElse Date.Now > until
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            Loop
+            WaitUntil(Function() d.Texts.Count = 2)
             Assert.Contains("gone.txt", d.Texts(1))
         End Using
         Assert.True(File.Exists(Path.Combine(folder, "kept.txt")))
@@ -142,11 +142,7 @@ Public Class FileShredderTests
         Using d As New Dialogs(DialogResult.Yes)
             panel.Button_start.PerformClick()
             panel.Button2.PerformClick()
-            Dim until As Date = Date.Now.AddSeconds(30)
-            Do Until form.ts_label.Text = "Idle!" AndAlso Not panel.bg_woker_stopper.IsBusy OrElse Date.Now > until
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            Loop
+            WaitUntil(Function() form.ts_label.Text = "Idle!" AndAlso Not panel.bg_woker_stopper.IsBusy)
         End Using
         Assert.NotEmpty(Directory.GetFiles(Path.Combine(stopped, "sub")))
         Assert.True(panel.Button_start.Enabled)
