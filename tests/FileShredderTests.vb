@@ -116,6 +116,23 @@ Public Class FileShredderTests
         Assert.True(File.Exists(Path.Combine(folder, "kept.txt")))
         Assert.Equal(2, panel.lst_fileNames.Items.Count)
         Assert.True(panel.Button1.Enabled)
+        ' Stop while deleting: no file after the one being deleted goes, and their rows stay.
+        panel.lst_fileNames.Items.Clear()
+        For Each name As String In New String() {"s1.txt", "s2.txt", "s3.txt"}
+            File.WriteAllText(Path.Combine(folder, name), name)
+            Using New FileDialogAnswer(panel.OpenFileDialog1, Path.Combine(folder, name))
+                panel.but_add_files.PerformClick()
+            End Using
+        Next
+        Using d As New Dialogs(DialogResult.Yes)
+            panel.Button1.PerformClick()
+            panel.Button2.PerformClick()
+            WaitUntil(Function() Not panel.bg_worker.IsBusy)
+            Assert.DoesNotContain("Files Deleted Successfully!", d.Texts)
+        End Using
+        Assert.True(File.Exists(Path.Combine(folder, "s2.txt")) AndAlso File.Exists(Path.Combine(folder, "s3.txt")))
+        Assert.Equal(Path.Combine(folder, "s3.txt"), panel.lst_fileNames.Items(panel.lst_fileNames.Items.Count - 1).Text)
+        Assert.Equal("Idle!", form.ts_label.Text)
         Directory.Delete(folder, True)
     End Sub
 

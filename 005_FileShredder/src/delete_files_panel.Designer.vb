@@ -151,6 +151,7 @@ Partial Class delete_files_panel
         '
         'bg_worker
         '
+        Me.bg_worker.WorkerSupportsCancellation = True
         '
         'delete_files_panel
         '

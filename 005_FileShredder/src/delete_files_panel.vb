@@ -28,8 +28,8 @@ Public Class delete_files_panel
     Sub file_select()
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Only the first three characters of the first selected path are checked, for example
-            ' "D:\".
-            If My.Computer.FileSystem.GetDriveInfo(Mid(OpenFileDialog1.FileName, 1, 3)).DriveType = IO.DriveType.CDRom Then
+            ' "D:\". A network path ("\\server\share") has no drive letter and is not checked.
+            If Not OpenFileDialog1.FileName.StartsWith("\\") AndAlso My.Computer.FileSystem.GetDriveInfo(Mid(OpenFileDialog1.FileName, 1, 3)).DriveType = IO.DriveType.CDRom Then
                 MsgBox("Please select the files from Local Disk!", MsgBoxStyle.Information, "Error")
             Else
                 For Each strfullpath As String In OpenFileDialog1.FileNames
@@ -65,30 +65,35 @@ Public Class delete_files_panel
     End Sub
 
     Private Sub bg_worker_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bg_worker.DoWork
-        ' Mono draws with libgdiplus, which breaks when two threads draw, so the list and the
-        ' status label are worked on the form's own thread.
-        Me.Invoke(CType(Sub()
         Control.CheckForIllegalCrossThreadCalls = False
         Try
-            ' Over a copy of the rows: Mono's own collection skips the next row after each removal.
-            For Each flItems As ListViewItem In lst_fileNames.Items.Cast(Of ListViewItem).ToList()
+            ' Over a copy of the rows, made by Start: Mono's own collection skips the next row after
+            ' each removal.
+            For Each flItems As ListViewItem In CType(e.Argument, List(Of ListViewItem))
+                ' After Stop, the rows not yet deleted stay in the list.
+                If bg_worker.CancellationPending Then e.Cancel = True : Exit For
                 ' The file is deleted before its row is removed, so a failed delete leaves that
                 ' row and every later one in the list.
                 My.Computer.FileSystem.DeleteFile(flItems.Text)
+                ' Mono draws with libgdiplus, which breaks when two threads draw, so the row and the
+                ' status label are worked on the form's own thread.
+                Me.Invoke(CType(Sub()
                 ' Set after the delete, so the status line names the file just removed.
                 CType(ParentForm, Form1).ts_label.Text = "Current file : " & flItems.Text
                 flItems.Remove()
+                                End Sub, MethodInvoker))
             Next
 
         Catch ex As Exception
             e.Result = ex
         End Try
-                        End Sub, MethodInvoker))
     End Sub
 
     Private Sub bg_worker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bg_worker.RunWorkerCompleted
         Try
-            If e.Result IsNot Nothing Then
+            If e.Cancelled Then
+                ' Stopped: the files not yet deleted keep their rows.
+            ElseIf e.Result IsNot Nothing Then
                 MsgBox(e.Result.Message, MsgBoxStyle.Critical, "Error")
             Else
                 MsgBox("Files Deleted Successfully!", MsgBoxStyle.Information, "Information")
@@ -118,7 +123,7 @@ Public Class delete_files_panel
             Dim ask As String = MsgBox("Are you sure! Do you want to delete this files?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirm")
 
             If ask <> vbNo Then
-                bg_worker.RunWorkerAsync()
+                bg_worker.RunWorkerAsync(lst_fileNames.Items.Cast(Of ListViewItem).ToList())
             Else
                 Exit Sub
             End If
