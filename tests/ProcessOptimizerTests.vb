@@ -94,32 +94,39 @@ Public Class ProcessOptimizerTests
     End Sub
 
     <Fact>
-    Public Sub Terminate_ends_the_checked_process_after_Yes_and_keeps_it_after_No()
+    Public Sub Terminate_ends_the_checked_and_the_selected_process_after_Yes_and_keeps_them_after_No()
         Dim victim_exe As String = Path.Combine(Path.GetTempPath(), "h7victim")
+        Dim selected_exe As String = Path.Combine(Path.GetTempPath(), "h7selected")
         File.Copy("/bin/sleep", victim_exe, True)
+        File.Copy("/bin/sleep", selected_exe, True)
         Dim victim As Process = Process.Start(victim_exe, "120")
+        Dim selected As Process = Process.Start(selected_exe, "120")
         Try
             Dim f As MainForm = Loaded()
             f.tool_refresh.PerformClick()
             f = Loaded()
-            ' Only the victim is selected and checked: Terminate ends every process of each name.
-            SelectOnly(f, victim.Id)
+            ' The victim is checked and the other one selected: Terminate ends every process of each name.
+            SelectOnly(f, selected.Id)
             Row(f, victim.Id).Checked = True
             Assert.Equal(1, f.lvProcesses.SelectedItems.Count)
             Assert.Equal(1, f.lvProcesses.CheckedItems.Count)
             Using d As New Dialogs(DialogResult.No)
                 f.tool_uninstall.PerformClick()
             End Using
-            Assert.False(victim.HasExited)
+            Assert.False(victim.HasExited OrElse selected.HasExited)
             Using d As New Dialogs(DialogResult.Yes)
                 f.tool_uninstall.PerformClick()
                 Assert.Contains("terminate the selected processes", d.Texts(0))
             End Using
             Assert.True(victim.WaitForExit(5000))
+            Assert.True(selected.WaitForExit(5000))
             Assert.Null(Row(f, victim.Id))
+            Assert.Null(Row(f, selected.Id))
         Finally
             If Not victim.HasExited Then victim.Kill()
+            If Not selected.HasExited Then selected.Kill()
             File.Delete(victim_exe)
+            File.Delete(selected_exe)
         End Try
     End Sub
 

@@ -343,8 +343,9 @@ icon_errorHandler: 'Incase of Error
 
 
     ''' <summary>
-    ''' A row is added only after all its columns are read. A process whose StartTime or memory
-    ''' cannot be read is left out, and lbl_process_count counts only added rows.
+    ''' A row is added only after all its columns are read. A process whose memory cannot be read
+    ''' is left out, and lbl_process_count counts only added rows. A StartTime that cannot be read
+    ''' (a system process, without admin rights) is left blank.
     ''' </summary>
     Private Sub Panel_Load()
         Dim procs As Process()
@@ -375,7 +376,9 @@ icon_errorHandler: 'Incase of Error
                             End Select
                             .SubItems.Add(prio)
                             .SubItems.Add(FormatBytes(p.PrivateMemorySize64))
-                            .SubItems.Add(p.StartTime.ToShortTimeString())
+                            Dim started As String = ""
+                            Try : started = p.StartTime.ToShortTimeString() : Catch : End Try
+                            .SubItems.Add(started)
                         End With
                         lvProcesses.Items.Add(item)
                     Catch ex As Exception
@@ -530,6 +533,9 @@ icon_errorHandler: 'Incase of Error
         If result = MsgBoxResult.No Then 'No found
             Exit Sub
         End If
+        ' The list is reloaded after each kill, so the selected rows are taken before the first.
+        Dim selected(lvProcesses.SelectedItems.Count - 1) As ListViewItem
+        lvProcesses.SelectedItems.CopyTo(selected, 0)
         For Each lsv As ListViewItem In lvProcesses.CheckedItems
             Try
                 Dim procs As Process() = System.Diagnostics.Process.GetProcessesByName(lsv.Text)
@@ -545,7 +551,7 @@ icon_errorHandler: 'Incase of Error
             End Try
         Next
         ' Terminate the selected processes
-        For Each lsv As ListViewItem In lvProcesses.SelectedItems
+        For Each lsv As ListViewItem In selected
             Try
                 Dim procs As Process() = System.Diagnostics.Process.GetProcessesByName(lsv.Text)
                 For Each p As Process In procs
