@@ -172,6 +172,9 @@ Public Class FileSplitterTests
             Assert.False(F(form, "ButtonSplitFile").Enabled)
         End Using
         Drop(F(form, "TextBoxSplitFileName"), MakeFile(folder, 800000))
+        ' A piece size of 0, as typed, gives one piece (the count of pieces ran on until it overflowed).
+        F(form, "TextBoxNumberOfBytesAfterSplit").Text = "0"
+        Assert.Equal("Number of pieces: 1", F(form, "LabelSplitNumberOfPieces").Text)
         form.NumericUpDownNumberOfParts.Value = 2
         F(form, "TextBoxSplitFolder").Text = Path.Combine(folder, "data.bin", "sub")
         Using d As New Dialogs(DialogResult.Yes)

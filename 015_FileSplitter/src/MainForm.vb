@@ -505,7 +505,7 @@ Public Class MainForm
 
         Dim count As Integer = 1
         Dim remaining As Long = size
-        While remaining > pieceSize
+        While pieceSize > 0 AndAlso remaining > pieceSize
             remaining -= pieceSize
             count += 1
         End While
