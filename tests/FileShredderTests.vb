@@ -193,6 +193,11 @@ Public Class FileShredderTests
             Assert.StartsWith("Please choose the directory! on ", d.Texts.Single())
         End Using
         Assert.Equal(before, panel.txt_src_dir.Text)
+        ' A folder on a network share has no drive letter to look up, and is taken.
+        Using New FolderDialogAnswer(panel.FolderBrowserDialog1, "\\server\share\folder")
+            panel.but_add_folder.PerformClick()
+        End Using
+        Assert.Equal("\\server\share\folder", panel.txt_src_dir.Text)
         Click(form.link_files)
         Using d As New Dialogs(DialogResult.OK)
             delete_files_panel.CreateInstance().Button1.PerformClick()

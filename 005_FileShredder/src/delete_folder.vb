@@ -58,9 +58,8 @@ Public Class delete_folder
                 Exit Sub
             End If
             ' The first three characters are the drive root, which GetDriveInfo needs to report
-            ' the drive type.
-            Dim drive = My.Computer.FileSystem.GetDriveInfo(Mid(FolderBrowserDialog1.SelectedPath, 1, 3))
-            If drive.DriveType = DriveType.CDRom Then
+            ' the drive type. A network path ("\\server\share") has no drive letter and is not checked.
+            If Not FolderBrowserDialog1.SelectedPath.StartsWith("\\") AndAlso My.Computer.FileSystem.GetDriveInfo(Mid(FolderBrowserDialog1.SelectedPath, 1, 3)).DriveType = DriveType.CDRom Then
                 MsgBox("Please select the files from Local Disk!", MsgBoxStyle.Information, "Error")
                 Exit Sub
             End If
