@@ -599,9 +599,9 @@ Public Class frmhome
             End With
             Try
                 For Each myProcess In processCollection
-                    ' Reading a property such as StartTime throws for processes this account
-                    ' cannot open. The inner Try drops only that process, so the count shown in
-                    ' lbl_process covers just the processes that could be read.
+                    ' A StartTime this account cannot read (a system process) is left blank. Any
+                    ' other failure drops only that process, so the count shown in lbl_process
+                    ' covers just the processes that could be read.
                     Try
 
                         Dim myListViewItem As New ListViewItem()
@@ -626,7 +626,9 @@ Public Class frmhome
                                     processPriority = "Real Time"
                             End Select
                             .SubItems.Add(processPriority)
-                            .SubItems.Add(myProcess.StartTime.ToShortTimeString())
+                            Dim started As String = ""
+                            Try : started = myProcess.StartTime.ToShortTimeString() : Catch : End Try
+                            .SubItems.Add(started)
                         End With
                         Me.lv_processes.Items.Add(myListViewItem)
 
