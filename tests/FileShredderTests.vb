@@ -69,18 +69,23 @@ Public Class FileShredderTests
         Loop
     End Sub
 
+    ' Writes each file and adds it through the panel's Add button and its file dialog.
+    Private Shared Sub AddFiles(ByVal panel As delete_files_panel, ByVal folder As String, ByVal ParamArray names As String())
+        For Each name As String In names
+            File.WriteAllText(Path.Combine(folder, name), name)
+            Using New FileDialogAnswer(panel.OpenFileDialog1, Path.Combine(folder, name))
+                panel.but_add_files.PerformClick()
+            End Using
+        Next
+    End Sub
+
     <Fact>
     Public Sub Files_added_removed_stopped_and_shredded()
         Dim folder As String = NewFolder()
         Dim form As Form1 = MainForm()
         Dim panel As delete_files_panel = delete_files_panel.CreateInstance()
         Assert.Same(form.panels, panel.Parent)
-        For Each name As String In New String() {"a.txt", "b.txt", "c.txt"}
-            File.WriteAllText(Path.Combine(folder, name), name)
-            Using New FileDialogAnswer(panel.OpenFileDialog1, Path.Combine(folder, name))
-                panel.but_add_files.PerformClick()
-            End Using
-        Next
+        AddFiles(panel, folder, "a.txt", "b.txt", "c.txt")
         Assert.Equal(3, panel.lst_fileNames.Items.Count)
         Assert.Equal(Path.Combine(folder, "c.txt"), panel.lst_fileNames.Items(2).ImageKey)
         panel.lst_fileNames.Items(1).Selected = True
@@ -101,12 +106,7 @@ Public Class FileShredderTests
         Assert.True(panel.Button1.Enabled)
         ' A file gone before its turn is reported as an error, not as success; its row and the
         ' later rows stay, and Start is enabled again.
-        For Each name As String In New String() {"gone.txt", "kept.txt"}
-            File.WriteAllText(Path.Combine(folder, name), name)
-            Using New FileDialogAnswer(panel.OpenFileDialog1, Path.Combine(folder, name))
-                panel.but_add_files.PerformClick()
-            End Using
-        Next
+        AddFiles(panel, folder, "gone.txt", "kept.txt")
         File.Delete(Path.Combine(folder, "gone.txt"))
         Using d As New Dialogs(DialogResult.Yes)
             panel.Button1.PerformClick()
@@ -118,12 +118,7 @@ Public Class FileShredderTests
         Assert.True(panel.Button1.Enabled)
         ' Stop while deleting: no file after the one being deleted goes, and their rows stay.
         panel.lst_fileNames.Items.Clear()
-        For Each name As String In New String() {"s1.txt", "s2.txt", "s3.txt"}
-            File.WriteAllText(Path.Combine(folder, name), name)
-            Using New FileDialogAnswer(panel.OpenFileDialog1, Path.Combine(folder, name))
-                panel.but_add_files.PerformClick()
-            End Using
-        Next
+        AddFiles(panel, folder, "s1.txt", "s2.txt", "s3.txt")
         Using d As New Dialogs(DialogResult.Yes)
             panel.Button1.PerformClick()
             panel.Button2.PerformClick()
