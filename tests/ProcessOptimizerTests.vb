@@ -61,7 +61,9 @@ Public Class ProcessOptimizerTests
         Assert.NotEqual("", Row(f, me_pid).SubItems(3).Text)
         SelectOnly(f, me_pid)
         Assert.Equal(Process.GetCurrentProcess().MainModule.FileName, f.lbl_filename.Text)
-        Assert.Equal(Process.GetCurrentProcess().Threads.Count.ToString(), f.lbl_thread_count.Text)
+        ' The runtime starts and ends threads of its own between the form's read and this one.
+        Dim threads As Integer = Process.GetCurrentProcess().Threads.Count
+        Assert.InRange(CInt(f.lbl_thread_count.Text), threads - 3, threads + 3)
         Assert.NotEqual("", f.lbl_startedon.Text)
         Assert.True(f.ts_options.Enabled)
         Row(f, me_pid).Checked = True
