@@ -67,16 +67,12 @@ Public Class FileEncryptionTests
     End Sub
 
     Private Shared Sub WaitFor(ByVal d As Dialogs, ByVal text As String)
-        Dim until As Date = Date.Now.AddSeconds(30)
-        Do Until d.Texts.Contains(text) OrElse Date.Now > until
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
+        WaitUntil(Function() d.Texts.Contains(text))
     End Sub
 
-    Private Shared Sub WaitDone(ByVal form As Form2)
+    Private Shared Sub WaitUntil(ByVal done As Func(Of Boolean))
         Dim until As Date = Date.Now.AddSeconds(30)
-        Do Until form.GroupBox2.Enabled OrElse Date.Now > until
+        Do Until done() OrElse Date.Now > until
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
@@ -158,7 +154,7 @@ Public Class FileEncryptionTests
             form.but_decrypt.PerformClick()
             form.txtPassDecrypt.Text = "wrong"
             form.but_decrypt.PerformClick()
-            WaitDone(form)
+            WaitUntil(Function() form.GroupBox2.Enabled)
             ' An error that is no wrong password (a folder that does not exist) is told as it is.
             Using New FileDialogAnswer(form.OpenFileDialog1, Path.Combine(Path.GetDirectoryName(original), "report_pdf.wsefile"))
                 form.but_browse.PerformClick()
@@ -166,7 +162,7 @@ Public Class FileEncryptionTests
             form.txtDestinationDecrypt.Text = Path.Combine(Path.GetDirectoryName(original), "gone", "report.pdf")
             form.txtPassDecrypt.Text = "right"
             form.but_decrypt.PerformClick()
-            WaitDone(form)
+            WaitUntil(Function() form.GroupBox2.Enabled)
             ' Neither failure is followed by "Process Completed!".
             Assert.Equal(New String() {"Please enter the password", "Invalid Password!, File may be decrypted wrongly!"}, d.Texts.Take(2).ToArray())
             Assert.StartsWith("Process Failed! ", d.Texts(2))
